@@ -1,0 +1,60 @@
+Imports System.Data.SqlClient
+Public Class kasayarlari
+    Dim dbl As New DAL
+    Private Sub kasayarlari_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Any failing step is skipped and loading continues, so with no matching KASA row the
+        ' controls keep their designer values.
+        On Error Resume Next
+        Dim diller As New Language
+        diller.dilSecimi(Me)
+        YEDEKSURUCUSU.Items.Clear()
+        YAZICIYOLUC.Items.Clear()
+
+        Dim oku As SqlDataReader
+        Dim DiskAomimari As String
+        Dim driver As String
+        For Each driver In System.IO.Directory.GetLogicalDrives
+            DiskAomimari = driver
+            ' Only the drive letter is listed, e.g. "C:\" becomes "C", the same form that is saved
+            ' to YAZICIYOLU and YEDEKYOLU.
+            YEDEKSURUCUSU.Items.Add(Mid(DiskAomimari, 1, 1))
+            YAZICIYOLUC.Items.Add(Mid(DiskAomimari, 1, 1))
+        Next
+        oku = dbl.data_redaer("SELECT ADI,RESTORANTMI,YAZICIMI,YAZICIYOLU,YEDEKYOLU,GARSONEKRANI FROM KASA WHERE KASAID='" & genleDegiskenler._CpuId & "'")
+        ' If several rows match, the last row's values remain.
+        While oku.Read
+            kasaadi.Text = oku.Item("ADI")
+            RESTORANTMIC.Checked = CBool(oku.Item("RESTORANTMI").ToString)
+            YAZICIMIC.Checked = CBool(oku.Item("YAZICIMI").ToString)
+            YAZICIYOLUC.Text = oku.Item("YAZICIYOLU").ToString
+            YEDEKSURUCUSU.Text = oku.Item("YEDEKYOLU").ToString
+            siparismi.Checked = oku.Item("GARSONEKRANI")
+        End While
+        Err.Clear()
+    End Sub
+
+    Private Sub kayit_Click(sender As Object, e As EventArgs) Handles kayit.Click
+        Dim resto As Integer = 0
+        Dim Sorgu As String
+        Dim siparis As Integer
+        Dim yazsipmi As Integer = 0
+        siparis = 0
+        ' Checked boxes are stored as 1 and unchecked as 0.
+        If RESTORANTMIC.Checked Then resto = 1
+        If YAZICIMIC.Checked Then yazsipmi = 1
+        If siparismi.Checked Then siparis = 1
+
+
+        Sorgu = "UPDATE KASA SET GARSONEKRANI =" & siparis & " ,RESTORANTMI = " & resto & ",YAZICIMI= " & yazsipmi & ",YAZICIYOLU ='" & YAZICIYOLUC.Text & "',YEDEKYOLU='" & YEDEKSURUCUSU.Text & "'  WHERE KASAID='" & genleDegiskenler._CpuId & "'"
+        If dbl.kaydet_Satir(Sorgu) Then
+            Using OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "kayityapildi"
+                OtomatikMesaj.SES = False
+                OtomatikMesaj.ShowDialog()
+            End Using
+            ' Reached only when the save reports success.
+            Application.Restart()
+        End If
+    End Sub
+
+End Class

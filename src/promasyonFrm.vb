@@ -1,0 +1,142 @@
+''' <summary>
+''' Replaces the whole PROMASYON table with the grid rows on save.
+''' </summary>
+Public Class promasyonFrm
+    Private Sub gd_yap()
+        Dim baglan As New DAL
+        ' Clearing first stops a reload from adding the columns twice.
+        grd.Columns.Clear()
+        Try
+            baglan.Baglan()
+
+            Dim tip_tablo As New DataTable
+            Dim tipdeger_tablo As New DataTable
+            Dim tablo As New DataTable
+
+
+            tablo = baglan.data_table("SELECT ID, TIP, TIPDEGER, KACADETE, BARKOD, FIYAT  FROM PROMASYON", "PROMASYON")
+                ' Only the columns added below are shown. Their add order sets the cell indexes 0
+                ' to 5 that kayit_Click reads.
+                grd.AutoGenerateColumns = False
+                grd.DataSource = tablo
+
+                Dim ID_tip As New DataGridViewTextBoxColumn
+                ID_tip.DataPropertyName = "ID"
+                ID_tip.HeaderText = "ID"
+                ID_tip.Name = "ID"
+                Me.grd.Columns.Add(ID_tip)
+                ID_tip.Visible = False
+
+
+                Dim tip As New DataGridViewComboBoxColumn
+                tip.DataPropertyName = "TIP"
+                tip.HeaderText = "TIP"
+                tip.Name = "TIP"
+                tip.DropDownWidth = 160
+                tip.Width = 90
+                tip.MaxDropDownItems = 5
+                tip.FlatStyle = FlatStyle.Flat
+                tip.AutoComplete = True
+                ' The combo has no separate value member, so TIP stores this localised text. A
+                ' stored TIP that matches neither item raises the grid's DataError.
+                tip.Items.Add(dil_Sec.MsgBox_Mesaj(Me, "promasyon_0"))
+                tip.Items.Add(dil_Sec.MsgBox_Mesaj(Me, "promasyon_1"))
+
+
+                Me.grd.Columns.Add(tip)
+
+                Dim tipdeger As New DataGridViewTextBoxColumn
+                tipdeger.DataPropertyName = "TIPDEGER"
+                tipdeger.HeaderText = "TIPDEGER"
+                tipdeger.Name = "TIPDEGER"
+                tipdeger.DefaultCellStyle.Format = ""
+                tipdeger.DefaultCellStyle.NullValue = ""
+                Me.grd.Columns.Add(tipdeger)
+
+                Dim kacadet As New DataGridViewTextBoxColumn
+                kacadet.DataPropertyName = "KACADETE"
+                kacadet.HeaderText = "KACADETE"
+                kacadet.Name = "KACADETE"
+                kacadet.DefaultCellStyle.Format = "0"
+                ' NullValue only changes the display; an empty cell still holds DBNull, and that
+                ' is what gets saved.
+                kacadet.DefaultCellStyle.NullValue = "0"
+                Me.grd.Columns.Add(kacadet)
+
+
+                Dim barkod As New DataGridViewTextBoxColumn
+                barkod.DataPropertyName = "BARKOD"
+                barkod.HeaderText = "BARKOD"
+                barkod.Name = "BARKOD"
+                barkod.DefaultCellStyle.Format = ""
+                barkod.DefaultCellStyle.NullValue = ""
+                Me.grd.Columns.Add(barkod)
+
+                Dim fiyat As New DataGridViewTextBoxColumn
+                fiyat.DataPropertyName = "FIYAT"
+                fiyat.HeaderText = "FIYAT"
+                fiyat.Name = "FIYAT"
+                fiyat.DefaultCellStyle.Format = "0.00"
+                fiyat.DefaultCellStyle.NullValue = "0.00"
+                Me.grd.Columns.Add(fiyat)
+
+        Finally
+            baglan.Kapat()
+        End Try
+    End Sub
+
+    Private Sub promasyonFrm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        dil_Sec.dilSecimi(Me)
+        gd_yap()
+    End Sub
+    Private Sub kayit_Click(sender As System.Object, e As System.EventArgs) Handles kayit.Click
+        On Error Resume Next
+        Dim i As Integer
+        Dim hasdizi As Hashtable
+        Dim baglan As New DAL
+        Dim arrldizi As New ArrayList
+
+
+        ' All rows are deleted first, then every grid row is inserted again.
+        baglan.kaydet_Satir("DELETE FROM PROMASYON")
+        ' Count - 2 skips the blank new-row line at the bottom. With 3 rows, Count is 4 and the
+        ' loop runs 0 to 2. An empty grid inserts nothing.
+        For i = 0 To grd.Rows.Count - 2
+            hasdizi = New Hashtable
+            ' The grid's ID value is not passed on; ID is always an empty string.
+            hasdizi.Add("ID", "")
+            hasdizi.Add("TABLO", "PROMASYON")
+            hasdizi.Add("TIP", grd.Rows(i).Cells(1).Value)
+            hasdizi.Add("TIPDEGER", grd.Rows(i).Cells(2).Value)
+            hasdizi.Add("KACADETE", grd.Rows(i).Cells(3).Value)
+            hasdizi.Add("BARKOD", grd.Rows(i).Cells(4).Value)
+            hasdizi.Add("FIYAT", grd.Rows(i).Cells(5).Value)
+            hasdizi.Add("IS", "KAYIT")
+            arrldizi.Add(hasdizi)
+        Next
+        baglan.row_Save_TRANS(arrldizi)
+
+        ' Only E equal to "E" shows the saved message; any other value shows the failure message.
+        If baglan.E = "E" Then
+
+            With OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "kayityapildi"
+                OtomatikMesaj.SES = False
+                OtomatikMesaj.ShowDialog()
+            End With
+
+        Else
+            With OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "kayityapilamadi"
+                .ShowDialog()
+            End With
+
+        End If
+        If Err.Number <> 0 Then
+
+            Dim hata As New Errorr
+            hata.WriteLog(Me.Name & "_kayit" & Err.Description)
+        End If
+        Err.Clear()
+    End Sub
+End Class

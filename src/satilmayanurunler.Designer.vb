@@ -1,0 +1,241 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class satilmayanurunler
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(satilmayanurunler))
+        Me.gun = New System.Windows.Forms.TextBox()
+        Me.grd = New System.Windows.Forms.DataGridView()
+        Me.ustpanel = New System.Windows.Forms.TableLayoutPanel()
+        Me.lokasyonlar = New System.Windows.Forms.ComboBox()
+        Me.raporla = New System.Windows.Forms.Button()
+        Me.tumlokasyonlar = New System.Windows.Forms.CheckBox()
+        Me.excel = New System.Windows.Forms.Button()
+        Me.anapanel = New System.Windows.Forms.TableLayoutPanel()
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.kapat = New System.Windows.Forms.Label()
+        Me.gundursatilayanlar = New System.Windows.Forms.Label()
+        CType(Me.grd, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.ustpanel.SuspendLayout()
+        Me.anapanel.SuspendLayout()
+        Me.TableLayoutPanel1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'gun
+        '
+        Me.gun.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gun.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.gun.Location = New System.Drawing.Point(3, 3)
+        Me.gun.Name = "gun"
+        Me.gun.Size = New System.Drawing.Size(69, 32)
+        Me.gun.TabIndex = 6
+        Me.gun.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        '
+        'grd
+        '
+        Me.grd.AllowUserToAddRows = False
+        Me.grd.BackgroundColor = System.Drawing.Color.White
+        Me.grd.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.grd.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.grd.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.grd.GridColor = System.Drawing.Color.White
+        Me.grd.Location = New System.Drawing.Point(0, 80)
+        Me.grd.Margin = New System.Windows.Forms.Padding(0)
+        Me.grd.Name = "grd"
+        Me.grd.ReadOnly = True
+        Me.grd.Size = New System.Drawing.Size(968, 455)
+        Me.grd.TabIndex = 5
+        Me.grd.TabStop = False
+        '
+        'ustpanel
+        '
+        Me.ustpanel.ColumnCount = 5
+        Me.ustpanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75.0!))
+        Me.ustpanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 200.0!))
+        Me.ustpanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 200.0!))
+        Me.ustpanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.ustpanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.ustpanel.Controls.Add(Me.lokasyonlar, 0, 0)
+        Me.ustpanel.Controls.Add(Me.raporla, 3, 0)
+        Me.ustpanel.Controls.Add(Me.gun, 0, 0)
+        Me.ustpanel.Controls.Add(Me.tumlokasyonlar, 2, 0)
+        Me.ustpanel.Controls.Add(Me.excel, 4, 0)
+        Me.ustpanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.ustpanel.Location = New System.Drawing.Point(0, 40)
+        Me.ustpanel.Margin = New System.Windows.Forms.Padding(0)
+        Me.ustpanel.Name = "ustpanel"
+        Me.ustpanel.RowCount = 1
+        Me.ustpanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.ustpanel.Size = New System.Drawing.Size(968, 40)
+        Me.ustpanel.TabIndex = 0
+        '
+        'lokasyonlar
+        '
+        Me.lokasyonlar.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lokasyonlar.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.lokasyonlar.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.lokasyonlar.FormattingEnabled = True
+        Me.lokasyonlar.Location = New System.Drawing.Point(75, 0)
+        Me.lokasyonlar.Margin = New System.Windows.Forms.Padding(0)
+        Me.lokasyonlar.Name = "lokasyonlar"
+        Me.lokasyonlar.Size = New System.Drawing.Size(200, 35)
+        Me.lokasyonlar.TabIndex = 8
+        '
+        'raporla
+        '
+        Me.raporla.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(23, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.raporla.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.raporla.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.raporla.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.raporla.ForeColor = System.Drawing.Color.White
+        Me.raporla.Location = New System.Drawing.Point(476, 1)
+        Me.raporla.Margin = New System.Windows.Forms.Padding(1)
+        Me.raporla.Name = "raporla"
+        Me.raporla.Size = New System.Drawing.Size(244, 38)
+        Me.raporla.TabIndex = 3
+        Me.raporla.Text = "Raporla"
+        Me.raporla.UseVisualStyleBackColor = False
+        '
+        'tumlokasyonlar
+        '
+        Me.tumlokasyonlar.AutoSize = True
+        Me.tumlokasyonlar.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(23, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.tumlokasyonlar.CheckAlign = System.Drawing.ContentAlignment.TopCenter
+        Me.tumlokasyonlar.Checked = True
+        Me.tumlokasyonlar.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.tumlokasyonlar.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.tumlokasyonlar.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.tumlokasyonlar.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.tumlokasyonlar.ForeColor = System.Drawing.Color.White
+        Me.tumlokasyonlar.Location = New System.Drawing.Point(279, 2)
+        Me.tumlokasyonlar.Margin = New System.Windows.Forms.Padding(4, 2, 2, 2)
+        Me.tumlokasyonlar.Name = "tumlokasyonlar"
+        Me.tumlokasyonlar.Size = New System.Drawing.Size(194, 36)
+        Me.tumlokasyonlar.TabIndex = 7
+        Me.tumlokasyonlar.Text = "Tüm Depolar"
+        Me.tumlokasyonlar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.tumlokasyonlar.UseCompatibleTextRendering = True
+        Me.tumlokasyonlar.UseVisualStyleBackColor = False
+        '
+        'excel
+        '
+        Me.excel.BackColor = System.Drawing.Color.FromArgb(CType(CType(46, Byte), Integer), CType(CType(23, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.excel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.excel.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.excel.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.excel.ForeColor = System.Drawing.Color.White
+        Me.excel.Location = New System.Drawing.Point(722, 1)
+        Me.excel.Margin = New System.Windows.Forms.Padding(1)
+        Me.excel.Name = "excel"
+        Me.excel.Size = New System.Drawing.Size(245, 38)
+        Me.excel.TabIndex = 9
+        Me.excel.Text = "excel"
+        Me.excel.UseVisualStyleBackColor = False
+        '
+        'anapanel
+        '
+        Me.anapanel.ColumnCount = 1
+        Me.anapanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.anapanel.Controls.Add(Me.grd, 0, 2)
+        Me.anapanel.Controls.Add(Me.ustpanel, 0, 1)
+        Me.anapanel.Controls.Add(Me.TableLayoutPanel1, 0, 0)
+        Me.anapanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.anapanel.Location = New System.Drawing.Point(0, 0)
+        Me.anapanel.Name = "anapanel"
+        Me.anapanel.RowCount = 3
+        Me.anapanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 40.0!))
+        Me.anapanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 40.0!))
+        Me.anapanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.anapanel.Size = New System.Drawing.Size(968, 535)
+        Me.anapanel.TabIndex = 2
+        '
+        'TableLayoutPanel1
+        '
+        Me.TableLayoutPanel1.ColumnCount = 2
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 200.0!))
+        Me.TableLayoutPanel1.Controls.Add(Me.kapat, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.gundursatilayanlar, 0, 0)
+        Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.TableLayoutPanel1.Margin = New System.Windows.Forms.Padding(0)
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel1.RowCount = 1
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(968, 40)
+        Me.TableLayoutPanel1.TabIndex = 6
+        '
+        'kapat
+        '
+        Me.kapat.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.kapat.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.kapat.Image = CType(resources.GetObject("kapat.Image"), System.Drawing.Image)
+        Me.kapat.Location = New System.Drawing.Point(768, 0)
+        Me.kapat.Margin = New System.Windows.Forms.Padding(0)
+        Me.kapat.Name = "kapat"
+        Me.kapat.Size = New System.Drawing.Size(200, 40)
+        Me.kapat.TabIndex = 8
+        Me.kapat.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'gundursatilayanlar
+        '
+        Me.gundursatilayanlar.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gundursatilayanlar.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.gundursatilayanlar.Image = CType(resources.GetObject("gundursatilayanlar.Image"), System.Drawing.Image)
+        Me.gundursatilayanlar.Location = New System.Drawing.Point(0, 0)
+        Me.gundursatilayanlar.Margin = New System.Windows.Forms.Padding(0)
+        Me.gundursatilayanlar.Name = "gundursatilayanlar"
+        Me.gundursatilayanlar.Size = New System.Drawing.Size(768, 40)
+        Me.gundursatilayanlar.TabIndex = 7
+        Me.gundursatilayanlar.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'satilmayanurunler
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(968, 535)
+        Me.Controls.Add(Me.anapanel)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
+        Me.Name = "satilmayanurunler"
+        Me.Text = "satilmayanurunler"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.grd, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ustpanel.ResumeLayout(False)
+        Me.ustpanel.PerformLayout()
+        Me.anapanel.ResumeLayout(False)
+        Me.TableLayoutPanel1.ResumeLayout(False)
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents gun As System.Windows.Forms.TextBox
+    Friend WithEvents grd As System.Windows.Forms.DataGridView
+    Friend WithEvents ustpanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents raporla As System.Windows.Forms.Button
+    Friend WithEvents anapanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tumlokasyonlar As System.Windows.Forms.CheckBox
+    Friend WithEvents lokasyonlar As System.Windows.Forms.ComboBox
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents kapat As System.Windows.Forms.Label
+    Friend WithEvents gundursatilayanlar As System.Windows.Forms.Label
+    Friend WithEvents excel As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,140 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class stokSayimListesiFrm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(stokSayimListesiFrm))
+        Me.anapanel = New System.Windows.Forms.TableLayoutPanel()
+        Me.sec = New System.Windows.Forms.Button()
+        Me.vazgec = New System.Windows.Forms.Button()
+        Me.liste = New System.Windows.Forms.DataGridView()
+        Me.sayimlistesi = New System.Windows.Forms.Label()
+        Me.anapanel.SuspendLayout()
+        CType(Me.liste, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'anapanel
+        '
+        Me.anapanel.ColumnCount = 2
+        Me.anapanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.anapanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
+        Me.anapanel.Controls.Add(Me.sec, 0, 2)
+        Me.anapanel.Controls.Add(Me.vazgec, 0, 2)
+        Me.anapanel.Controls.Add(Me.liste, 0, 1)
+        Me.anapanel.Controls.Add(Me.sayimlistesi, 0, 0)
+        Me.anapanel.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.anapanel.Location = New System.Drawing.Point(0, 0)
+        Me.anapanel.Margin = New System.Windows.Forms.Padding(0)
+        Me.anapanel.Name = "anapanel"
+        Me.anapanel.RowCount = 3
+        Me.anapanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 40.0!))
+        Me.anapanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.anapanel.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 75.0!))
+        Me.anapanel.Size = New System.Drawing.Size(502, 494)
+        Me.anapanel.TabIndex = 0
+        '
+        'sec
+        '
+        Me.sec.BackColor = System.Drawing.Color.Red
+        Me.sec.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.sec.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.sec.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.sec.ForeColor = System.Drawing.Color.White
+        Me.sec.Location = New System.Drawing.Point(0, 419)
+        Me.sec.Margin = New System.Windows.Forms.Padding(0)
+        Me.sec.Name = "sec"
+        Me.sec.Size = New System.Drawing.Size(251, 75)
+        Me.sec.TabIndex = 3
+        Me.sec.Text = "Seç"
+        Me.sec.UseVisualStyleBackColor = False
+        '
+        'vazgec
+        '
+        Me.vazgec.BackColor = System.Drawing.Color.Red
+        Me.vazgec.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.vazgec.FlatStyle = System.Windows.Forms.FlatStyle.Flat
+        Me.vazgec.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.vazgec.ForeColor = System.Drawing.Color.White
+        Me.vazgec.Location = New System.Drawing.Point(251, 419)
+        Me.vazgec.Margin = New System.Windows.Forms.Padding(0)
+        Me.vazgec.Name = "vazgec"
+        Me.vazgec.Size = New System.Drawing.Size(251, 75)
+        Me.vazgec.TabIndex = 2
+        Me.vazgec.Text = "Seç"
+        Me.vazgec.UseVisualStyleBackColor = False
+        '
+        'liste
+        '
+        Me.liste.AllowUserToAddRows = False
+        Me.liste.AllowUserToDeleteRows = False
+        Me.liste.BackgroundColor = System.Drawing.Color.White
+        Me.liste.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.liste.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.anapanel.SetColumnSpan(Me.liste, 2)
+        Me.liste.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.liste.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.liste.GridColor = System.Drawing.Color.White
+        Me.liste.Location = New System.Drawing.Point(0, 40)
+        Me.liste.Margin = New System.Windows.Forms.Padding(0)
+        Me.liste.Name = "liste"
+        Me.liste.ReadOnly = True
+        Me.liste.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.liste.Size = New System.Drawing.Size(502, 379)
+        Me.liste.TabIndex = 0
+        '
+        'sayimlistesi
+        '
+        Me.anapanel.SetColumnSpan(Me.sayimlistesi, 2)
+        Me.sayimlistesi.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.sayimlistesi.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.sayimlistesi.Image = CType(resources.GetObject("sayimlistesi.Image"), System.Drawing.Image)
+        Me.sayimlistesi.Location = New System.Drawing.Point(0, 0)
+        Me.sayimlistesi.Margin = New System.Windows.Forms.Padding(0)
+        Me.sayimlistesi.Name = "sayimlistesi"
+        Me.sayimlistesi.Size = New System.Drawing.Size(502, 40)
+        Me.sayimlistesi.TabIndex = 4
+        Me.sayimlistesi.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'stokSayimListesiFrm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 16.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.White
+        Me.ClientSize = New System.Drawing.Size(502, 494)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.anapanel)
+        Me.Font = New System.Drawing.Font("Arial Narrow", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
+        Me.Name = "stokSayimListesiFrm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.anapanel.ResumeLayout(False)
+        CType(Me.liste, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents anapanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents liste As System.Windows.Forms.DataGridView
+    Friend WithEvents sec As System.Windows.Forms.Button
+    Friend WithEvents vazgec As System.Windows.Forms.Button
+    Friend WithEvents sayimlistesi As System.Windows.Forms.Label
+End Class
