@@ -8,6 +8,17 @@ Imports System.Data.SqlClient
 ''' balance view.
 ''' </summary>
 Public Class SchemaTests
+    Implements IDisposable
+
+    ''' <summary>The rows a test made, deleted again in reverse order when it ends.</summary>
+    Private ReadOnly silinecekler As New List(Of String)
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Dim d As New DAL
+        For i As Integer = silinecekler.Count - 1 To 0 Step -1
+            d.kaydet_Satir(silinecekler(i))
+        Next
+    End Sub
 
     ''' <summary>One value of a parameterised query, read straight from the database.</summary>
     Private Shared Function Oku(ByVal sql As String, ParamArray ByVal degerler() As Object) As Object
@@ -22,11 +33,12 @@ Public Class SchemaTests
         End Using
     End Function
 
-    Private Shared Function Kaydet(ByVal tablo As String, ByVal ht As Hashtable) As Integer
+    Private Function Kaydet(ByVal tablo As String, ByVal ht As Hashtable) As Integer
         Dim d As New DAL
         ht("ID") = 0
         d.row_Save(tablo, ht, DAL.Tur.Kaydet)
         Assert.NotEqual("E", d.E)
+        silinecekler.Add("DELETE FROM " & tablo & " WHERE ID = " & d.E)
         Return CInt(d.E)
     End Function
 
@@ -62,6 +74,9 @@ Public Class SchemaTests
         Dim stok As Integer = Kaydet("STOK", New Hashtable From {{"ADI", "Test Çay"}})
         Kaydet("STOKBARKOD", New Hashtable From {{"STOKID", stok}, {"BIRIMID", 1}, {"BARKOD", "T" & stok}, {"FIYAT1", 10}, {"ALISFIYATI", 4}})
         Dim fis As Integer = d.kaydet_Satir_ver("INSERT INTO BASLIK (NOTU) VALUES ('') SELECT ID FROM BASLIK WHERE  ID = SCOPE_IDENTITY()")
+        silinecekler.Add("DELETE FROM BASLIK WHERE ID = " & fis)
+        silinecekler.Add("DELETE FROM FISDETAY WHERE FISID = " & fis)
+        silinecekler.Add("DELETE FROM CARIHESAP WHERE FISID = " & fis)
         Assert.NotEqual(0, fis)
 
         ' An open ticket as the sales screen saves it: header, then its line keyed by FOREGEN_KEY.
@@ -92,6 +107,9 @@ Public Class SchemaTests
         Dim d As New DAL
         Dim cari As Integer = Kaydet("CARI", New Hashtable From {{"TURU", 1}, {"ADI", "Test Müşteri"}})
         Dim fis As Integer = d.kaydet_Satir_ver("INSERT INTO BASLIK (NOTU) VALUES ('') SELECT ID FROM BASLIK WHERE  ID = SCOPE_IDENTITY()")
+        silinecekler.Add("DELETE FROM BASLIK WHERE ID = " & fis)
+        silinecekler.Add("DELETE FROM FISDETAY WHERE FISID = " & fis)
+        silinecekler.Add("DELETE FROM CARIHESAP WHERE FISID = " & fis)
 
         ' A sale of 100 put on account (F7), booked as Tahsilat books it: the type-1 counter entry
         ' and the type-8 payment row. No till number, so no till's day-end total sees these rows.
