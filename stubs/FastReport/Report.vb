@@ -1,6 +1,6 @@
 ' Stand-in for the FastReport report engine, which is not to be had here. Only what
 ' src/fastreportCLS.vb uses: Load(frx), Dictionary.Connections(0).ConnectionString,
-' RegisterData(DataTable, name), PrintSettings.ShowDialog, Print, Show, Design.
+' RegisterData(DataTable, name), PrintSettings.ShowDialog, Print, Show (a preview that can print), Design.
 ' The .frx is read as XML: an element with a ConnectionString attribute is a connection;
 ' an element whose name ends in "Band" is a band, its child elements with a Text attribute
 ' are its cells, and a band with a DataSource attribute repeats for every row of the table
@@ -10,6 +10,7 @@ Imports System.Data
 Imports System.Drawing
 Imports System.Drawing.Printing
 Imports System.IO
+Imports System.Linq
 Imports System.Text.RegularExpressions
 Imports System.Windows.Forms
 Imports System.Xml
@@ -127,15 +128,31 @@ Namespace FastReport
             AddHandler belge.PrintPage,
                 Sub(s As Object, e As PrintPageEventArgs)
                     Dim alan As Rectangle = e.MarginBounds
+                    ' Mono's printing draws in points (1/72 inch), the page's bounds are in hundredths.
+                    If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
                     Using f As New Font("Arial", 9)
                         Dim yukseklik As Single = f.GetHeight(e.Graphics)
                         Dim y As Single = alan.Top
+                        ' Each column as wide as its widest text (in hundredths of an inch, measured off the
+                        ' printer), narrowed together to fit the page.
+                        Dim genislikler As New List(Of Single)
+                        Using resim As New Bitmap(1, 1), olcu As Graphics = Graphics.FromImage(resim)
+                            olcu.PageUnit = GraphicsUnit.Inch
+                            For Each satir As String() In satirlar
+                                For i As Integer = 0 To satir.Length - 1
+                                    If i = genislikler.Count Then genislikler.Add(0)
+                                    genislikler(i) = Math.Max(genislikler(i), 100 * olcu.MeasureString(satir(i) & "  ", f).Width)
+                                Next
+                            Next
+                        End Using
+                        Dim oran As Single = CSng(Math.Min(1, alan.Width / Math.Max(1, genislikler.Sum())))
                         While sira < satirlar.Count AndAlso y + yukseklik <= alan.Bottom
                             Dim hucreler As String() = satirlar(sira)
-                            Dim genislik As Single = CSng(alan.Width / Math.Max(1, hucreler.Length))
+                            Dim x As Single = alan.Left
                             For i As Integer = 0 To hucreler.Length - 1
                                 ' At a point, not in a rectangle: Mono prints text laid out in a rectangle as nothing.
-                                e.Graphics.DrawString(hucreler(i), f, Brushes.Black, alan.Left + i * genislik, y)
+                                e.Graphics.DrawString(hucreler(i), f, Brushes.Black, x, y)
+                                x += genislikler(i) * oran
                             Next
                             y += yukseklik
                             sira += 1
@@ -172,7 +189,13 @@ Namespace FastReport
             For Each s As String() In satirlar
                 grd.Rows.Add(s)
             Next
+            ' The preview's print button, which PrintSettings.ShowDialog set before Show is for.
+            Dim yazdir As New Button()
+            yazdir.Text = "Yazdır"
+            yazdir.Dock = DockStyle.Top
+            AddHandler yazdir.Click, Sub() Print()
             onizleme.Controls.Add(grd)
+            onizleme.Controls.Add(yazdir)
             onizleme.Show()
         End Sub
 
