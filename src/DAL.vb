@@ -69,6 +69,9 @@ Public Class DAL
             ConfigurationManager.RefreshSection("connectionStrings")
             baglanti = connectionString
             If con.State = ConnectionState.Closed Then con.ConnectionString = connectionString
+            ' Mono's RefreshSection reloads nothing, so the running program's copy takes the new string
+            ' too, for the DALs and reports made after this (once reloaded, on .NET, it is read-only)
+            If ConfigurationManager.ConnectionStrings("SQL").ConnectionString <> connectionString Then ConfigurationManager.ConnectionStrings("SQL").ConnectionString = connectionString
         Catch ex As Exception
             hata_yaz(ex, "updateConfigDosya")
         End Try
