@@ -202,4 +202,35 @@ Public Class DALTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub updateConfigDosya_ilk_acilista_bulunan_sunucuyla_acilis_surer()
+        ' The first-run path of giris: the configured server does not answer (nothing listens on port 1),
+        ' so it finds the instance in the registry, checks CYDAZO on this machine's name with
+        ' Integrated Security, rewrites the config and carries on: the staff login reads CYDAZO.
+        Dim dal As New DAL
+        Dim asil As String = Configuration.ConfigurationManager.ConnectionStrings("SQL").ConnectionString
+        dal.updateConfigDosya("Data Source=127.0.0.1,1;Initial Catalog=CYDAZO;User ID=sa;Password=sa")
+        Try
+            genleDegiskenler.personel_ID = 0
+            Dim ana As New giris
+            Dim saat As New Timer With {.Interval = 100}
+            AddHandler saat.Tick, Sub()
+                                      Dim giris_ekrani As sifre = Application.OpenForms.OfType(Of sifre)().FirstOrDefault(Function(f) f.Visible AndAlso Not f.InvokeRequired)
+                                      If giris_ekrani Is Nothing Then Exit Sub
+                                      giris_ekrani.sifreText.Text = "1234"
+                                      giris_ekrani.okbtn.PerformClick()
+                                  End Sub
+            saat.Start()
+            Dim bitis As Date = Now.AddSeconds(60)
+            While genleDegiskenler.personel_ID = 0 AndAlso Now < bitis : Application.DoEvents() : Threading.Thread.Sleep(20) : End While
+            saat.Stop()
+            Dim yazilan As String = Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.None).ConnectionStrings.ConnectionStrings("SQL").ConnectionString
+            Assert.Equal("Data Source=" & Environment.MachineName & ";Initial Catalog=CYDAZO;Integrated Security=True", yazilan)
+            Assert.NotEqual(0, genleDegiskenler.personel_ID)
+            ana.Dispose()
+        Finally
+            dal.updateConfigDosya(asil)
+        End Try
+    End Sub
+
 End Class
