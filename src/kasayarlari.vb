@@ -7,6 +7,9 @@ Public Class kasayarlari
         On Error Resume Next
         Dim diller As New Language
         diller.dilSecimi(Me)
+        ' The rows are fixed heights: under Mono's font scaling the panel came out shorter than
+        ' them and cut the save button in the last row down to a sliver; it fills the form instead.
+        TableLayoutPanel1.Dock = DockStyle.Fill
         YEDEKSURUCUSU.Items.Clear()
         YAZICIYOLUC.Items.Clear()
 
@@ -23,6 +26,10 @@ Public Class kasayarlari
         oku = dbl.data_redaer("SELECT ADI,RESTORANTMI,YAZICIMI,YAZICIYOLU,YEDEKYOLU,GARSONEKRANI FROM KASA WHERE KASAID='" & genleDegiskenler._CpuId & "'")
         ' If several rows match, the last row's values remain.
         While oku.Read
+            ' Mono lists mount points ("/"), not drive letters: the saved letters are listed too, or
+            ' the lists could not show them and a save would write them empty
+            If Not YAZICIYOLUC.Items.Contains(oku.Item("YAZICIYOLU").ToString) Then YAZICIYOLUC.Items.Add(oku.Item("YAZICIYOLU").ToString)
+            If Not YEDEKSURUCUSU.Items.Contains(oku.Item("YEDEKYOLU").ToString) Then YEDEKSURUCUSU.Items.Add(oku.Item("YEDEKYOLU").ToString)
             kasaadi.Text = oku.Item("ADI")
             RESTORANTMIC.Checked = CBool(oku.Item("RESTORANTMI").ToString)
             YAZICIMIC.Checked = CBool(oku.Item("YAZICIMI").ToString)
@@ -54,6 +61,9 @@ Public Class kasayarlari
             End Using
             ' Reached only when the save reports success.
             Application.Restart()
+            ' Restart closes the forms from inside this dialog's loop; under Mono the main loop then
+            ' waits on with no window, so this instance ends here as giris does after its Restart
+            End
         End If
     End Sub
 

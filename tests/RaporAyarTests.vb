@@ -574,6 +574,10 @@ Public Class RaporAyarTests
                 Assert.False(frm.RESTORANTMIC.Checked)
                 Assert.True(frm.YAZICIMIC.Checked)
                 Assert.True(frm.siparismi.Checked)
+                ' the saved drives stay chosen (a save writes back what the lists show) and the save button shows
+                Assert.Equal("C", frm.YAZICIYOLUC.Text)
+                Assert.Equal("C", frm.YEDEKSURUCUSU.Text)
+                Assert.True(frm.kayit.Bottom <= frm.TableLayoutPanel1.ClientSize.Height)
                 frm.Close()
             End Using
         Finally
