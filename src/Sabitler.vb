@@ -104,6 +104,10 @@ Public Class sabitler
             End If
             y += 31
         End While
+        ' The rows are fixed heights: where they are taller than the form (Mono scales the settings
+        ' window down), the form scrolls to the last of them.
+        pnl.Dock = DockStyle.Top : pnl.Height = y
+        Me.AutoScroll = True
         ' kaydet buton
         Dim kayit As New Button
         kayit.Height = 40

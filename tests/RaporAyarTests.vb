@@ -233,6 +233,9 @@ Public Class RaporAyarTests
                 Dim vergiNo As Control = tum_kontroller(frm).First(Function(c) "VERGINO".Equals(c.Tag))
                 Dim kayit As Button = tum_kontroller(frm).OfType(Of Button)().First(Function(b) b.Name = "kayit")
                 Dim satir As String = dal.Degerver("SELECT ID FROM SABITLER")
+                ' the last constant's row (FISEDOVIZYAZ, ADISYONACAGRINOYAZ) can be scrolled to
+                Dim son As Control = tum_kontroller(frm).Last(Function(c) TypeOf c Is TextBox)
+                Assert.True(son.Bottom <= frm.pnl.Height AndAlso frm.pnl.Bottom <= frm.DisplayRectangle.Height)
                 ' a wrong check digit (tax number, then identity number), letters or a short number
                 For Each yanlis As String In {"1234567891", "10000000147", "12345A7890", "123456789"}
                     mesajlar.Clear()
