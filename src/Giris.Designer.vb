@@ -791,7 +791,7 @@ Partial Class giris
         Me.rezvelistepanel.ColumnCount = 2
         Me.rezvelistepanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.rezvelistepanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
-        Me.rezvelistepanel.Controls.Add(Me.rezervasyonliste, 0, 0)
+        Me.rezvelistepanel.Controls.Add(Me.rezervasyonliste, 1, 0)
         Me.rezvelistepanel.Controls.Add(Me.rezervasyon, 0, 0)
         Me.rezvelistepanel.Dock = System.Windows.Forms.DockStyle.Fill
         Me.rezvelistepanel.Location = New System.Drawing.Point(0, 0)

@@ -40,6 +40,8 @@ Public Class BaslangicTests
         Assert.Equal(CInt(dal.Degerver("SELECT ID FROM KASA WHERE KASAID='" & genleDegiskenler._CpuId & "'")), genleDegiskenler.KASANO)
         genleDegiskenler.Sabitleri_oku()
         Assert.Equal(1, kasa_sayisi(dal))
+        ' the reservation (in retail mode calculator) button keeps the column retail mode leaves open
+        Assert.Equal(0, ana.rezvelistepanel.GetPositionFromControl(ana.rezervasyon).Column)
         ana.Dispose()
     End Sub
 
