@@ -49,8 +49,11 @@ Public Class stokSayimFrm
     ''' </summary>
     Private Sub grd_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellEndEdit
         On Error Resume Next
-        Dim sutun As Integer = grd.CurrentCell.ColumnIndex
-        Dim satir As Integer = grd.CurrentCell.RowIndex
+        ' Under Mono a line typed into the new row is still the new row while CellEndEdit runs, and its
+        ' cells read as empty; the look-up then runs once more (sender Nothing) when it is a real row.
+        If e.RowIndex = grd.NewRowIndex AndAlso sender IsNot Nothing Then grd.BeginInvoke(New DataGridViewCellEventHandler(AddressOf grd_CellEndEdit), Nothing, e) : Exit Sub
+        Dim sutun As Integer = e.ColumnIndex
+        Dim satir As Integer = e.RowIndex
         If satir >= 0 Then
             If sutun = 0 Then
                 stok_getir_stk_kodu(CInt(grd.Rows(satir).Cells(0).Value), satir)

@@ -328,6 +328,28 @@ Public Class KartStokTests
     End Sub
 
     <Fact>
+    Public Sub stokSayim_yeni_satira_yazilan_barkod_enterla_urunu_getirir()
+        Dim dal As New DAL, adi As String = isaret()
+        Dim barkod As String = "25" & DateTime.Now.Ticks.ToString.Substring(7)
+        Dim stok As Integer = stok_ac(dal, adi, barkod)
+        Try
+            Using frm As New stokSayimFrm
+                frm.Show()
+                ' As a user types: the barcode into the new row's cell, then Enter on the editing control.
+                frm.grd.CurrentCell = frm.grd.Rows(0).Cells(1)
+                frm.grd.BeginEdit(True)
+                frm.grd.EditingControl.Text = barkod
+                frm.grd.EditingControl.PreProcessMessage(Message.Create(frm.grd.EditingControl.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
+                Bekle(Function() adi.Equals(frm.grd.Rows(0).Cells(2).Value))
+                Assert.Equal(stok.ToString, frm.grd.Rows(0).Cells(0).Value)
+                Assert.Equal(1D, CDec(frm.grd.Rows(0).Cells(3).Value))
+            End Using
+        Finally
+            hareketleri_sil(dal, stok)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub stokdeposefk_bir_lokasyondan_digerine_aktarir_listeden_acilir()
         Dim dal As New DAL, adi As String = isaret()
         Dim barkod As String = "26" & DateTime.Now.Ticks.ToString.Substring(7)
