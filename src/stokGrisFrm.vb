@@ -57,13 +57,16 @@ Public Class stokGrisFrm
     Private Sub grd_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellEndEdit
 
         On Error Resume Next
+        ' Under Mono a line typed into the new row is still the new row while CellEndEdit runs, and its
+        ' cells read as empty; the look-up then runs once more (sender Nothing) when it is a real row.
+        If e.RowIndex = grd.NewRowIndex AndAlso sender IsNot Nothing Then grd.BeginInvoke(New DataGridViewCellEventHandler(AddressOf grd_CellEndEdit), Nothing, e) : Exit Sub
 
         Dim stok_kodu As String
         Dim ci As Integer
         Dim ri As Integer
 
-        ci = grd.CurrentCell.ColumnIndex
-        ri = grd.CurrentCell.RowIndex
+        ci = e.ColumnIndex
+        ri = e.RowIndex
 
 
         ' A negative row index means no data row is current, so nothing is looked up.

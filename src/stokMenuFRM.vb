@@ -107,10 +107,13 @@ Public Class stokMenuFRM
 
     Private Sub grd_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellEndEdit
         On Error Resume Next
+        ' Under Mono a line typed into the new row is still the new row while CellEndEdit runs, and its
+        ' cells read as empty; the look-up then runs once more (sender Nothing) when it is a real row.
+        If e.RowIndex = grd.NewRowIndex AndAlso sender IsNot Nothing Then grd.BeginInvoke(New DataGridViewCellEventHandler(AddressOf grd_CellEndEdit), Nothing, e) : Exit Sub
         Dim satir, kolon As Integer
         Dim adi As String
-        kolon = grd.CurrentCell.ColumnIndex
-        satir = grd.CurrentCell.RowIndex
+        kolon = e.ColumnIndex
+        satir = e.RowIndex
         If satir < 0 Then Exit Sub
         If kolon = 0 Then
             stok_getir_stk_kodu(grd.Rows(satir).Cells(0).Value, satir)

@@ -70,8 +70,11 @@ Public Class stokdeposefk
     ''' </summary>
     Private Sub grd_CellEndEdit(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellEndEdit
         On Error Resume Next
-        Dim currentCellColumn As Integer = grd.CurrentCell.ColumnIndex
-        Dim i As Integer = grd.CurrentCell.RowIndex
+        ' Under Mono a line typed into the new row is still the new row while CellEndEdit runs, and its
+        ' cells read as empty; the look-up then runs once more (sender Nothing) when it is a real row.
+        If e.RowIndex = grd.NewRowIndex AndAlso sender IsNot Nothing Then grd.BeginInvoke(New DataGridViewCellEventHandler(AddressOf grd_CellEndEdit), Nothing, e) : Exit Sub
+        Dim currentCellColumn As Integer = e.ColumnIndex
+        Dim i As Integer = e.RowIndex
         If i >= 0 Then
             If currentCellColumn = 0 Then
                 stok_getir_stk_kodu(CInt(grd.Rows(i).Cells(0).Value), i)
