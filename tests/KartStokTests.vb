@@ -258,6 +258,8 @@ Public Class KartStokTests
         Dim barkod As String = "28" & DateTime.Now.Ticks.ToString.Substring(7)
         Dim stok As Integer = dal.kaydet_Satir_ver("INSERT INTO STOK (ADI) VALUES ('" & adi & "'); SELECT ID FROM STOK WHERE ID = SCOPE_IDENTITY()")
         dal.kaydet_Satir("INSERT INTO STOKBARKOD (STOKID, BARKOD) VALUES (" & stok & ", '" & barkod & "')")
+        ' The form turns saving off while there is only one location, as in the seed data.
+        Dim depo As Integer = dal.kaydet_Satir_ver("INSERT INTO LOKASYON (ADI, USTID) VALUES ('" & adi & "', 0); SELECT ID FROM LOKASYON WHERE ID = SCOPE_IDENTITY()")
         Dim istek As Integer = 0
         Try
             Using frm As New stokListesi
@@ -278,6 +280,7 @@ Public Class KartStokTests
             dal.kaydet_Satir("DELETE FROM ISTEKDETAY WHERE STOKID = " & stok)
             dal.kaydet_Satir("DELETE FROM ISTEKBASLIK WHERE ID = " & istek)
             dal.kaydet_Satir("DELETE FROM STOK WHERE ID = " & stok)
+            dal.kaydet_Satir("DELETE FROM LOKASYON WHERE ID = " & depo)
         End Try
     End Sub
 
