@@ -258,6 +258,8 @@ Public Class KartStokTests
         Dim barkod As String = "28" & DateTime.Now.Ticks.ToString.Substring(7)
         Dim stok As Integer = dal.kaydet_Satir_ver("INSERT INTO STOK (ADI) VALUES ('" & adi & "'); SELECT ID FROM STOK WHERE ID = SCOPE_IDENTITY()")
         dal.kaydet_Satir("INSERT INTO STOKBARKOD (STOKID, BARKOD) VALUES (" & stok & ", '" & barkod & "')")
+        ' The form turns saving off while there is only one location, as in the seed data.
+        Dim depo As Integer = dal.kaydet_Satir_ver("INSERT INTO LOKASYON (ADI, USTID) VALUES ('" & adi & "', 0); SELECT ID FROM LOKASYON WHERE ID = SCOPE_IDENTITY()")
         Dim istek As Integer = 0
         Try
             Using frm As New stokListesi
@@ -278,6 +280,7 @@ Public Class KartStokTests
             dal.kaydet_Satir("DELETE FROM ISTEKDETAY WHERE STOKID = " & stok)
             dal.kaydet_Satir("DELETE FROM ISTEKBASLIK WHERE ID = " & istek)
             dal.kaydet_Satir("DELETE FROM STOK WHERE ID = " & stok)
+            dal.kaydet_Satir("DELETE FROM LOKASYON WHERE ID = " & depo)
         End Try
     End Sub
 
@@ -321,6 +324,28 @@ Public Class KartStokTests
                 frm.bul(sayim)
                 Assert.Equal(barkod, frm.grd.Rows(0).Cells(1).Value.ToString)
                 Assert.Equal(3D, CDec(frm.grd.Rows(0).Cells(3).Value))
+            End Using
+        Finally
+            hareketleri_sil(dal, stok)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub stokSayim_yeni_satira_yazilan_barkod_enterla_urunu_getirir()
+        Dim dal As New DAL, adi As String = isaret()
+        Dim barkod As String = "25" & DateTime.Now.Ticks.ToString.Substring(7)
+        Dim stok As Integer = stok_ac(dal, adi, barkod)
+        Try
+            Using frm As New stokSayimFrm
+                frm.Show()
+                ' As a user types: the barcode into the new row's cell, then Enter on the editing control.
+                frm.grd.CurrentCell = frm.grd.Rows(0).Cells(1)
+                frm.grd.BeginEdit(True)
+                frm.grd.EditingControl.Text = barkod
+                frm.grd.EditingControl.PreProcessMessage(Message.Create(frm.grd.EditingControl.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
+                Bekle(Function() adi.Equals(frm.grd.Rows(0).Cells(2).Value))
+                Assert.Equal(stok.ToString, frm.grd.Rows(0).Cells(0).Value)
+                Assert.Equal(1D, CDec(frm.grd.Rows(0).Cells(3).Value))
             End Using
         Finally
             hareketleri_sil(dal, stok)
