@@ -61,7 +61,8 @@ Public Class IslemTests
         End If
         Dim satirlari As String = "SELECT FISID FROM GECICIFISDETAY WHERE BARKOD LIKE '" & on_ek & "%'"
         d.kaydet_Satir("DELETE FROM GECICIBASLIK WHERE ID IN (" & satirlari & ")")
-        For Each id As Integer In fisler
+        ' (0 is a screen whose ticket was never saved: FISID 0 are the account movements entered by hand)
+        For Each id As Integer In fisler.Where(Function(i) i <> 0)
             d.kaydet_Satir("DELETE FROM CARIHESAP WHERE FISID = " & id)
             d.kaydet_Satir("DELETE FROM FISDETAY WHERE FISID = " & id)
             d.kaydet_Satir("DELETE FROM BASLIK WHERE ID = " & id)
