@@ -144,6 +144,22 @@ Public Class DAL
         Return tablo
     End Function
 
+    ''' <summary>The rows of sql, its single @ID parameter given the value id.</summary>
+    Public Function data_table_id(ByVal sql As String, ByVal id As Integer) As DataTable
+        Dim tablo As New DataTable
+        Try
+            Using b As SqlConnection = yeni_baglanti()
+                Using da As New SqlDataAdapter(sql, b)
+                    da.SelectCommand.Parameters.AddWithValue("@ID", id)
+                    da.Fill(tablo)
+                End Using
+            End Using
+        Catch ex As Exception
+            hata_yaz(ex, "data_table_id", sql)
+        End Try
+        Return tablo
+    End Function
+
     ''' <summary>First column of the first row as text; "" when there is no row or it is NULL.</summary>
     Public Function Degerver(ByVal sql As String) As String
         Return tek_deger(baglanti, sql, True)

@@ -550,6 +550,20 @@ Module genleDegiskenler
         Err.Clear()
 
     End Sub
+    ''' <summary>
+    ''' Adds the rows of a USTID tree (ID, USTID, ADI) whose USTID is ustId under ustNode, then each
+    ''' row's own children. A node's ToolTipText is its ID and its Tag its parent's ID.
+    ''' </summary>
+    Public Sub dal_ekle(ByVal ustNode As TreeNode, ByVal ustId As Integer, ByVal dt As DataTable)
+        For Each satir As DataRow In dt.Rows
+            If Val(satir("USTID") & "") = ustId And CInt(satir("ID")) <> ustId Then
+                Dim yeniNode As TreeNode = ustNode.Nodes.Add(satir("ADI") & "")
+                yeniNode.Tag = ustId
+                yeniNode.ToolTipText = satir("ID").ToString
+                dal_ekle(yeniNode, CInt(satir("ID")), dt)
+            End If
+        Next
+    End Sub
     Public Sub program_kapat(ByVal sTitle As String)
         On Error Resume Next
         Dim mycol As Process() = Process.GetProcessesByName(sTitle)

@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Location tree (LOKASYON), built like ililce: top-level locations (USTID 0), their sections, and
 ''' the sections' tables. A node's ToolTipText is its ID and its Tag its parent's ID; a new entry
@@ -31,52 +29,16 @@ Public Class lokasyon
         nodeRoot.EnsureVisible()
     End Sub
 
-    ''' <summary>
-    ''' Adds the rows whose USTID is ustId under ustNode, then each row's own children.
-    ''' </summary>
-    Private Sub dal_ekle(ByVal ustNode As TreeNode, ByVal ustId As Integer, ByVal dt As DataTable)
-        For Each satir As DataRow In dt.Rows
-            If Val(satir("USTID") & "") = ustId And CInt(satir("ID")) <> ustId Then
-                Dim yeniNode As TreeNode = ustNode.Nodes.Add(satir("ADI") & "")
-                yeniNode.Tag = ustId
-                yeniNode.ToolTipText = satir("ID").ToString
-                dal_ekle(yeniNode, CInt(satir("ID")), dt)
-            End If
-        Next
-    End Sub
-
-    ''' <summary>
-    ''' Runs sql with its single @ID parameter and returns the rows.
-    ''' </summary>
-    Private Function tablo_ver(ByVal sql As String, ByVal gelenId As Integer) As DataTable
-        Dim dal As New DAL
-        Dim dt As New DataTable
-        Try
-            dal.Baglan()
-            Using komut As New SqlCommand(sql, dal.con)
-                komut.Parameters.AddWithValue("@ID", gelenId)
-                Using adaptor As New SqlDataAdapter(komut)
-                    adaptor.Fill(dt)
-                End Using
-            End Using
-        Catch ex As Exception
-            Dim hata As New Errorr
-            hata.WriteLog(Me.Name & "_tablo_ver" & ex.Message, "")
-        Finally
-            dal.Kapat()
-        End Try
-        Return dt
-    End Function
-
     Private Sub tw_NodeMouseClick(sender As Object, e As TreeNodeMouseClickEventArgs) Handles tw.NodeMouseClick
         On Error Resume Next
+        Dim dba As New DAL
         temizle()
         id.Text = e.Node.ToolTipText
         ustid.Text = e.Node.Tag & ""
         secili.Text = e.Node.Text
         ' The root has no ID: it only serves as the parent of top-level locations.
         If id.Text = "" Then Exit Sub
-        Dim dt As DataTable = tablo_ver("SELECT ADI,ZEMINRENGI,MOUSERENGI,KISISAYISI,TIP FROM LOKASYON WHERE ID = @ID", CInt(id.Text))
+        Dim dt As DataTable = dba.data_table_id("SELECT ADI,ZEMINRENGI,MOUSERENGI,KISISAYISI,TIP FROM LOKASYON WHERE ID = @ID", CInt(id.Text))
         If dt.Rows.Count > 0 Then
             lokasyonadi.Text = dt.Rows(0)("ADI") & ""
             If dt.Rows(0)("ZEMINRENGI") & "" <> "" Then zemin.BackColor = ColorTranslator.FromHtml(dt.Rows(0)("ZEMINRENGI"))
@@ -86,7 +48,7 @@ Public Class lokasyon
         End If
         ' A location with sub-locations, or used by open or closed bills or by staff, cannot be
         ' deleted.
-        dt = tablo_ver("SELECT (SELECT COUNT(ID) FROM LOKASYON WHERE USTID = @ID)" _
+        dt = dba.data_table_id("SELECT (SELECT COUNT(ID) FROM LOKASYON WHERE USTID = @ID)" _
             & " + (SELECT COUNT(ID) FROM GECICIBASLIK WHERE MASAID = @ID OR MASALOKASYONID = @ID OR LOKASYONID = @ID)" _
             & " + (SELECT COUNT(ID) FROM BASLIK WHERE MASAID = @ID OR MASALOKASYONID = @ID OR LOKASYONID = @ID)" _
             & " + (SELECT COUNT(ID) FROM CARI WHERE LOKASYONID = @ID) AS ADET", CInt(id.Text))
