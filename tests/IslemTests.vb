@@ -11,54 +11,23 @@ Imports Xunit
 ''' </summary>
 <Collection("satis ekrani")>
 Public Class IslemTests
-    Implements IDisposable
+    Inherits SatisEkraniTabani
 
-    <ThreadStatic> Private Shared baslatildi As Boolean
-    Private ReadOnly d As New DAL
-    Private ReadOnly on_ek As String = "7" & New Random().Next(100000, 999999).ToString()
     Private ReadOnly isaret As String = "ISLEM-" & Guid.NewGuid.ToString("N").Substring(0, 8)
     Private ReadOnly grupID As Integer
     Private ReadOnly stoklar As New List(Of Integer)
     Private ReadOnly fisler As New List(Of Integer)
-    Private ReadOnly bekleyenler As New List(Of Timer)
-    Private f As satisEkrani
 
     Public Sub New()
-        ' Background workers and dialogs of the program complete on this thread's message loop.
-        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-        If Not baslatildi Then
-            resim_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RESIM") & IO.Path.DirectorySeparatorChar
-            rapor_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RAPOR") & IO.Path.DirectorySeparatorChar
-            Cevapla(Of sifre)(Sub(s)
-                                  s.sifreText.Text = "1234"
-                                  s.okbtn.PerformClick()
-                              End Sub)
-            Dim g As giris = Global.IXVERA.My.MyProject.Forms.giris
-            Bekle(Function() Not g.sabitleriOku.IsBusy AndAlso personel_Sifre = "1234")
-            ' Its kitchen-file timer is not part of these jobs.
-            If g.timer1 IsNot Nothing Then g.timer1.Stop()
-            g.timer1 = Nothing
-            baslatildi = True
-        End If
-        Dim kultur As Globalization.CultureInfo = Globalization.CultureInfo.CreateSpecificCulture("tr-TR")
-        kultur.NumberFormat.NumberDecimalSeparator = "."
-        kultur.NumberFormat.NumberGroupSeparator = ","
-        Threading.Thread.CurrentThread.CurrentCulture = kultur
-        RESTORANTMI = False
+        MyBase.New("7")
         cari_MUSTERIKARTNO = ""
         grupID = d.kaydet_Satir_ver("INSERT INTO STOKGRUP (USTID, ADI, ZEMINRENGI, MOUSERENGI, KISAYOL, YAZICI) VALUES (0, '" & isaret & "', '#4682B4', '#87CEEB', 1, ''); SELECT ID FROM STOKGRUP WHERE ID = SCOPE_IDENTITY()")
         Urun("A", 10)
         Urun("B", 2.5)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each z As Timer In bekleyenler
-            z.Dispose()
-        Next
-        If f IsNot Nothing AndAlso Not f.IsDisposed Then
-            f.yeni_ekran()
-            f.Close()
-        End If
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         Dim satirlari As String = "SELECT FISID FROM GECICIFISDETAY WHERE BARKOD LIKE '" & on_ek & "%'"
         d.kaydet_Satir("DELETE FROM GECICIBASLIK WHERE ID IN (" & satirlari & ")")
         ' (0 is a screen whose ticket was never saved: FISID 0 are the account movements entered by hand)
@@ -79,28 +48,6 @@ Public Class IslemTests
         d.kaydet_Satir("INSERT INTO STOKBARKOD (STOKID, BIRIMID, BARKOD, FIYAT1) VALUES (" & id & ", 1, '" & Barkod(kod) & "', " & fiyat.ToString(Globalization.CultureInfo.InvariantCulture) & ")")
     End Sub
 
-    Private Function Barkod(ByVal kod As String) As String
-        Return on_ek & Asc(kod).ToString("000")
-    End Function
-
-    Private Function Ac() As satisEkrani
-        ' Each test starts on a new screen, not on one an earlier test left open.
-        If f Is Nothing Then Global.IXVERA.My.MyProject.Forms.satisEkrani = Nothing
-        f = Global.IXVERA.My.MyProject.Forms.satisEkrani
-        f.Show()
-        Application.DoEvents()
-        Bekle(Function() Not f.WF.IsBusy)
-        Return f
-    End Function
-
-    ''' <summary>A scanner on the sales screen: the digits as key presses, then Enter.</summary>
-    Private Sub Okut(ByVal kod As String)
-        For Each c As Char In kod
-            Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.D0 + (Asc(c) - Asc("0"c))))
-        Next
-        Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Enter))
-    End Sub
-
     ''' <summary>Opens the payment screen with the POS button; islem runs on it while it is shown.</summary>
     Private Sub Ode(ByVal islem As Action(Of Tahsilat))
         Cevapla(Of Tahsilat)(Sub(t)
@@ -113,19 +60,6 @@ Public Class IslemTests
 
     Private Shared Sub Tus(ByVal t As Tahsilat, ByVal tus As Keys)
         Cagir(t, "Tahsilat_KeyDown", t, New KeyEventArgs(tus))
-    End Sub
-
-    Private Sub Cevapla(Of T As Form)(ByVal islem As Action(Of T))
-        Dim z As New Timer With {.Interval = 100}
-        bekleyenler.Add(z)
-        AddHandler z.Tick, Sub()
-                               Dim acik As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                               If acik IsNot Nothing Then
-                                   z.Stop()
-                                   islem(acik)
-                               End If
-                           End Sub
-        z.Start()
     End Sub
 
     Private Function Odemeler(ByVal fisId As Integer) As String

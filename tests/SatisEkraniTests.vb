@@ -12,60 +12,25 @@ Imports Xunit
 ''' </summary>
 <Collection("satis ekrani")>
 Public Class SatisEkraniTests
-    Implements IDisposable
+    Inherits SatisEkraniTabani
 
-    <ThreadStatic> Private Shared baslatildi As Boolean
-    Private ReadOnly d As New DAL
-    Private ReadOnly on_ek As String = "8" & New Random().Next(100000, 999999).ToString()
     Private ReadOnly grupAdi As String = "Test grubu " & Guid.NewGuid.ToString("N").Substring(0, 8)
     Private grupID As Integer
     Private ReadOnly stoklar As New List(Of Integer)
     Private ReadOnly barkodlar As New List(Of String)
-    Private f As satisEkrani
-    Private ReadOnly bekleyenler As New List(Of Timer)
 
     Public Sub New()
-        If Not baslatildi Then
-            ' The folders beside the program, here beside the tests rather than the test host.
-            resim_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RESIM") & IO.Path.DirectorySeparatorChar
-            rapor_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RAPOR") & IO.Path.DirectorySeparatorChar
-            Data_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DATA") & IO.Path.DirectorySeparatorChar
-            ' The program's start: giris reads the constants in the background, then asks for the
-            ' password; its timer (kitchen files, hand terminal) is not part of these tests.
-            Cevapla(Of sifre)(Sub(s)
-                                  s.sifreText.Text = "1234"
-                                  s.okbtn.PerformClick()
-                              End Sub)
-            Dim g As giris = Global.IXVERA.My.MyProject.Forms.giris
-            Bekle(Function() Not g.sabitleriOku.IsBusy AndAlso personel_Sifre = "1234")
-            ' Detached, not only stopped: its printing worker starts it again when it ends, and
-            ' would print (and delete) the kitchen files the tests look for.
-            g.timer1.Stop()
-            g.timer1 = Nothing
-            baslatildi = True
-        End If
-        ' The culture giris gives the program's thread (file names and amounts depend on it); a
-        ' test may run on another thread than the one that started the program.
-        Dim kultur As Globalization.CultureInfo = Globalization.CultureInfo.CreateSpecificCulture("tr-TR")
-        kultur.NumberFormat.NumberDecimalSeparator = "."
-        kultur.NumberFormat.NumberGroupSeparator = ","
-        Threading.Thread.CurrentThread.CurrentCulture = kultur
+        MyBase.New("8")
+        Data_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DATA") & IO.Path.DirectorySeparatorChar
         ' A till nobody registered: its licence hash cannot be the one bsn keeps.
         _CpuId = "SATISTEST-" & Guid.NewGuid.ToString("N")
-        RESTORANTMI = False
         grupID = d.kaydet_Satir_ver("INSERT INTO STOKGRUP (USTID, ADI, ZEMINRENGI, MOUSERENGI, KISAYOL, YAZICI) VALUES (0, '" & grupAdi & "', '#4682B4', '#87CEEB', 1, ''); SELECT ID FROM STOKGRUP WHERE ID = SCOPE_IDENTITY()")
         Urun("A", "Test Çay", 10)
         Urun("B", "Test Simit", 2.5)
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        For Each z As Timer In bekleyenler
-            z.Dispose()
-        Next
-        If f IsNot Nothing AndAlso Not f.IsDisposed Then
-            f.yeni_ekran()
-            f.Close()
-        End If
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         ' Tickets the tests left on tables, in the void tables or half paid.
         Dim satirlari As String = "SELECT FISID FROM {0} WHERE BARKOD IN (" & String.Join(", ", barkodlar) & ")"
         d.kaydet_Satir("DELETE FROM BASLIK WHERE ID IN (SELECT ANAFISID FROM GECICIBASLIK WHERE ID IN (" & String.Format(satirlari, "GECICIFISDETAY") & "))")
@@ -88,32 +53,9 @@ Public Class SatisEkraniTests
         Return barkod
     End Function
 
-    Private Function Barkod(ByVal kod As String) As String
-        Return on_ek & Asc(kod).ToString("000")
-    End Function
-
-    ''' <summary>Opens the sales screen as the POS button of giris does, without blocking.</summary>
-    Private Function Ac() As satisEkrani
-        ' Each test starts on a new screen, not on one an earlier test left open.
-        If f Is Nothing Then Global.IXVERA.My.MyProject.Forms.satisEkrani = Nothing
-        f = Global.IXVERA.My.MyProject.Forms.satisEkrani
-        f.Show()
-        Application.DoEvents()
-        Bekle(Function() Not f.WF.IsBusy)
-        Return f
-    End Function
-
     ''' <summary>A press on one of the screen's buttons: their handlers run on MouseDown.</summary>
     Private Sub Bas(ByVal yontem As String, ByVal dugme As Control)
         Cagir(f, yontem, dugme, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
-    End Sub
-
-    ''' <summary>A scanner: the digits as key presses on the form, then Enter.</summary>
-    Private Sub Okut(ByVal kod As String)
-        For Each c As Char In kod
-            Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.D0 + (Asc(c) - Asc("0"c))))
-        Next
-        Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Enter))
     End Sub
 
     ''' <summary>Every button of a dialog, however deep in its panels.</summary>
@@ -129,21 +71,6 @@ Public Class SatisEkraniTests
     Private Function Satirlar() As List(Of satir)
         Return f.urunlerPaneli.Controls.OfType(Of satir)().ToList()
     End Function
-
-    ''' <summary>Answers the next dialog of type T once it is shown (its modal loop runs the timer).</summary>
-    Private Sub Cevapla(Of T As Form)(ByVal islem As Action(Of T))
-        Dim z As New Timer With {.Interval = 100}
-        bekleyenler.Add(z)
-        AddHandler z.Tick, Sub()
-                               Dim acik As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                               If acik IsNot Nothing Then
-                                   z.Stop()
-                                   z.Dispose()
-                                   islem(acik)
-                               End If
-                           End Sub
-        z.Start()
-    End Sub
 
     <Fact>
     Public Sub Ekran_grup_ve_urun_dugmeleriyle_acilir_ve_urun_dugmesi_satar()

@@ -1,4 +1,6 @@
 Imports System.Reflection
+Imports System.Windows.Forms
+Imports IXVERA
 
 ''' <summary>What the sales-screen and payment tests share: a handler of a form called by name, and a wait that keeps the forms' messages running.</summary>
 Module SatisEkraniYardim
@@ -15,3 +17,97 @@ Module SatisEkraniYardim
         Assert.True(kosul())
     End Sub
 End Module
+
+''' <summary>
+''' The program as the sales-screen and payment tests start it: giris reads the constants in the
+''' background and asks for the password, staff 1234 logs in; then the sales screen's default
+''' instance, opened, scanned into and closed again at the end of each test.
+''' </summary>
+Public MustInherit Class SatisEkraniTabani
+    Implements IDisposable
+
+    <ThreadStatic> Private Shared baslatildi As Boolean
+    Protected ReadOnly d As New DAL
+    ''' <summary>The prefix of the test's barcodes (its first digit tells the test classes apart).</summary>
+    Protected ReadOnly on_ek As String
+    Protected ReadOnly bekleyenler As New List(Of Timer)
+    Protected f As satisEkrani
+
+    Protected Sub New(ByVal on_ek_rakami As String)
+        on_ek = on_ek_rakami & New Random().Next(100000, 999999).ToString()
+        ' Background workers and dialogs of the program complete on this thread's message loop.
+        Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        If Not baslatildi Then
+            ' The folders beside the program, here beside the tests rather than the test host.
+            resim_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RESIM") & IO.Path.DirectorySeparatorChar
+            rapor_yolu = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "RAPOR") & IO.Path.DirectorySeparatorChar
+            Cevapla(Of sifre)(Sub(s)
+                                  s.sifreText.Text = "1234"
+                                  s.okbtn.PerformClick()
+                              End Sub)
+            Dim g As giris = Global.IXVERA.My.MyProject.Forms.giris
+            Bekle(Function() Not g.sabitleriOku.IsBusy AndAlso personel_Sifre = "1234")
+            ' Detached, not only stopped: its printing worker starts it again when it ends, and
+            ' would print (and delete) the kitchen files the tests look for.
+            If g.timer1 IsNot Nothing Then g.timer1.Stop()
+            g.timer1 = Nothing
+            baslatildi = True
+        End If
+        ' The culture giris gives the program's thread (file names and amounts depend on it); a
+        ' test may run on another thread than the one that started the program.
+        Dim kultur As Globalization.CultureInfo = Globalization.CultureInfo.CreateSpecificCulture("tr-TR")
+        kultur.NumberFormat.NumberDecimalSeparator = "."
+        kultur.NumberFormat.NumberGroupSeparator = ","
+        Threading.Thread.CurrentThread.CurrentCulture = kultur
+        RESTORANTMI = False
+    End Sub
+
+    ''' <summary>Stops the dialog answers and clears and closes the screen; a test class then removes its rows.</summary>
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        For Each z As Timer In bekleyenler
+            z.Dispose()
+        Next
+        If f IsNot Nothing AndAlso Not f.IsDisposed Then
+            f.yeni_ekran()
+            f.Close()
+        End If
+    End Sub
+
+    ''' <summary>A product's barcode: the test prefix and the code.</summary>
+    Protected Function Barkod(ByVal kod As String) As String
+        Return on_ek & Asc(kod).ToString("000")
+    End Function
+
+    ''' <summary>Opens the sales screen as the POS button of giris does, without blocking.</summary>
+    Protected Function Ac() As satisEkrani
+        ' Each test starts on a new screen, not on one an earlier test left open.
+        If f Is Nothing Then Global.IXVERA.My.MyProject.Forms.satisEkrani = Nothing
+        f = Global.IXVERA.My.MyProject.Forms.satisEkrani
+        f.Show()
+        Application.DoEvents()
+        Bekle(Function() Not f.WF.IsBusy)
+        Return f
+    End Function
+
+    ''' <summary>A scanner on the sales screen: the digits as key presses, then Enter.</summary>
+    Protected Sub Okut(ByVal kod As String)
+        For Each c As Char In kod
+            Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.D0 + (Asc(c) - Asc("0"c))))
+        Next
+        Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    ''' <summary>Answers the next dialog of type T once it is shown (its modal loop runs the timer).</summary>
+    Protected Sub Cevapla(Of T As Form)(ByVal islem As Action(Of T))
+        Dim z As New Timer With {.Interval = 100}
+        bekleyenler.Add(z)
+        AddHandler z.Tick, Sub()
+                               Dim acik As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                               If acik IsNot Nothing Then
+                                   z.Stop()
+                                   islem(acik)
+                               End If
+                           End Sub
+        z.Start()
+    End Sub
+End Class
