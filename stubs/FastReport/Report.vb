@@ -125,26 +125,26 @@ Namespace FastReport
             End If
             Dim satirlar As List(Of String()) = Me.Satirlar()
             Dim sira As Integer = 0
-            AddHandler belge.PrintPage,
-                Sub(s As Object, e As PrintPageEventArgs)
-                    Dim alan As Rectangle = e.MarginBounds
-                    ' Mono's printing draws in points (1/72 inch), the page's bounds are in hundredths.
-                    If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
-                    Using f As New Font("Arial", 9)
+            Using f As New Font("Arial", 9)
+                ' Each column as wide as its widest text (in hundredths of an inch, measured off the
+                ' printer), narrowed together to fit the page.
+                Dim genislikler As New List(Of Single)
+                Using resim As New Bitmap(1, 1), olcu As Graphics = Graphics.FromImage(resim)
+                    olcu.PageUnit = GraphicsUnit.Inch
+                    For Each satir As String() In satirlar
+                        For i As Integer = 0 To satir.Length - 1
+                            If i = genislikler.Count Then genislikler.Add(0)
+                            genislikler(i) = Math.Max(genislikler(i), 100 * olcu.MeasureString(satir(i) & "  ", f).Width)
+                        Next
+                    Next
+                End Using
+                AddHandler belge.PrintPage,
+                    Sub(s As Object, e As PrintPageEventArgs)
+                        Dim alan As Rectangle = e.MarginBounds
+                        ' Mono's printing draws in points (1/72 inch), the page's bounds are in hundredths.
+                        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.ScaleTransform(0.72F, 0.72F)
                         Dim yukseklik As Single = f.GetHeight(e.Graphics)
                         Dim y As Single = alan.Top
-                        ' Each column as wide as its widest text (in hundredths of an inch, measured off the
-                        ' printer), narrowed together to fit the page.
-                        Dim genislikler As New List(Of Single)
-                        Using resim As New Bitmap(1, 1), olcu As Graphics = Graphics.FromImage(resim)
-                            olcu.PageUnit = GraphicsUnit.Inch
-                            For Each satir As String() In satirlar
-                                For i As Integer = 0 To satir.Length - 1
-                                    If i = genislikler.Count Then genislikler.Add(0)
-                                    genislikler(i) = Math.Max(genislikler(i), 100 * olcu.MeasureString(satir(i) & "  ", f).Width)
-                                Next
-                            Next
-                        End Using
                         Dim oran As Single = CSng(Math.Min(1, alan.Width / Math.Max(1, genislikler.Sum())))
                         While sira < satirlar.Count AndAlso y + yukseklik <= alan.Bottom
                             Dim hucreler As String() = satirlar(sira)
@@ -157,10 +157,10 @@ Namespace FastReport
                             y += yukseklik
                             sira += 1
                         End While
-                    End Using
-                    e.HasMorePages = sira < satirlar.Count
-                End Sub
-            belge.Print()
+                        e.HasMorePages = sira < satirlar.Count
+                    End Sub
+                belge.Print()
+            End Using
         End Sub
 
         Public Sub Show()
