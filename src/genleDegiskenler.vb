@@ -564,6 +564,17 @@ Module genleDegiskenler
             End If
         Next
     End Sub
+    ''' <summary>
+    ''' For a line grid's CellEndEdit: under Mono a line typed into the new row is still the new row
+    ''' while CellEndEdit runs, and its cells read as empty. Then the handler is run once more (sender
+    ''' Nothing) when it is a real row, and True tells the caller to stop here.
+    ''' </summary>
+    Public Function yeni_satirda_sonra_calistir(ByVal grd As DataGridView, ByVal sender As Object, ByVal e As DataGridViewCellEventArgs, ByVal isleyici As DataGridViewCellEventHandler) As Boolean
+        If e.RowIndex <> grd.NewRowIndex OrElse sender Is Nothing Then Return False
+        grd.BeginInvoke(isleyici, Nothing, e)
+        Return True
+    End Function
+
     Public Sub program_kapat(ByVal sTitle As String)
         On Error Resume Next
         Dim mycol As Process() = Process.GetProcessesByName(sTitle)

@@ -49,9 +49,7 @@ Public Class stokSayimFrm
     ''' </summary>
     Private Sub grd_CellEndEdit(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles grd.CellEndEdit
         On Error Resume Next
-        ' Under Mono a line typed into the new row is still the new row while CellEndEdit runs, and its
-        ' cells read as empty; the look-up then runs once more (sender Nothing) when it is a real row.
-        If e.RowIndex = grd.NewRowIndex AndAlso sender IsNot Nothing Then grd.BeginInvoke(New DataGridViewCellEventHandler(AddressOf grd_CellEndEdit), Nothing, e) : Exit Sub
+        If yeni_satirda_sonra_calistir(grd, sender, e, AddressOf grd_CellEndEdit) Then Exit Sub
         Dim sutun As Integer = e.ColumnIndex
         Dim satir As Integer = e.RowIndex
         If satir >= 0 Then
