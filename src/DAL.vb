@@ -130,11 +130,13 @@ Public Class DAL
         End Try
     End Function
 
-    Public Function data_table(ByVal sql As String, ByVal tableName As String) As DataTable
+    ''' <summary>The rows of sql; parametreler: its parameters as name, value, name, value ...</summary>
+    Public Function data_table(ByVal sql As String, ByVal tableName As String, ParamArray ByVal parametreler() As Object) As DataTable
         Dim tablo As New DataTable(tableName)
         Try
             Using b As SqlConnection = yeni_baglanti()
                 Using da As New SqlDataAdapter(sql, b)
+                    parametre_ekle(da.SelectCommand, parametreler)
                     da.Fill(tablo)
                 End Using
             End Using
@@ -144,32 +146,18 @@ Public Class DAL
         Return tablo
     End Function
 
-    ''' <summary>The rows of sql, its single @ID parameter given the value id.</summary>
-    Public Function data_table_id(ByVal sql As String, ByVal id As Integer) As DataTable
-        Dim tablo As New DataTable
-        Try
-            Using b As SqlConnection = yeni_baglanti()
-                Using da As New SqlDataAdapter(sql, b)
-                    da.SelectCommand.Parameters.AddWithValue("@ID", id)
-                    da.Fill(tablo)
-                End Using
-            End Using
-        Catch ex As Exception
-            hata_yaz(ex, "data_table_id", sql)
-        End Try
-        Return tablo
+    ''' <summary>First column of the first row as text; "" when there is no row or it is NULL.
+    ''' parametreler: the statement's parameters as name, value, name, value ...</summary>
+    Public Function Degerver(ByVal sql As String, ParamArray ByVal parametreler() As Object) As String
+        Return tek_deger(baglanti, sql, True, parametreler)
     End Function
 
-    ''' <summary>First column of the first row as text; "" when there is no row or it is NULL.</summary>
-    Public Function Degerver(ByVal sql As String) As String
-        Return tek_deger(baglanti, sql, True)
-    End Function
-
-    Private Function tek_deger(ByVal cumle As String, ByVal sql As String, ByVal logla As Boolean) As String
+    Private Function tek_deger(ByVal cumle As String, ByVal sql As String, ByVal logla As Boolean, ParamArray ByVal parametreler() As Object) As String
         Try
             Using b As New SqlConnection(cumle)
                 b.Open()
                 Using cmd As New SqlCommand(sql, b)
+                    parametre_ekle(cmd, parametreler)
                     Dim sonuc As Object = cmd.ExecuteScalar()
                     If sonuc Is Nothing OrElse IsDBNull(sonuc) Then Return ""
                     Return sonuc.ToString
@@ -709,9 +697,7 @@ Public Class DAL
             Using b As New SqlConnection(zaman)
                 b.Open()
                 Using cmd As New SqlCommand(sql, b)
-                    For i As Integer = 0 To parametreler.Length - 2 Step 2
-                        cmd.Parameters.AddWithValue(parametreler(i).ToString, If(parametreler(i + 1), DBNull.Value))
-                    Next
+                    parametre_ekle(cmd, parametreler)
                     cmd.ExecuteNonQuery()
                 End Using
             End Using
@@ -720,6 +706,13 @@ Public Class DAL
     End Sub
 
 #End Region
+
+    ''' <summary>Parameters given as name, value, name, value ... (Nothing as NULL).</summary>
+    Private Shared Sub parametre_ekle(ByVal cmd As SqlCommand, ByVal parametreler() As Object)
+        For i As Integer = 0 To parametreler.Length - 2 Step 2
+            cmd.Parameters.AddWithValue(parametreler(i).ToString, If(parametreler(i + 1), DBNull.Value))
+        Next
+    End Sub
 
     Private Sub hata_yaz(ByVal ex As Exception, ByVal nerden As String, Optional ByVal sql As String = "")
         Try

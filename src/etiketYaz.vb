@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Prints labels for a list of barcodes through fastreportCLS.etiket. The label type combo's index
 ''' is the report number etiket expects (0 raf.frx … 5 vizyon4.frx).
@@ -30,7 +28,7 @@ Public Class etiketYaz
         gelen = gelen.Trim
         If gelen = "" Then Exit Sub
         If liste.Items.Contains(gelen) Then Exit Sub
-        If etiket_varmi(gelen) Then
+        If Val(New DAL().Degerver("SELECT COUNT(BARKOD) FROM ETIKET WHERE BARKOD = @BARKOD", "@BARKOD", gelen)) > 0 Then
             liste.Items.Add(gelen)
         Else
             Using OtomatikMesaj
@@ -39,24 +37,6 @@ Public Class etiketYaz
             End Using
         End If
     End Sub
-
-    Private Function etiket_varmi(ByVal gelen As String) As Boolean
-        Dim dal As New DAL
-        Dim sonuc As Boolean = False
-        Try
-            dal.Baglan()
-            Using komut As New SqlCommand("SELECT COUNT(BARKOD) FROM ETIKET WHERE BARKOD = @BARKOD", dal.con)
-                komut.Parameters.AddWithValue("@BARKOD", gelen)
-                sonuc = CInt(komut.ExecuteScalar()) > 0
-            End Using
-        Catch ex As Exception
-            Dim hata As New Errorr
-            hata.WriteLog(Me.Name & "_etiket_varmi" & ex.Message, "")
-        Finally
-            dal.Kapat()
-        End Try
-        Return sonuc
-    End Function
 
     Private Sub ekle_Click(sender As Object, e As EventArgs) Handles ekle.Click
         barkod_ekle(barkodText.Text)

@@ -38,7 +38,7 @@ Public Class lokasyon
         secili.Text = e.Node.Text
         ' The root has no ID: it only serves as the parent of top-level locations.
         If id.Text = "" Then Exit Sub
-        Dim dt As DataTable = dba.data_table_id("SELECT ADI,ZEMINRENGI,MOUSERENGI,KISISAYISI,TIP FROM LOKASYON WHERE ID = @ID", CInt(id.Text))
+        Dim dt As DataTable = dba.data_table("SELECT ADI,ZEMINRENGI,MOUSERENGI,KISISAYISI,TIP FROM LOKASYON WHERE ID = @ID", "Tablo", "@ID", CInt(id.Text))
         If dt.Rows.Count > 0 Then
             lokasyonadi.Text = dt.Rows(0)("ADI") & ""
             If dt.Rows(0)("ZEMINRENGI") & "" <> "" Then zemin.BackColor = ColorTranslator.FromHtml(dt.Rows(0)("ZEMINRENGI"))
@@ -48,10 +48,10 @@ Public Class lokasyon
         End If
         ' A location with sub-locations, or used by open or closed bills or by staff, cannot be
         ' deleted.
-        dt = dba.data_table_id("SELECT (SELECT COUNT(ID) FROM LOKASYON WHERE USTID = @ID)" _
+        dt = dba.data_table("SELECT (SELECT COUNT(ID) FROM LOKASYON WHERE USTID = @ID)" _
             & " + (SELECT COUNT(ID) FROM GECICIBASLIK WHERE MASAID = @ID OR MASALOKASYONID = @ID OR LOKASYONID = @ID)" _
             & " + (SELECT COUNT(ID) FROM BASLIK WHERE MASAID = @ID OR MASALOKASYONID = @ID OR LOKASYONID = @ID)" _
-            & " + (SELECT COUNT(ID) FROM CARI WHERE LOKASYONID = @ID) AS ADET", CInt(id.Text))
+            & " + (SELECT COUNT(ID) FROM CARI WHERE LOKASYONID = @ID) AS ADET", "Tablo", "@ID", CInt(id.Text))
         If CInt(dt.Rows(0)(0)) > 0 Then
             sil.Enabled = False
             sil.Text = dil_Sec.MsgBox_Mesaj(Me, "baglantivar")

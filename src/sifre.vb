@@ -1,5 +1,3 @@
-Imports System.Data.SqlClient
-
 ''' <summary>
 ''' Staff login and lock screen. The password is checked here first, because personel_Bul reports
 ''' no failure and closes this form whatever it finds.
@@ -49,22 +47,8 @@ Public Class sifre
     ''' True when a staff account that may log in (TURU 2, GARSONMU 1) has this password.
     ''' </summary>
     Private Function sifre_dogrumu(ByVal gelen As String) As Boolean
-        Dim dal As New DAL
-        Dim sonuc As Boolean = False
         If gelen = "" Then Return False
-        Try
-            dal.Baglan()
-            Using komut As New SqlCommand("SELECT COUNT(ID) FROM CARI WHERE SIFRESI = @SIFRESI AND TURU = 2 AND GARSONMU = 1", dal.con)
-                komut.Parameters.AddWithValue("@SIFRESI", gelen)
-                sonuc = CInt(komut.ExecuteScalar()) > 0
-            End Using
-        Catch ex As Exception
-            Dim hata As New Errorr
-            hata.WriteLog(Me.Name & "_sifre_dogrumu" & ex.Message, "")
-        Finally
-            dal.Kapat()
-        End Try
-        Return sonuc
+        Return Val(New DAL().Degerver("SELECT COUNT(ID) FROM CARI WHERE SIFRESI = @SIFRESI AND TURU = 2 AND GARSONMU = 1", "@SIFRESI", gelen)) > 0
     End Function
 
     Private Sub sifreText_KeyDown(sender As Object, e As KeyEventArgs) Handles sifreText.KeyDown

@@ -42,7 +42,7 @@ Public Class stokgrupfrm
         secili.Text = e.Node.Text
         ' The root has no ID: it only serves as the parent of top-level groups.
         If id.Text = "" Then Exit Sub
-        Dim dt As DataTable = dba.data_table_id("SELECT ADI,ZEMINRENGI,MOUSERENGI,KISAYOL,YAZICI FROM STOKGRUP WHERE ID = @ID", CInt(id.Text))
+        Dim dt As DataTable = dba.data_table("SELECT ADI,ZEMINRENGI,MOUSERENGI,KISAYOL,YAZICI FROM STOKGRUP WHERE ID = @ID", "Tablo", "@ID", CInt(id.Text))
         If dt.Rows.Count > 0 Then
             gurup.Text = dt.Rows(0)("ADI") & ""
             If dt.Rows(0)("ZEMINRENGI") & "" <> "" Then zemin.BackColor = ColorTranslator.FromHtml(dt.Rows(0)("ZEMINRENGI"))
@@ -51,7 +51,7 @@ Public Class stokgrupfrm
             yazici.Text = dt.Rows(0)("YAZICI") & ""
         End If
         ' A group still used by products or holding sub-groups cannot be deleted.
-        dt = dba.data_table_id("SELECT (SELECT COUNT(ID) FROM STOK WHERE STOKGRUPID = @ID) + (SELECT COUNT(ID) FROM STOKGRUP WHERE USTID = @ID) AS ADET", CInt(id.Text))
+        dt = dba.data_table("SELECT (SELECT COUNT(ID) FROM STOK WHERE STOKGRUPID = @ID) + (SELECT COUNT(ID) FROM STOKGRUP WHERE USTID = @ID) AS ADET", "Tablo", "@ID", CInt(id.Text))
         If CInt(dt.Rows(0)(0)) > 0 Then
             sil.Enabled = False
             sil.Text = dil_Sec.MsgBox_Mesaj(Me, "baglantivar")
