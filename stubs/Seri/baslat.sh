@@ -6,16 +6,7 @@
 # Register log: stubs/Seri/kasa.log, department totals: stubs/Seri/kasa_toplamlari.txt
 set -e
 BURA="$(cd "$(dirname "$0")" && pwd)"
-CIKIS="$(cd "$BURA/../.." && pwd)/src/bin/Debug"
 gcc -shared -fPIC -O2 -o "$BURA/modem_hatlari.so" "$BURA/modem_hatlari.c" -ldl
 dotnet build "$BURA/Kasa.vbproj" -nologo -v q > /dev/null
 [ "${1:-program}" = program ] || exit 0
-if [ -e "$BURA/socat.pid" ] && grep -qs "link=$CIKIS/COM1" "/proc/$(cat "$BURA/socat.pid")/cmdline"; then
-  echo "register stand-in already on COM1"; exit 0
-fi
-mkdir -p "$CIKIS"
-nohup socat "PTY,link=$CIKIS/COM1,raw,echo=0" "EXEC:mono $BURA/bin/Debug/Kasa.exe $BURA" >> "$BURA/socat.log" 2>&1 &
-echo $! > "$BURA/socat.pid"
-for i in $(seq 1 25); do [ -e "$CIKIS/COM1" ] && { echo "register stand-in on COM1 (totals: $BURA/kasa_toplamlari.txt)"; exit 0; }; sleep 0.2; done
-echo "register stand-in did not start; see $BURA/socat.log" >&2
-exit 1
+exec bash "$BURA/com_bagla.sh" "$BURA" COM1 "mono $BURA/bin/Debug/Kasa.exe $BURA" "register stand-in" "(totals: $BURA/kasa_toplamlari.txt)"
