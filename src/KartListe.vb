@@ -302,7 +302,7 @@ Public Class kartListe
             End Using
         ElseIf duzelt.Tag = "H" Then
             Using sayfa = My.Forms.karthareket
-                sayfa.Bul(yenihesaphareketi.Tag)
+                sayfa.islemID = yenihesaphareketi.Tag
                 sayfa.ShowDialog()
                 listeyi_doldur()
                 grd_boy_ayarla(grd)

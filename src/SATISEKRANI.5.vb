@@ -40,7 +40,6 @@ Partial Public Class satisEkrani
                 saticiSec.Tag = _dr("PERSONELID").ToString
                 ' A NULL column reads as an empty string, and CDbl of it raises an error. Under
                 ' Resume Next that line is skipped and the field keeps its earlier value.
-                _altIndirimler = CDbl(_dr("INDIRIMTUTAR").ToString)
                 D_urunler_odenen_toplam = CDbl(_dr("ODENEN").ToString)
                 _ANA_FIS_ID = _dr("ANAFISID").ToString()
                 KisiBTN.Text = _dr("KISI").ToString
@@ -52,6 +51,9 @@ Partial Public Class satisEkrani
         _dr.Close()
 
         ck.ID = musteri_Sec.Tag
+        ' The saved INDIRIMTUTAR is an amount; the screen's bottom discount is the customer's
+        ' percent, as when the customer is chosen (musteri_Sec_Click).
+        _altIndirimler = cari_INDIRIM
         ' A nonzero ID counts as True, so item rows are loaded only when a header row supplied a
         ' nonzero ID.
         If _ID Then
@@ -188,6 +190,8 @@ Partial Public Class satisEkrani
         End If
 
         islem("İptal")
+        ' The reason went on every line voided in this pass.
+        _iptal_sebebi = ""
     End Sub
 
     Private Sub saticiSec_Click(ByVal sender As Object, ByVal e As EventArgs) Handles saticiSec.MouseDown
@@ -479,7 +483,12 @@ Partial Public Class satisEkrani
         End If
     End Sub
     Private Sub adisyon_Yazdir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles adisyon_Yazdir.MouseDown
-        adisyonu_yaz()
+        ' The selected lines' total, as odemeYap_Click works it out (used only when lines are selected).
+        Dim secilenToplam As Double = 0
+        For Each se As satir In urunlerPaneli.Controls
+            If se.secim Then secilenToplam += CDbl(se.TOPLAM)
+        Next
+        adisyonu_yaz(secilenToplam)
 
         adet.Focus()
     End Sub

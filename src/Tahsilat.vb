@@ -231,9 +231,9 @@ Public Class Tahsilat
             Case Keys.F10
                 yazici.PerformClick()
             Case Keys.F11
-                fis_Click(fis, e)
+                fis.PerformClick()
             Case Keys.F12
-                yaziciFis_Click(yaziciFis, e)
+                yaziciFis.PerformClick()
             Case Keys.Escape
                 kapat_Click(kapat, e)
         End Select

@@ -9,9 +9,6 @@ Public Class elTerminali
 
 
         Dim DA As New DAL
-        Dim liste As New ArrayList
-        Dim urunler As New ArrayList
-        Dim hash As New Hashtable
         Dim STOK As New Hashtable
         Dim DETAY As New Hashtable
         Dim MASAID, SATIR_NO, FISDETAYID, LOKASYONID, PERSONELID, MASALOKASYONID As Integer
@@ -29,6 +26,10 @@ Public Class elTerminali
         Dim DR As Data.SqlClient.SqlDataReader = DA.data_redaer(SQL)
         If DR.HasRows Then
             Do While DR.Read
+                ' Each table's order gets its own header and lines.
+                Dim liste As New ArrayList
+                Dim urunler As New ArrayList
+                Dim hash As New Hashtable
                 MASAID = DR("MASAID")
                 If MASAID = 0 Then
                     Exit Sub

@@ -33,7 +33,8 @@ Public Class karthareket
         ' accounts.
         hstblL = nsn.auto_Complate_text("SELECT ID, ADI FROM CARI WHERE (ID NOT IN (SELECT CARIID FROM ODEMETIPLARI WHERE (ID = 1 OR ID =2 OR ID =3 OR ID =8 OR ID =9 OR ID =10)))", cariadi, False)
         genleDegiskenler.klavye_yerlestir(cariadi)
-
+        ' A movement to edit (KartListe sets islemID) is shown once its type and currency lists are filled.
+        If islemID <> 0 Then Bul(islemID)
 
         ' With Resume Next each failing step above is skipped, and only the last error is logged
         ' here.

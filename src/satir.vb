@@ -659,8 +659,8 @@ Public Class satir
         Dim Fiyat As Double = 0
         ' The price column name comes from personel_fiyat_ADI.
         Dim SORGU As String = "SELECT " & personel_fiyat_ADI & " FROM STOKBARKOD WHERE STOKID=" & _STOKID
-        Fiyat = DEGER.Degerver(SORGU)
-        ' A zero result keeps the current price. Going through Islem leaves the original price
+        Fiyat = Val(DEGER.Degerver(SORGU))
+        ' A zero or empty (NULL) result keeps the current price. Going through Islem leaves the original price
         ' intact.
         If Fiyat <> 0 Then
             Islem("FiyatDeğiş", Fiyat)

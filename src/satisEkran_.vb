@@ -303,7 +303,8 @@ Partial Public Class satisEkrani
         If tur <> "adisyonsecilen" Then
             Dim Sayac As Control
             Dim bursatr As satir
-            For Each Sayac In urunlerPaneli.Controls
+            ' Over a copy: voided lines leave the panel during the loop, which would skip the next.
+            For Each Sayac In urunlerPaneli.Controls.Cast(Of Control)().ToArray()
                 bursatr = New satir
                 bursatr = DirectCast(Sayac, satir)
 
@@ -324,11 +325,13 @@ Partial Public Class satisEkrani
                         Else
                             bursatr.Islem(tur, 0)
                         End If
-                        adetbtn.Text = ""
 
 
                     ElseIf tur = "İptal" Then
 
+                        ' The void row is written while the line still has its price and amount.
+                        Dim masadizi() = Split(Me.masaSec.Tag & "~~~~", "~~")
+                        IPTAL_KaydetSatir(masadizi(0), masadizi(1), bursatr)
 
                         ' A line with YAZILDI 0 is removed without any kitchen print. Any other
                         ' line has the cancel applied and a kitchen cancel slip printed through
@@ -347,8 +350,6 @@ Partial Public Class satisEkrani
                         End If
 
                         promasyon_bak(0, 0)
-                        Dim masadizi() = Split(Me.masaSec.Tag & "~~~~", "~~")
-                        IPTAL_KaydetSatir(masadizi(0), masadizi(1), bursatr)
 
 
                     Else
@@ -372,6 +373,8 @@ Partial Public Class satisEkrani
 
                 End If
             Next
+            ' The new price applies to every selected line, and is cleared once they all have it.
+            If tur = "FiyatDeğiş" Then adetbtn.Text = ""
         Else
             Dim Sayac As Control
             Dim bursatr As satir
@@ -461,8 +464,8 @@ Partial Public Class satisEkrani
                 If mSatus = True Then
 
                     ' Moving to an occupied table while this check has lines asks through
-                    ' mesajBoxfrm. OK drops this temporary header and loads the chosen table; any
-                    ' other answer only frees the tables.
+                    ' mesajBoxfrm. OK drops this ticket and loads the chosen table's (its main
+                    ' header ANAFISID stays with it); any other answer only frees the tables.
                     If urunlerPaneli.Controls.Count > 0 Then
                         mesajBoxfrm.Mesaj_text = "masadolu"
                         mesajBoxfrm.ShowDialog()
@@ -472,6 +475,10 @@ Partial Public Class satisEkrani
 
                             GeciciSatis.Add("ID", _ID)
                             DATA.row_Save("GECICIBASLIK", GeciciSatis, DAL.Tur.Sil)
+                            ' This ticket's lines, customer and totals go; the chosen table stays chosen.
+                            Dim secilen() As Object = {Aktif_masaAdi, Aktif_masaNo, MASALOKASYONID}
+                            yeni_ekran()
+                            Aktif_masaAdi = secilen(0) : Aktif_masaNo = secilen(1) : MASALOKASYONID = secilen(2)
 
                             DATA.masa_kapat_ac(DAL.kapat_ac.kullanima_ac, 0)
                             masa_icerigi_bul(Aktif_masaNo)
@@ -480,23 +487,14 @@ Partial Public Class satisEkrani
                             DATA.row_Save("GECICIBASLIK", GeciciSatis_Basilik, DAL.Tur.Sil)
 
                             _ID = 0
-                            _ANA_FIS_ID = 0
                             _Tarih = Now
-                            If masaSec.Text <> "" Then
-
-
-                                Aktif_masaAdi = ""
-                                Aktif_masaNo = 0
-                                MASALOKASYONID = 0
-                            Else
-                                masaSec.Text = Aktif_masaAdi.ToString
-                                ' Keeps the "tableId~~locationId" format that the Split calls
-                                ' expect.
-                                masaSec.Tag = Aktif_masaNo.ToString & "~~" & MASALOKASYONID
-                                Aktif_masaAdi = ""
-                                Aktif_masaNo = 0
-                                MASALOKASYONID = 0
-                            End If
+                            masaSec.Text = Aktif_masaAdi.ToString
+                            ' Keeps the "tableId~~locationId" format that the Split calls
+                            ' expect.
+                            masaSec.Tag = Aktif_masaNo.ToString & "~~" & MASALOKASYONID
+                            Aktif_masaAdi = ""
+                            Aktif_masaNo = 0
+                            MASALOKASYONID = 0
 
                         Else
                             DATA.masa_kapat_ac(DAL.kapat_ac.kullanima_ac, 0)

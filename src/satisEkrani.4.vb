@@ -26,7 +26,7 @@ Partial Public Class satisEkrani
         ReDim stmps(0)
         Dim _Barkod As String = ""
         Dim miktar_ As Double = 1
-        Dim fiyat_ As Double = 0
+        Dim fiyat_ As Double = yeni_fiyat
         Dim PERSONEL_ID_AL As String = saticiSec.Tag
         Dim ilk As String
         Dim yazi As String = ""
@@ -114,9 +114,12 @@ Partial Public Class satisEkrani
 
             While reader.Read
 
-                ' A zero price in the staff price column asks for a price. Cancel, non-numeric
-                ' text or zero adds nothing.
-                If CDbl(reader("FIYAT").ToString) = 0 Then
+                ' A price-carrying scale label and a promotion's bonus line keep their own price.
+                ' Otherwise a zero price in the staff price column asks for a price. Cancel,
+                ' non-numeric text or zero adds nothing.
+                If fiyat_ <> 0 Or adinin_basina_ek <> "" Then
+                    yeni_fiyat = fiyat_
+                ElseIf CDbl(reader("FIYAT").ToString) = 0 Then
 
                     Using fiys As New fiyatSor
 
@@ -475,8 +478,9 @@ Partial Public Class satisEkrani
                         mktr = mktr - CDbl(reader("KACADETE").ToString)
 
                         ' Passing True here lets the bonus barcode check its own promotions
-                        ' recursively.
-                        Barkoddan_ara(reader("BARKOD").ToString, CDbl(reader("FIYAT").ToString), "**", True)
+                        ' recursively. Its line is marked "*", so it stays when the total
+                        ' promotions' "**" lines are removed below.
+                        Barkoddan_ara(reader("BARKOD").ToString, CDbl(reader("FIYAT").ToString), "*", True)
 
                     Next
                 End If
@@ -484,8 +488,8 @@ Partial Public Class satisEkrani
             End While
         End If
 
-        ' Runs backwards because Dispose removes the control from the collection. Every line whose
-        ' name starts with "**" is removed before totals are rebuilt.
+        ' Runs backwards because Dispose removes the control from the collection. Every total
+        ' promotion line (name starting with "**") is removed before totals are rebuilt.
         For k = urunlerPaneli.Controls.Count - 1 To 0 Step -1
 
             Dim urn As satir = TryCast(urunlerPaneli.Controls(k), satir)

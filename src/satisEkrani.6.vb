@@ -382,7 +382,6 @@ Partial Public Class satisEkrani
             Dim LOGYAZ As New Errorr
             LOGYAZ.WriteLog(Me.Name & "_IPTAL_Satir_kaydet" & Err.Description, "")
         End If
-        _iptal_sebebi = ""
         Err.Clear()
     End Sub
 

@@ -128,30 +128,39 @@ Public Class CihazTests
     Private Class TerminalOrtami
         Public dal As New DAL, ad As String = isaret()
         Public salon, masa, grup, stok As Integer
+        Public masalar As New List(Of Integer)
         Public barkod As String = "29" & CStr(DateTime.Now.Ticks Mod 10000000000L).PadLeft(10, "0"c)
 
         Sub New()
             salon = kaydet(dal, "LOKASYON", New Hashtable From {{"USTID", 1}, {"ADI", ad}, {"TIP", 0}})
-            masa = kaydet(dal, "LOKASYON", New Hashtable From {{"USTID", salon}, {"ADI", ad}, {"TIP", 0}})
             grup = kaydet(dal, "STOKGRUP", New Hashtable From {{"USTID", 0}, {"ADI", ad}, {"YAZICI", "Mutfak"}})
             stok = kaydet(dal, "STOK", New Hashtable From {{"ADI", ad}, {"STOKGRUPID", grup}, {"DEPARTMANID", 1}})
             kaydet(dal, "STOKBARKOD", New Hashtable From {{"STOKID", stok}, {"BIRIMID", 1}, {"BARKOD", barkod}, {"FIYAT1", 7.5}})
-            ' The order as the terminal system writes it: table, hall, branch, product and quantity.
-            kaydet(dal, "TERMINAL", New Hashtable From {{"MASAID", masa}, {"GECICIID", 0}, {"ANAFISID", 0}, {"LOKASYONID", 1}, {"MASALOKASYONID", salon},
-                                                        {"PERSONELID", 0}, {"CARIID", 0}, {"KISI", 2}, {"BARKOD", barkod}, {"MIKTAR", 2}, {"ADI", "Mercimek (el)"},
-                                                        {"FIYAT", 7.5}, {"SANDALYE", 1}, {"YEMEKNOTU", ""}})
+            masa = siparisli_masa(2)
         End Sub
 
+        ''' <summary>A table of the hall and its order as the terminal system writes it: table, hall, branch, product and quantity.</summary>
+        Function siparisli_masa(ByVal miktar As Integer) As Integer
+            Dim m As Integer = kaydet(dal, "LOKASYON", New Hashtable From {{"USTID", salon}, {"ADI", ad}, {"TIP", 0}})
+            masalar.Add(m)
+            kaydet(dal, "TERMINAL", New Hashtable From {{"MASAID", m}, {"GECICIID", 0}, {"ANAFISID", 0}, {"LOKASYONID", 1}, {"MASALOKASYONID", salon},
+                                                        {"PERSONELID", 0}, {"CARIID", 0}, {"KISI", 2}, {"BARKOD", barkod}, {"MIKTAR", miktar}, {"ADI", "Mercimek (el)"},
+                                                        {"FIYAT", 7.5}, {"SANDALYE", 1}, {"YEMEKNOTU", ""}})
+            Return m
+        End Function
+
         Sub Temizle()
-            For Each id As String In dal.Degerver("SELECT ANAFISID FROM GECICIBASLIK WHERE MASAID = " & masa).Split(","c)
-                If id <> "" Then sil(dal, "BASLIK", "ID", CInt(id))
+            For Each m As Integer In masalar
+                For Each id As DataRow In dal.data_table("SELECT ANAFISID FROM GECICIBASLIK WHERE MASAID = " & m, "B").Rows
+                    sil(dal, "BASLIK", "ID", CInt(id(0)))
+                Next
+                sil(dal, "GECICIBASLIK", "MASAID", m)
+                sil(dal, "TERMINAL", "MASAID", m)
+                sil(dal, "KAPALI", "MASAID", m)
+                sil(dal, "LOKASYON", "ID", m)
             Next
-            sil(dal, "GECICIBASLIK", "MASAID", masa)
-            sil(dal, "TERMINAL", "MASAID", masa)
-            sil(dal, "KAPALI", "MASAID", masa)
             sil(dal, "STOK", "ID", stok)
             sil(dal, "STOKGRUP", "ID", grup)
-            sil(dal, "LOKASYON", "ID", masa)
             sil(dal, "LOKASYON", "ID", salon)
         End Sub
     End Class
@@ -165,10 +174,13 @@ Public Class CihazTests
             kasa_kulturu()
             genleDegiskenler.yizici_Yolu = Path.Combine(Environment.CurrentDirectory, o.ad)
             Directory.CreateDirectory(genleDegiskenler.yizici_Yolu)
+            ' A second table's order in the same pass gets its own ticket.
+            Dim ikinci As Integer = o.siparisli_masa(3)
             Call New elTerminali().Gecici_Kaydet()
 
+            Assert.Equal("3", CInt(o.dal.Degerver("SELECT SUM(GECICIFISDETAY.MIKTAR) FROM GECICIFISDETAY INNER JOIN GECICIBASLIK ON GECICIBASLIK.ID = GECICIFISDETAY.FISID WHERE GECICIBASLIK.MASAID = " & ikinci)).ToString)
             Dim fisId As String = o.dal.Degerver("SELECT ID FROM GECICIBASLIK WHERE MASAID = " & o.masa)
-            Assert.NotEqual("", fisId)
+            Assert.Equal("1", o.dal.Degerver("SELECT COUNT(ID) FROM GECICIBASLIK WHERE MASAID = " & o.masa))
             Assert.Equal(o.salon.ToString, o.dal.Degerver("SELECT MASALOKASYONID FROM GECICIBASLIK WHERE ID = " & fisId))
             Assert.Equal(15D, CDec(o.dal.Degerver("SELECT TUTAR FROM GECICIBASLIK WHERE ID = " & fisId)))
             Dim satirlar As DataTable = o.dal.data_table("SELECT BARKOD, MIKTAR, TUTAR, YAZICI, YAZILDI, DEPARTMANID FROM GECICIFISDETAY WHERE FISID = " & fisId, "d")
@@ -178,10 +190,10 @@ Public Class CihazTests
             Assert.Equal("Mutfak", satirlar.Rows(0)("YAZICI").ToString)
             Assert.Equal("1", satirlar.Rows(0)("YAZILDI").ToString)
             Assert.Equal("0", o.dal.Degerver("SELECT COUNT(*) FROM TERMINAL WHERE MASAID = " & o.masa))
-            ' The kitchen gets the order in the file of the product's printer.
-            Dim dosya As String = Directory.GetFiles(genleDegiskenler.yizici_Yolu).Single()
-            Assert.StartsWith("Mutfak~", Path.GetFileName(dosya))
-            Assert.Contains("12]B]    2 Mercimek (el)", File.ReadAllText(dosya, Text.Encoding.Unicode))
+            ' The kitchen gets each table's order in a file of the product's printer.
+            Dim dosyalar As String() = Directory.GetFiles(genleDegiskenler.yizici_Yolu)
+            Assert.All(dosyalar, Sub(d) Assert.StartsWith("Mutfak~", Path.GetFileName(d)))
+            Assert.Equal({"12]B]    2 Mercimek (el)", "12]B]    3 Mercimek (el)"}, dosyalar.Select(Function(d) File.ReadAllLines(d, Text.Encoding.Unicode)(3).Trim).OrderBy(Function(s) s).ToArray())
         Finally
             o.Temizle()
             Directory.Delete(genleDegiskenler.yizici_Yolu, True)

@@ -196,17 +196,31 @@ Public Class IslemTests
         Assert.Equal(2, f.urunlerPaneli.Controls.Count)
     End Sub
 
-    <Fact>
-    Public Sub Tahsilat_F10_adisyonu_yazdirip_kapanir()
+    <Theory>
+    <InlineData(Keys.F10)>
+    <InlineData(Keys.F11)>
+    <InlineData(Keys.F12)>
+    Public Sub Tahsilat_yazici_ve_kasa_tuslari_yazdirip_kapanir(ByVal tusu As Keys)
         Ac()
         Okut(Barkod("A"))
         Dim acik As Boolean = True
         Dim yaz As String = "C:\Yaz".Replace("\", IO.Path.DirectorySeparatorChar)
         Dim onceki As Integer = IO.Directory.GetFiles(yaz).Length
-        Ode(Sub(t)
-                Tus(t, Keys.F10)
-                acik = t.DialogResult = DialogResult.None
-            End Sub)
+        ' The register's end of a COM1 beside the tests (stubs/Seri links the program's).
+        Dim port As String = IO.Path.Combine(Environment.CurrentDirectory, "COM1")
+        Dim kasa As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("socat", "-u PTY,link=" & port & ",raw,echo=0 OPEN:/dev/null") With {.UseShellExecute = False})
+        Dim eskiPortlar As String() = portlar
+        portlar = portlar.Concat({"COM1"}).ToArray()
+        Try
+            Bekle(Function() IO.File.Exists(port))
+            Ode(Sub(t)
+                    Tus(t, tusu)
+                    acik = t.DialogResult = DialogResult.None
+                End Sub)
+        Finally
+            portlar = eskiPortlar
+            If Not kasa.HasExited Then kasa.Kill()
+        End Try
 
         Assert.False(acik)
         ' The bill file was written and handed to the "adisyon" printer, which removes it.

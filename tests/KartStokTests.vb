@@ -169,11 +169,11 @@ Public Class KartStokTests
     End Sub
 
     <Fact>
-    Public Sub kartListe_harfle_suzer_ekstrede_yuruyen_bakiye_verir_hareketi_siler()
+    Public Sub kartListe_harfle_suzer_ekstrede_yuruyen_bakiye_verir_hareketi_duzeltir_siler()
         Dim dal As New DAL, adi As String = isaret()
         Dim cari As Integer = dal.kaydet_Satir_ver("INSERT INTO CARI (TURU, ADI) VALUES (1, '" & adi & "'); SELECT ID FROM CARI WHERE ID = SCOPE_IDENTITY()")
         dal.kaydet_Satir("INSERT INTO CARIHESAP (CARIID, ODEMETIPI, ALACAK, BORC, NOTU) VALUES (" & cari & ", 4, 0, 100, '" & adi & "')")
-        dal.kaydet_Satir("INSERT INTO CARIHESAP (CARIID, ODEMETIPI, ALACAK, BORC, NOTU) VALUES (" & cari & ", 2, 30, 0, '" & adi & "')")
+        dal.kaydet_Satir("INSERT INTO CARIHESAP (CARIID, ODEMETIPI, ALACAK, BORC, NOTU) VALUES (" & cari & ", 3, 30, 0, '" & adi & "')")
         genleDegiskenler.CARI_liste_SQL = "SELECT * FROM CARI_LISTE ORDER BY ADI"
         Try
             Using frm As New kartListe
@@ -188,11 +188,22 @@ Public Class KartStokTests
                 Assert.Equal(2, ekstre.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                 Assert.Equal(100D, CDec(ekstre.Rows(0).Cells("DEVİR").Value))
                 Assert.Equal(70D, CDec(ekstre.Rows(1).Cells("DEVİR").Value))
+                ' Düzelt opens the credit card collection with its type; saving keeps the type.
+                ekstre.CurrentCell = ekstre.Item(2, 1)
+                tikla(ekstre)
+                Dim tipi As Object = Nothing
+                Assert.True(modalda(Of karthareket)(Sub() frm.duzelt.PerformClick(), Sub(k)
+                                                                                         tipi = k.islemTuru.SelectedValue
+                                                                                         k.TextBox2.Text = "35"
+                                                                                         k.kayit.PerformClick()
+                                                                                     End Sub))
+                Assert.Equal(3, CInt(tipi))
+                Assert.Equal("3", dal.Degerver("SELECT ODEMETIPI FROM CARIHESAP WHERE CARIID = " & cari & " AND ALACAK = 35"))
                 ' Delete the collection from the statement.
                 ekstre.CurrentCell = ekstre.Item(2, 1)
                 onaylayarak_tikla(frm.Sil)
             End Using
-            Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari & " AND ALACAK = 30"))
+            Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari & " AND ALACAK > 0"))
             Assert.Equal("1", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari))
         Finally
             dal.kaydet_Satir("DELETE FROM CARIHESAP WHERE CARIID = " & cari)

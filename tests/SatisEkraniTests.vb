@@ -126,14 +126,19 @@ Public Class SatisEkraniTests
     End Sub
 
     <Fact>
-    Public Sub Terazi_etiketi_agirligi_miktar_olur()
+    Public Sub Terazi_etiketinin_agirligi_miktar_tutari_fiyat_olur()
         Dim kod As String = _TERAZITARTIM1_ & New Random().Next(10000, 99999).ToString()
+        Dim tutarli As String = _TERAZITUTAR_ & kod.Substring(2)
         Urun("T", "Test Peynir", 20, kod)
+        Urun("U", "Test Zeytin", 90, tutarli)
         Ac()
         Okut(kod & "01250" & "0")
+        ' A price label of 45.00 for a product listed at 90.
+        Okut(tutarli & "04500" & "0")
 
-        Assert.Equal(1.25, CDbl(Satirlar().Single().MIKTAR))
-        Assert.Equal("25.00", f.urunler_toplam.Text)
+        Assert.Equal(1.25, CDbl(Satirlar()(0).MIKTAR))
+        Assert.Equal(45.0, CDbl(Satirlar()(1).FIYAT))
+        Assert.Equal("70.00", f.urunler_toplam.Text)
     End Sub
 
     <Fact>
@@ -198,19 +203,24 @@ Public Class SatisEkraniTests
     End Sub
 
     <Fact>
-    Public Sub Toplam_promosyonu_alt_indirim_yapar()
+    Public Sub Adet_promosyonu_hediye_satiri_ekler_toplam_promosyonu_alt_indirim_yapar()
         Dim promo As Integer = d.kaydet_Satir_ver("INSERT INTO PROMASYON (TIP, TIPDEGER, KACADETE, BARKOD, FIYAT) VALUES ('" & dil_Sec.MsgBox_Mesaj(New Form, "promasyon_0") & "', '15', 0, '', 10); SELECT ID FROM PROMASYON WHERE ID = SCOPE_IDENTITY()")
+        ' Every second Çay brings a Simit at 1.00.
+        Dim adet As Integer = d.kaydet_Satir_ver("INSERT INTO PROMASYON (TIP, TIPDEGER, KACADETE, BARKOD, FIYAT) VALUES ('" & dil_Sec.MsgBox_Mesaj(New Form, "promasyon_1") & "', '" & Barkod("A") & "', 2, '" & Barkod("B") & "', 1); SELECT ID FROM PROMASYON WHERE ID = SCOPE_IDENTITY()")
         Try
             Ac()
             Okut(Barkod("A"))
             Assert.Equal("0.00", f.urunler_iskonto_toplam.Text)
 
-            ' 20 reaches the threshold of 15: 10 percent off the total.
+            ' The second Çay adds the Simit at its promotion price; 21 reaches the threshold of
+            ' 15: 10 percent off the total.
             Okut(Barkod("A"))
-            Assert.Equal("2.00", f.urunler_iskonto_toplam.Text)
-            Assert.Equal("18.00", f.urunler_kalan_toplam.Text)
+            Assert.Equal({"Test Çay", "Test Çay", "*Test Simit"}, Satirlar().Select(Function(s) s.ADI.ToString).ToArray())
+            Assert.Equal(1.0, CDbl(Satirlar()(2).FIYAT))
+            Assert.Equal("21.00", f.urunler_toplam.Text)
+            Assert.Equal("2.10", f.urunler_iskonto_toplam.Text)
         Finally
-            d.kaydet_Satir("DELETE FROM PROMASYON WHERE ID = " & promo)
+            d.kaydet_Satir("DELETE FROM PROMASYON WHERE ID IN (" & promo & ", " & adet & ")")
         End Try
     End Sub
 
@@ -265,13 +275,16 @@ Public Class SatisEkraniTests
     <Fact>
     Public Sub Fiyat_listesi_degisince_satirlar_yeni_fiyati_alir()
         d.kaydet_Satir("UPDATE STOKBARKOD SET FIYAT2 = 12 WHERE BARKOD = '" & Barkod("A") & "'")
+        ' A product with no price in that list keeps its price.
+        d.kaydet_Satir("UPDATE STOKBARKOD SET FIYAT2 = NULL WHERE BARKOD = '" & Barkod("B") & "'")
         Try
             Ac()
             Okut(Barkod("A"))
+            Okut(Barkod("B"))
             Cevapla(Of fiyatSecimiFRM)(Sub(s) Dugmeler(s).Single(Function(b) b.Tag IsNot Nothing AndAlso b.Tag.ToString = "2").PerformClick())
             Bas("fiyatsec_MouseDown", f.fiyatsec)
 
-            Assert.Equal("12.00", f.urunler_toplam.Text)
+            Assert.Equal("14.50", f.urunler_toplam.Text)
         Finally
             personel_fiyat_ADI = "FIYAT1"
         End Try
@@ -323,43 +336,67 @@ Public Class SatisEkraniTests
     Public Sub Secili_satirda_artir_azalt_ikram_iade_ve_fiyat_degisir()
         Ac()
         Okut(Barkod("A"))
-        Dim s As satir = Satirlar().Single()
+        Okut(Barkod("B"))
+        Dim s As satir = Satirlar()(0)
 
         s.secim_yap()
         Bas("artir_Click", f.artir)
-        Assert.Equal("20.00", f.urunler_toplam.Text)
+        Assert.Equal("22.50", f.urunler_toplam.Text)
         s.secim_yap()
         Bas("eksilt_Click", f.eksilt)
-        Assert.Equal("10.00", f.urunler_toplam.Text)
+        Assert.Equal("12.50", f.urunler_toplam.Text)
         s.secim_yap()
         Bas("iade_Click", f.iade)
-        Assert.Equal("-10.00", f.urunler_toplam.Text)
+        Assert.Equal("-7.50", f.urunler_toplam.Text)
         s.secim_yap()
         Bas("iade_Click", f.iade)
+        ' The new price goes to every selected line.
         s.secim_yap()
+        Satirlar()(1).secim_yap()
         f.adetbtn.Text = "4"
         Bas("fiyatDegis_Click", f.fiyatDegis)
-        Assert.Equal("4.00", f.urunler_toplam.Text)
+        Assert.Equal("8.00", f.urunler_toplam.Text)
+        Assert.Equal("", f.adetbtn.Text)
         s.secim_yap()
         Bas("ikram_Click", f.ikram)
-        Assert.Equal("0.00", f.urunler_toplam.Text)
+        Assert.Equal("4.00", f.urunler_toplam.Text)
         Assert.Contains("{İKRAM}", s.ADI.ToString)
         ' After each operation the selection is gone and the product keys are back.
         Assert.Equal(0, CInt(f.urunlerPaneli.Tag))
     End Sub
 
     <Fact>
-    Public Sub Secili_satir_iptal_edilir_ve_iptal_kaydi_yazilir()
-        Ac()
-        Okut(Barkod("A"))
-        Okut(Barkod("B"))
-        Satirlar()(0).secim_yap()
+    Public Sub Secili_satirlar_sebebiyle_iptal_edilir_ve_iptal_kayitlari_tutariyla_yazilir()
+        RESTORANTMI = True
+        Dim yazici As String = "TESTMUTFAK" & on_ek
+        d.kaydet_Satir("UPDATE STOKGRUP SET YAZICI = '" & yazici & "' WHERE ID = " & grupID)
+        Try
+            Ac()
+            Okut(Barkod("A"))
+            Okut(Barkod("B"))
+            Okut(Barkod("B"))
+            ' The Çay went to the kitchen already.
+            Satirlar()(0).YAZILDI = 1
+            Satirlar()(0).secim_yap()
+            Satirlar()(1).secim_yap()
+            Dim sebep As String = "Test sebebi " & on_ek
+            Cevapla(Of iptalsebebiFRM)(Sub(i)
+                                           i.nottext.Text = sebep
+                                           i.sec.PerformClick()
+                                       End Sub)
 
-        Bas("iptal_Click", f.iptalBTN)
+            Bas("iptal_Click", f.iptalBTN)
 
-        Assert.Equal("Test Simit", Satirlar().Single().ADI)
-        Assert.Equal("2.50", f.urunler_toplam.Text)
-        Assert.Equal("1", d.Degerver("SELECT COUNT(ID) FROM IPTALFISDETAY WHERE BARKOD = '" & Barkod("A") & "'"))
+            Assert.Equal("Test Simit", Satirlar().Single().ADI)
+            Assert.Equal("2.50", f.urunler_toplam.Text)
+            Dim iptaller As DataTable = d.data_table("SELECT IPTALFISDETAY.BARKOD, IPTALFISDETAY.TUTAR, IPTALBASLIK.IPTALSEBEBI FROM IPTALFISDETAY INNER JOIN IPTALBASLIK ON IPTALBASLIK.ID = IPTALFISDETAY.FISID WHERE IPTALFISDETAY.BARKOD IN ('" & Barkod("A") & "', '" & Barkod("B") & "') ORDER BY IPTALFISDETAY.BARKOD", "T")
+            Assert.Equal({"10.00 " & sebep, "2.50 " & sebep}, iptaller.Rows.Cast(Of DataRow)().Select(Function(r) CDbl(r("TUTAR")).ToString("0.00", Globalization.CultureInfo.InvariantCulture) & " " & r("IPTALSEBEBI").ToString).ToArray())
+        Finally
+            ' The kitchen's cancel slip.
+            For Each dosya As String In IO.Directory.GetFiles(yizici_Yolu.Replace("\", "/")).Where(Function(x) IO.Path.GetFileName(x).StartsWith(yazici & "~"))
+                IO.File.Delete(dosya)
+            Next
+        End Try
     End Sub
 
     <Fact>
@@ -378,6 +415,33 @@ Public Class SatisEkraniTests
         Assert.Empty(Satirlar())
         Assert.Equal("0.00", f.urunler_toplam.Text)
         Assert.Equal("10.00", CDbl(d.Degerver("SELECT TUTAR FROM IPTALBASLIK WHERE IPTALSEBEBI = '" & sebep & "'")).ToString("0.00", Globalization.CultureInfo.InvariantCulture))
+    End Sub
+
+    <Fact>
+    Public Sub Secili_satirlarin_adisyonu_onlarin_toplamiyla_yazilir()
+        Ac()
+        Okut(Barkod("A"))
+        Okut(Barkod("B"))
+        Okut(Barkod("B"))
+        Satirlar()(0).secim_yap()
+        Satirlar()(1).secim_yap()
+        ' The printer "adisyon" is a cups-pdf queue (stubs/Yazicilar): the bill lands in ~/PDF.
+        Dim pdf As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim onceki As String() = If(IO.Directory.Exists(pdf), IO.Directory.GetFiles(pdf), {})
+
+        Bas("adisyon_Yazdir_Click", f.adisyon_Yazdir)
+
+        Dim yazi As String = ""
+        Bekle(Function()
+                  Dim yeni As String = If(IO.Directory.Exists(pdf), IO.Directory.GetFiles(pdf).Except(onceki).FirstOrDefault(), Nothing)
+                  If yeni Is Nothing Then Return False
+                  Dim p As Diagnostics.Process = Diagnostics.Process.Start(New Diagnostics.ProcessStartInfo("pdftotext", "-layout """ & yeni & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                  yazi = p.StandardOutput.ReadToEnd()
+                  p.WaitForExit()
+                  Return yazi.Contains("ÜRÜNADI")
+              End Function)
+        ' The total of the two selected lines closes the bill.
+        Assert.Contains("12.5", yazi.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Select(Function(s) s.Trim))
     End Sub
 
     <Fact>
@@ -401,26 +465,51 @@ Public Class SatisEkraniTests
     End Sub
 
     <Fact>
-    Public Sub Masa_plandan_secilir()
+    Public Sub Masa_plandan_secilir_dolu_masaya_geciste_onun_adisyonu_acilir()
         RESTORANTMI = True
         Dim masa As Integer = d.kaydet_Satir_ver("INSERT INTO LOKASYON (USTID, ADI, ZEMINRENGI, MOUSERENGI, KISISAYISI, X, Y, W, H, TIP) VALUES (2, 'Test Masa " & on_ek & "', '#228B22', '#32CD32', 4, 450, 10, 100, 100, 0); SELECT ID FROM LOKASYON WHERE ID = SCOPE_IDENTITY()")
+        Dim oteki As Integer = d.kaydet_Satir_ver("INSERT INTO LOKASYON (USTID, ADI, KISISAYISI, TIP) VALUES (2, 'Test Masa 2', 4, 0); SELECT ID FROM LOKASYON WHERE ID = SCOPE_IDENTITY()")
+        Dim masaSec As Action = Sub()
+                                    Cevapla(Of masalarFrm)(Sub(m) Cagir(m, "masa_Click", Dugmeler(m).First(Function(b) b.Tag IsNot Nothing AndAlso b.Tag.ToString.EndsWith("~" & masa)), EventArgs.Empty))
+                                    Bas("masaSec_Click", f.masaSec)
+                                End Sub
         Try
             Ac()
-            Cevapla(Of masalarFrm)(Sub(m) Cagir(m, "masa_Click", Dugmeler(m).First(Function(b) b.Tag IsNot Nothing AndAlso b.Tag.ToString.EndsWith("~" & masa)), EventArgs.Empty))
-            Bas("masaSec_Click", f.masaSec)
+            masaSec()
 
             Assert.EndsWith("Test Masa " & on_ek, f.masaSec.Text)
             Assert.Equal(masa & "~~2", f.masaSec.Tag.ToString)
+
+            ' A Simit is parked on the table; the Çay of another table moves onto it, and OK drops the Çay.
+            Okut(Barkod("B"))
+            Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Escape))
+            Aktif_masaNo = oteki
+            Aktif_masaAdi = "Test Masa 2"
+            MASALOKASYONID = 2
+            Ac()
+            Okut(Barkod("A"))
+            Cevapla(Of mesajBoxfrm)(Sub(mb) mb.okbtn.PerformClick())
+            masaSec()
+
+            Assert.Equal("Test Simit", Satirlar().Single().ADI)
+            Assert.EndsWith("Test Masa " & on_ek, f.masaSec.Text)
+            Assert.Equal(masa & "~~2", f.masaSec.Tag.ToString)
+            ' Parked again, the ticket is the table's.
+            Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Escape))
+            Assert.Equal(Barkod("B"), d.Degerver("SELECT BARKOD FROM GECICIFISDETAY WHERE FISID IN (SELECT ID FROM GECICIBASLIK WHERE MASAID = " & masa & ")"))
         Finally
             d.masa_kapat_ac(DAL.kapat_ac.kullanima_ac, masa)
-            d.kaydet_Satir("DELETE FROM LOKASYON WHERE ID = " & masa)
+            d.kaydet_Satir("DELETE FROM GECICIBASLIK WHERE MASAID IN (" & masa & ", " & oteki & ")")
+            d.kaydet_Satir("DELETE FROM LOKASYON WHERE ID IN (" & masa & ", " & oteki & ")")
         End Try
     End Sub
 
     <Fact>
-    Public Sub Masaya_birakilan_adisyon_masadan_geri_yuklenir()
+    Public Sub Masaya_birakilan_adisyon_masadan_musterisinin_indirimiyle_geri_yuklenir()
         RESTORANTMI = True
         Dim masa As Integer = d.kaydet_Satir_ver("INSERT INTO LOKASYON (USTID, ADI, KISISAYISI, TIP) VALUES (2, 'Test Masa', 4, 0); SELECT ID FROM LOKASYON WHERE ID = SCOPE_IDENTITY()")
+        Dim cari As Integer = d.kaydet_Satir_ver("INSERT INTO CARI (TURU, ADI, LIMIT, INDIRIM) VALUES (1, 'Test Yüzde " & on_ek & "', 100, 10); SELECT ID FROM CARI WHERE ID = SCOPE_IDENTITY()")
+        d.kaydet_Satir("INSERT INTO CARIHESAP (CARIID, ODEMETIPI, ALACAK, BORC) VALUES (" & cari & ", 1, 0, 0)")
         Try
             Aktif_masaNo = masa
             Aktif_masaAdi = "Test Masa"
@@ -428,6 +517,12 @@ Public Class SatisEkraniTests
             Ac()
             Okut(Barkod("A"))
             Okut(Barkod("B"))
+            Cevapla(Of cariSec)(Sub(c)
+                                    c.cari_Adi.Text = "Test Yüzde " & on_ek
+                                    c.sec.PerformClick()
+                                End Sub)
+            Bas("musteri_Sec_Click", f.musteri_Sec)
+            Assert.Equal("1.25", f.urunler_iskonto_toplam.Text)
 
             ' Esc parks the ticket on the table and closes the screen.
             Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Escape))
@@ -441,10 +536,14 @@ Public Class SatisEkraniTests
             Assert.Equal(2, Satirlar().Count)
             Assert.Equal("12.50", f.urunler_toplam.Text)
             Assert.Equal("Test Masa", f.masaSec.Text)
+            ' The customer's 10 percent, not the saved amount taken as a percent.
+            Assert.Equal("1.25", f.urunler_iskonto_toplam.Text)
         Finally
             If f IsNot Nothing AndAlso Not f.IsDisposed Then f.yeni_ekran()
             d.kaydet_Satir("DELETE FROM GECICIBASLIK WHERE MASAID = " & masa)
             d.kaydet_Satir("DELETE FROM LOKASYON WHERE ID = " & masa)
+            d.kaydet_Satir("DELETE FROM CARIHESAP WHERE CARIID = " & cari)
+            d.kaydet_Satir("DELETE FROM CARI WHERE ID = " & cari)
         End Try
     End Sub
 
