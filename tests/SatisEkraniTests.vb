@@ -68,6 +68,16 @@ Public Class SatisEkraniTests
         Return liste
     End Function
 
+    ''' <summary>Answers the void reason dialog with a reason of this test, which it returns.</summary>
+    Private Function Sebep_sorulunca_yazilir() As String
+        Dim sebep As String = "Test sebebi " & on_ek
+        Cevapla(Of iptalsebebiFRM)(Sub(i)
+                                       i.nottext.Text = sebep
+                                       i.sec.PerformClick()
+                                   End Sub)
+        Return sebep
+    End Function
+
     Private Function Satirlar() As List(Of satir)
         Return f.urunlerPaneli.Controls.OfType(Of satir)().ToList()
     End Function
@@ -379,11 +389,7 @@ Public Class SatisEkraniTests
             Satirlar()(0).YAZILDI = 1
             Satirlar()(0).secim_yap()
             Satirlar()(1).secim_yap()
-            Dim sebep As String = "Test sebebi " & on_ek
-            Cevapla(Of iptalsebebiFRM)(Sub(i)
-                                           i.nottext.Text = sebep
-                                           i.sec.PerformClick()
-                                       End Sub)
+            Dim sebep As String = Sebep_sorulunca_yazilir()
 
             Bas("iptal_Click", f.iptalBTN)
 
@@ -404,11 +410,7 @@ Public Class SatisEkraniTests
         RESTORANTMI = True
         Ac()
         Okut(Barkod("A"))
-        Dim sebep As String = "Test sebebi " & on_ek
-        Cevapla(Of iptalsebebiFRM)(Sub(i)
-                                       i.nottext.Text = sebep
-                                       i.sec.PerformClick()
-                                   End Sub)
+        Dim sebep As String = Sebep_sorulunca_yazilir()
 
         Bas("iptal_adisyon_Click", f.iptal_adisyon)
 
