@@ -435,6 +435,9 @@ Public Class stokFRM
     Private Sub gd_yap(ByVal idx As Integer)
 
         Dim vt As New DAL
+        ' The old source goes first: Mono's grid throws in its paint and focus handlers when the
+        ' columns of a grid that still has rows are cleared.
+        bgrd.DataSource = Nothing
         bgrd.Columns.Clear()
 
         Try
