@@ -609,6 +609,7 @@ Partial Class stokFRM
         '
         'bgrd
         '
+        Me.bgrd.AllowUserToAddRows = False
         Me.bgrd.BackgroundColor = System.Drawing.Color.White
         Me.bgrd.BorderStyle = System.Windows.Forms.BorderStyle.None
         Me.bgrd.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize

@@ -68,7 +68,8 @@ Public Class stokFRM
                     ' Negative or non-numeric quantities are cleared.
                     If CDbl(miktar.Text.ToString) < 0 Then miktar.Text = ""
                 End If
-                ' yeni_b has just reloaded an empty grid, so the added row is row 0.
+                ' yeni_b has just reloaded the grid with only its blank row 0, filled here; the row
+                ' added through dv stays the blank last one.
                 dv.AddNew()
                 bgrd.DataSource = dv
                 If Not IsDBNull(GRD.Item("BIRIMNO", x).Value) Then
@@ -209,8 +210,8 @@ Public Class stokFRM
         ' removed from the grid are gone from the table after the next save, and row IDs are
         ' issued anew.
         vt.kaydet_Satir("DELETE FROM  STOKBARKOD WHERE STOKID=" & idisi.Text)
-        ' The last grid row is the empty new-row placeholder, so the loop stops one row short of
-        ' it.
+        ' The last grid row is the blank row kept for typing (see gd_yap), so the loop stops one
+        ' row short of it.
         For x = 0 To bgrd.Rows.Count - 2
             ' Cell indexes follow the column order built in gd_yap: 2 BIRIMID, 3 BARKOD, 4-8
             ' FIYAT1-5, 9 ALISFIYATI.
@@ -361,7 +362,7 @@ Public Class stokFRM
         On Error Resume Next
         Dim vt As New DAL : Dim ad_gelen As String = ""
         gd_yap(0)
-        dv.AddNew()
+        dv.Table.Rows.Add()
         bgrd.DataSource = dv
         bgrd.Item("BIRIMID", 0).Value = 1
         bgrd.Rows(0).Cells(3).Value = brkx
@@ -544,8 +545,11 @@ Public Class stokFRM
             bgrd.Columns.Add(alisFiyatlCol)
 
             ' dv wraps the freshly loaded source. It must be rebuilt on every reload because
-            ' AddNew callers add rows through it.
+            ' callers add rows to its table. The grid has no new row of its own (under Mono a
+            ' click into a bound grid's new row adds empty rows and throws): a blank last row is
+            ' typed into instead, and CellEndEdit adds the next.
             dv = New DataView(bgrd.DataSource)
+            dv.Table.Rows.Add()
         Catch ex As Exception
             MessageBox.Show(ex.Message, ex.GetType().ToString)
         Finally
@@ -578,6 +582,8 @@ Public Class stokFRM
 
     Private Sub bgrd_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles bgrd.CellEndEdit
         On Error Resume Next
+        ' Typing into the blank last row keeps a blank row after it (see gd_yap).
+        If e.RowIndex = bgrd.Rows.Count - 1 Then dv.Table.Rows.Add()
         Dim barkod_geldi As String = bgrd.Rows(e.RowIndex).Cells(3).Value.ToString
         Dim sql_text As String = ""
         ' A missing or non-numeric unit falls back to unit ID 1.
@@ -873,10 +879,10 @@ Public Class stokFRM
         On Error Resume Next
         If e.Button = Windows.Forms.MouseButtons.Right Then
             If bgrd.Rows.Count >= e.RowIndex Then
-                ' Remembers which row the generator buttons will fill and appends a blank row
-                ' through dv. The grid is disabled until a generator or vazgec re-enables it.
+                ' Remembers which row the generator buttons will fill and appends a blank row to
+                ' dv's table. The grid is disabled until a generator or vazgec re-enables it.
                 satirno = e.RowIndex
-                dv.AddNew()
+                dv.Table.Rows.Add()
                 bgrd.DataSource = dv
             End If
             otomatikbarkodgrp.Visible = True
