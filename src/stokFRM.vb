@@ -978,6 +978,9 @@ Public Class stokFRM
     End Sub
 
     Private Sub bgrd_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles bgrd.DataError
+        ' Mono's unit combo commits the unit's name, which BIRIMID refuses: the chosen unit's ID is
+        ' written instead and the edit closed.
+        If TypeOf bgrd.EditingControl Is ComboBox Then bgrd.CurrentCell.Value = CType(bgrd.EditingControl, ComboBox).SelectedValue : bgrd.CancelEdit() : Exit Sub
         Using OtomatikMesaj
             ' Handling DataError replaces the grid's default error dialog.
             OtomatikMesaj.ekran_mesaji = "yanlisdegergirdiniz"
