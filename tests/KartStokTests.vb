@@ -59,6 +59,21 @@ Public Class KartStokTests
         Return goruldu
     End Function
 
+    ''' <summary>A click on a grid's cell as the mouse gives it.</summary>
+    Private Shared Sub hucreye_tikla(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer)
+        Dim yer As Rectangle = g.GetCellDisplayRectangle(sutun, satir, False)
+        GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, yer.X + 5, yer.Y + 5, 0)})
+    End Sub
+
+    ''' <summary>Fills a grid's cell as a user does: a click on it, the value typed (or chosen in a combo cell), then the key that ends it.</summary>
+    Private Shared Sub hucreye_gir(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer, ByVal deger As Object, ByVal tus As Keys)
+        hucreye_tikla(g, sutun, satir)
+        g.BeginEdit(True)
+        If TypeOf g.EditingControl Is ComboBox Then CType(g.EditingControl, ComboBox).SelectedValue = deger Else g.EditingControl.Text = deger.ToString
+        g.EditingControl.PreProcessMessage(Message.Create(g.EditingControl.Handle, &H100, New IntPtr(tus), IntPtr.Zero))
+        Application.DoEvents()
+    End Sub
+
     <Fact>
     Public Sub kart_musteri_acar_duzeltir_hareketliyken_silmez_sonra_siler()
         Dim dal As New DAL, adi As String = isaret()
@@ -207,35 +222,44 @@ Public Class KartStokTests
         Dim id As String = ""
         ' The price column headers come from the constants read at start-up.
         genleDegiskenler.Sabitleri_oku()
+        ' An exception that the grid's paint or focus handlers let out reaches Application.ThreadException.
+        Dim hatalar As New List(Of String)
+        Dim hata_yakala As Threading.ThreadExceptionEventHandler = Sub(s, e) hatalar.Add(e.Exception.ToString)
+        AddHandler Application.ThreadException, hata_yakala
         Try
             Using frm As New stokFRM
                 ' The stock list's new-card button opens the form with ID 0.
                 frm.idisi.Text = 0
                 frm.Show()
                 frm.stokadi.Text = adi
-                ' A barcode row as the form itself adds one: through its view, then the cells.
-                Dim dv As DataView = CType(GetType(stokFRM).GetField("dv", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DataView)
-                dv.AddNew()
-                frm.bgrd.DataSource = dv
-                Dim degerler As Object() = {1, barkod, 12.5, 11, 10, 9, 8, 6}
-                For i As Integer = 0 To 7
-                    frm.bgrd.Rows(0).Cells(i + 2).Value = degerler(i)
+                ' Two barcode rows typed into the grid's last row: unit (combo), barcode, prices;
+                ' Enter on the last goes on to the next row.
+                For satir As Integer = 0 To 1
+                    Dim degerler As Object() = {satir + 1, barkod & satir, 12 + satir, 11, 10, 9, 8, 6}
+                    For i As Integer = 0 To 7
+                        hucreye_gir(frm.bgrd, i + 2, satir, degerler(i), If(i = 7, Keys.Enter, Keys.Tab))
+                    Next
                 Next
+                ' A click into the blank last row adds no line.
+                hucreye_tikla(frm.bgrd, 3, frm.bgrd.Rows.Count - 1)
                 frm.kayit.PerformClick()
                 id = frm.idisi.Text
                 Assert.True(IsNumeric(id))
                 Assert.Equal(adi, dal.Degerver("SELECT ADI FROM STOK WHERE ID = " & id))
-                Dim dt As DataTable = dal.data_table("SELECT BARKOD, FIYAT1, FIYAT5, ALISFIYATI FROM STOKBARKOD WHERE STOKID = " & id, "Tablo")
-                Assert.Equal(1, dt.Rows.Count)
-                Assert.Equal(barkod, dt.Rows(0)("BARKOD").ToString)
-                Assert.Equal(12.5D, CDec(dt.Rows(0)("FIYAT1")))
-                Assert.Equal(6D, CDec(dt.Rows(0)("ALISFIYATI")))
-                ' Edit the price.
-                frm.bul(CInt(id))
-                frm.bgrd.Rows(0).Cells(4).Value = 14
+                Dim dt As DataTable = dal.data_table("SELECT BIRIMID, BARKOD, FIYAT1, FIYAT5, ALISFIYATI FROM STOKBARKOD WHERE STOKID = " & id & " ORDER BY BARKOD", "Tablo")
+                Assert.Equal({"1 " & barkod & "0 12 8 6", "2 " & barkod & "1 13 8 6"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1} {2:0} {3:0} {4:0}", r.ItemArray)).ToArray)
+                ' Looked up again by a barcode typed into the name box while a price is still in its
+                ' editor (the grid is reloaded under it), then the price edited.
+                hucreye_tikla(frm.bgrd, 4, 0)
+                frm.bgrd.BeginEdit(True)
+                frm.bgrd.EditingControl.Text = "15"
+                frm.stokadi.Text = barkod & "1"
+                Cagir(frm, "stokadi_KeyDown", frm.stokadi, New KeyEventArgs(Keys.Enter))
+                hucreye_gir(frm.bgrd, 4, 0, 14, Keys.Enter)
                 frm.kayit.PerformClick()
                 Assert.Equal(id, frm.idisi.Text)
-                Assert.Equal(14D, CDec(dal.Degerver("SELECT FIYAT1 FROM STOKBARKOD WHERE STOKID = " & id)))
+                Assert.Equal(14D, CDec(dal.Degerver("SELECT FIYAT1 FROM STOKBARKOD WHERE BARKOD = '" & frm.bgrd.Rows(0).Cells(3).Value.ToString & "'")))
+                Assert.Equal("2", dal.Degerver("SELECT COUNT(ID) FROM STOKBARKOD WHERE STOKID = " & id))
                 ' A card with movements is refused.
                 dal.kaydet_Satir("INSERT INTO FISDETAY (FISID, STOKID, MIKTAR) VALUES (0, " & id & ", 1)")
                 frm.bul(CInt(id))
@@ -246,8 +270,10 @@ Public Class KartStokTests
                 frm.sil.PerformClick()
             End Using
             Assert.Equal("", dal.Degerver("SELECT ID FROM STOK WHERE ID = " & id))
+            Assert.Empty(hatalar)
         Finally
-            dal.kaydet_Satir("DELETE FROM STOKBARKOD WHERE BARKOD = '" & barkod & "'")
+            RemoveHandler Application.ThreadException, hata_yakala
+            dal.kaydet_Satir("DELETE FROM STOKBARKOD WHERE STOKID IN (SELECT ID FROM STOK WHERE ADI = '" & adi & "')")
             dal.kaydet_Satir("DELETE FROM STOK WHERE ADI = '" & adi & "'")
         End Try
     End Sub
@@ -432,8 +458,9 @@ Public Class KartStokTests
     End Function
 
     <Fact>
-    Public Sub stokFRM_sag_tikla_magaza_ici_ean13_ve_ean8_barkod_uretir()
+    Public Sub stokFRM_sag_tikla_magaza_ici_ean13_ve_ean8_barkod_uretir_yazilanla_kaydeder()
         genleDegiskenler.Sabitleri_oku()
+        Dim dal As New DAL, adi As String = isaret()
         Using frm As New stokFRM
             frm.idisi.Text = 0
             frm.Show()
@@ -453,9 +480,44 @@ Public Class KartStokTests
             Assert.StartsWith("9", uretilen(1))
             Assert.True(ean_gecerli(uretilen(0)))
             Assert.True(ean_gecerli(uretilen(1)))
-            Dim dal As New DAL
             Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM STOKBARKOD WHERE BARKOD IN ('" & uretilen(0) & "','" & uretilen(1) & "')"))
+            ' One blank row follows them; saved with a barcode typed into it: exactly these three.
+            Assert.Equal(3, frm.bgrd.Rows.Count)
+            frm.stokadi.Text = adi
+            uretilen.Add("20" & DateTime.Now.Ticks.ToString.Substring(7))
+            hucreye_gir(frm.bgrd, 3, 2, uretilen(2), Keys.Enter)
+            frm.kayit.PerformClick()
+            Try
+                Assert.Equal(uretilen.OrderBy(Function(b) b), dal.data_table("SELECT BARKOD FROM STOKBARKOD WHERE STOKID = " & frm.idisi.Text, "Tablo").Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString).OrderBy(Function(b) b))
+            Finally
+                dal.kaydet_Satir("DELETE FROM STOKBARKOD WHERE STOKID = " & frm.idisi.Text)
+                dal.kaydet_Satir("DELETE FROM STOK WHERE ADI = '" & adi & "'")
+            End Try
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub stokFRM_bilinmeyen_barkodla_acilan_karta_ikinci_barkod_yazilir()
+        Dim dal As New DAL, adi As String = isaret()
+        Dim barkod As String = "21" & DateTime.Now.Ticks.ToString.Substring(7)
+        genleDegiskenler.Sabitleri_oku()
+        Try
+            Using frm As New stokFRM
+                ' As the sales screen opens it for a barcode it does not know.
+                frm.dis_barkod = barkod & "0"
+                frm.Show()
+                frm.stokadi.Text = adi
+                hucreye_gir(frm.bgrd, 4, 0, 5, Keys.Enter)
+                hucreye_gir(frm.bgrd, 3, 1, barkod & "1", Keys.Tab)
+                hucreye_gir(frm.bgrd, 4, 1, 6, Keys.Enter)
+                frm.kayit.PerformClick()
+            End Using
+            Dim dt As DataTable = dal.data_table("SELECT BARKOD, FIYAT1 FROM STOKBARKOD WHERE STOKID IN (SELECT ID FROM STOK WHERE ADI = '" & adi & "') ORDER BY BARKOD", "Tablo")
+            Assert.Equal({barkod & "0 5", barkod & "1 6"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1:0}", r.ItemArray)).ToArray)
+        Finally
+            dal.kaydet_Satir("DELETE FROM STOKBARKOD WHERE STOKID IN (SELECT ID FROM STOK WHERE ADI = '" & adi & "')")
+            dal.kaydet_Satir("DELETE FROM STOK WHERE ADI = '" & adi & "'")
+        End Try
     End Sub
 
     <Fact>
@@ -469,12 +531,8 @@ Public Class KartStokTests
                 frm.idisi.Text = 0
                 frm.Show()
                 frm.stokadi.Text = adi
-                Dim dv As DataView = CType(GetType(stokFRM).GetField("dv", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), DataView)
-                dv.AddNew()
-                frm.bgrd.DataSource = dv
-                frm.bgrd.Rows(0).Cells(2).Value = 1
-                frm.bgrd.Rows(0).Cells(3).Value = barkod
-                frm.bgrd.Rows(0).Cells(4).Value = 3
+                hucreye_gir(frm.bgrd, 3, 0, barkod, Keys.Tab)
+                hucreye_gir(frm.bgrd, 4, 0, 3, Keys.Enter)
                 Assert.True(frm.acilisGrup.Visible)
                 frm.lokasyonlar.SelectedValue = 1
                 frm.miktar.Text = "7"
@@ -483,7 +541,9 @@ Public Class KartStokTests
                 ' Opening stock is entered once, on the new card only.
                 Assert.False(frm.acilisGrup.Visible)
             End Using
+            ' With the barcode and price typed into the grid.
             Assert.Equal(7D, CDec(dal.Degerver("SELECT MIKTAR FROM STOKMIKTAR WHERE LOKASYON = 1 AND BARKOD = '" & barkod & "'")))
+            Assert.Equal(3D, CDec(dal.Degerver("SELECT FIYAT FROM FISDETAY WHERE STOKID = " & stok)))
         Finally
             hareketleri_sil(dal, stok)
             dal.kaydet_Satir("DELETE FROM STOKBARKOD WHERE BARKOD = '" & barkod & "'")
