@@ -14,13 +14,22 @@ Public Class parametlerfRM
     Dim sTable As DataTable
     Private sdal As New DAL
     Private Tablo As String
+    Private yeniSatir As DataRow
 
     '////////////////////////////////Kaydet/////////////////////////////////////////
     Private Sub kaydet()
         Try
             ' Update uses the commands SqlCommandBuilder generated from the SELECT. Those need a
-            ' primary key or unique column in the table for edited and deleted rows.
+            ' primary key or unique column in the table for edited and deleted rows. The grid leaves
+            ' the row edited last open under Mono, so it is ended here; the empty row kept at the end
+            ' for a new one is left out.
+            Me.BindingContext(sTable).EndCurrentEdit()
+            yeniSatir.RejectChanges()
             sAdapter.Update(sTable)
+            ' Read back, so that the rows just added carry their ID for a later change or delete.
+            sTable.Clear()
+            sAdapter.Fill(sTable)
+            yeniSatir = sTable.Rows.Add()
             Using OtomatikMesaj
                 OtomatikMesaj.ekran_mesaji = "kayityapildi"
                 OtomatikMesaj.SES = False
@@ -68,6 +77,10 @@ Public Class parametlerfRM
         sdal.Kapat()
 
         grd.DataSource = sDs.Tables(Tablo)
+        ' Under Mono the grid's own new row of a bound table loses the row typed into it and adds
+        ' empty ones; a new row is typed into an empty row of the table kept at the end instead.
+        grd.AllowUserToAddRows = False
+        yeniSatir = sTable.Rows.Add()
         ' The first column is hidden whatever the table.
         grd.Columns(0).Visible = False
         For i = 1 To grd.ColumnCount - 1
@@ -112,6 +125,10 @@ Public Class parametlerfRM
             ' Reloads fiyat_isimleri after every click, even when the save failed.
             sdal.hastable_doldur("SELECT ID,AD FROM FIYATADLARI", fiyat_isimleri)
         End If
+    End Sub
+    Private Sub grd_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grd.CellEndEdit
+        ' the empty row typed into is kept as a new row, and another empty row follows it
+        If sTable.DefaultView(e.RowIndex).Row Is yeniSatir Then yeniSatir = sTable.Rows.Add()
     End Sub
     '////////////////////////////////////////Çıkış///////////////////////////////////////
     Private Sub kapat_Click(sender As System.Object, e As System.EventArgs) Handles kapat.Click

@@ -572,23 +572,33 @@ Public Class KartStokTests
     End Sub
 
     <Fact>
-    Public Sub stokListesi_urun_notlari_yemeknotlari_tablosuna_not_ekler()
+    Public Sub stokListesi_urun_notlari_not_ekler_degistirir_siler()
         Dim dal As New DAL, adi As String = isaret()
+        Dim sayi As String = dal.Degerver("SELECT COUNT(*) FROM YEMEKNOTLARI")
+        Dim sonuc As New List(Of Decimal)
         Try
             Using frm As New stokListesi
                 frm.Show()
                 Assert.True(modalda(Of parametlerfRM)(Sub() frm.URUNNOTLARI.PerformClick(),
                     Sub(p)
                         Assert.Equal("YEMEKNOTLARI", p.Tablosu)
-                        Dim tablo As DataTable = CType(p.grd.DataSource, DataTable)
-                        Dim satir As DataRow = tablo.NewRow
-                        satir("ADI") = adi
-                        satir("EKFIYAT") = 2
-                        tablo.Rows.Add(satir)
+                        ' a note and its price typed into the empty row at the end, then changed and deleted
+                        Dim satir As Integer = p.grd.Rows.Count - 1
+                        Hucreye_yaz(p.grd, 1, satir, adi)
+                        Hucreye_yaz(p.grd, 2, satir, "2.50")
+                        p.kayit.PerformClick()
+                        sonuc.Add(CDec(dal.Degerver("SELECT EKFIYAT FROM YEMEKNOTLARI WHERE ADI = '" & adi & "'")))
+                        sonuc.Add(CDec(dal.Degerver("SELECT COUNT(*) FROM YEMEKNOTLARI")))
+                        Hucreye_yaz(p.grd, 2, satir, "3")
+                        p.kayit.PerformClick()
+                        sonuc.Add(CDec(dal.Degerver("SELECT EKFIYAT FROM YEMEKNOTLARI WHERE ADI = '" & adi & "'")))
+                        p.grd.Rows(satir).Selected = True
+                        Cagir(p.grd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                         p.kayit.PerformClick()
                     End Sub))
             End Using
-            Assert.Equal(2D, CDec(dal.Degerver("SELECT EKFIYAT FROM YEMEKNOTLARI WHERE ADI = '" & adi & "'")))
+            Assert.Equal({2.5D, CDec(sayi) + 1, 3D}, sonuc)
+            Assert.Equal(sayi, dal.Degerver("SELECT COUNT(*) FROM YEMEKNOTLARI"))
         Finally
             dal.kaydet_Satir("DELETE FROM YEMEKNOTLARI WHERE ADI = '" & adi & "'")
         End Try

@@ -269,43 +269,35 @@ Public Class RaporAyarTests
     End Sub
 
     <Fact>
-    Public Sub parametreler_birim_ekler_degistirir_ve_siler()
+    Public Sub parametreler_her_kod_tablosunda_satir_ekler_degistirir_ve_siler()
         Dim saat As Windows.Forms.Timer = cevaplayici()
+        Dim tablolar() As String = {"PARABIRIMLERI", "ADISYONNOTLARI", "DEPARTMAN", "BIRIM", "IPTALSEBEPLARI"}
         Try
-            Using frm As New parametlerfRM With {.Tablosu = "BIRIM"}
-                frm.Show()
-                Dim tablo As DataTable = CType(frm.grd.DataSource, DataTable)
-                Dim yeni As DataRow = tablo.NewRow()
-                yeni("ADI") = isaret
-                tablo.Rows.Add(yeni)
-                frm.kayit.PerformClick()
-                Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM BIRIM WHERE ADI = '" & isaret & "'"))
-                frm.Close()
-            End Using
-            ' a new opening shows it; it is renamed, then deleted
-            Using frm As New parametlerfRM With {.Tablosu = "BIRIM"}
-                frm.Show()
-                Dim tablo As DataTable = CType(frm.grd.DataSource, DataTable)
-                tablo.Select("ADI = '" & isaret & "'")(0)("ADI") = isaret & "x"
-                frm.kayit.PerformClick()
-                Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM BIRIM WHERE ADI = '" & isaret & "x'"))
-                tablo.Select("ADI = '" & isaret & "x'")(0).Delete()
-                frm.kayit.PerformClick()
-                Assert.Equal("0", dal.Degerver("SELECT COUNT(*) FROM BIRIM WHERE ADI LIKE '" & isaret & "%'"))
-                Assert.DoesNotContain(dil_Sec.MsgBox_Mesaj(frm, "kayityapilamadi"), mesajlar)
-                frm.Close()
-            End Using
-            ' the other code tables of the settings show their rows in the same form
-            For Each ad As String In {"PARABIRIMLERI", "ADISYONNOTLARI", "DEPARTMAN", "FIYATADLARI", "IPTALSEBEPLARI"}
+            For Each ad As String In tablolar
+                Dim sayi As Integer = CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad))
                 Using frm As New parametlerfRM With {.Tablosu = ad}
                     frm.Show()
-                    Assert.Equal(CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)), CType(frm.grd.DataSource, DataTable).Rows.Count)
+                    ' typed into the empty row at the end, then changed and deleted in the same sitting
+                    Dim satir As Integer = frm.grd.Rows.Count - 1
+                    Hucreye_yaz(frm.grd, 1, satir, isaret)
+                    frm.kayit.PerformClick()
+                    Assert.Equal(sayi + 1, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
+                    Hucreye_yaz(frm.grd, 1, satir, isaret & "x")
+                    frm.kayit.PerformClick()
+                    Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM " & ad & " WHERE ADI = '" & isaret & "x'"))
+                    frm.grd.Rows(satir).Selected = True
+                    Cagir(frm.grd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                    frm.kayit.PerformClick()
+                    Assert.Equal(sayi, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
                     frm.Close()
                 End Using
             Next
+            Assert.DoesNotContain(dil_Sec.MsgBox_Mesaj(Nothing, "kayityapilamadi"), mesajlar)
         Finally
             saat.Stop()
-            dal.kaydet_Satir("DELETE FROM BIRIM WHERE ADI LIKE '" & isaret & "%'")
+            For Each ad As String In tablolar
+                dal.kaydet_Satir("DELETE FROM " & ad & " WHERE ADI LIKE '" & isaret & "%'")
+            Next
         End Try
     End Sub
 

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports IXVERA
 
-''' <summary>What the sales-screen and payment tests share: a handler of a form called by name, and a wait that keeps the forms' messages running.</summary>
+''' <summary>What the form tests share: a handler of a form called by name, a wait that keeps the forms' messages running and a grid cell typed into.</summary>
 Module SatisEkraniYardim
     Sub Cagir(ByVal nesne As Object, ByVal yontem As String, ParamArray ByVal degerler() As Object)
         nesne.GetType().GetMethod(yontem, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(nesne, degerler)
@@ -15,6 +15,14 @@ Module SatisEkraniYardim
             Threading.Thread.Sleep(20)
         End While
         Assert.True(kosul())
+    End Sub
+
+    ''' <summary>Types a value into a grid cell as a user does: the cell made current, its text typed, then Enter.</summary>
+    Sub Hucreye_yaz(ByVal grd As DataGridView, ByVal sutun As Integer, ByVal satir As Integer, ByVal deger As String)
+        grd.CurrentCell = grd(sutun, satir)
+        grd.BeginEdit(True)
+        grd.EditingControl.Text = deger
+        grd.EditingControl.PreProcessMessage(Message.Create(grd.EditingControl.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
     End Sub
 End Module
 
