@@ -19,6 +19,10 @@ Public Class promasyonFrm
                 ' to 5 that kayit_Click reads.
                 grd.AutoGenerateColumns = False
                 grd.DataSource = tablo
+                ' Under Mono the grid's own new row of a bound table loses the row typed into it and
+                ' adds empty ones; a promotion is typed into an empty row kept at the end instead.
+                grd.AllowUserToAddRows = False
+                tablo.Rows.Add()
 
                 Dim ID_tip As New DataGridViewTextBoxColumn
                 ID_tip.DataPropertyName = "ID"
@@ -89,6 +93,10 @@ Public Class promasyonFrm
         dil_Sec.dilSecimi(Me)
         gd_yap()
     End Sub
+    Private Sub grd_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grd.CellEndEdit
+        ' the empty row at the end typed into is kept, and another empty row follows it
+        If e.RowIndex = grd.Rows.Count - 1 Then CType(grd.DataSource, DataTable).Rows.Add()
+    End Sub
     Private Sub kayit_Click(sender As System.Object, e As System.EventArgs) Handles kayit.Click
         On Error Resume Next
         Dim i As Integer
@@ -99,8 +107,8 @@ Public Class promasyonFrm
 
         ' All rows are deleted first, then every grid row is inserted again.
         baglan.kaydet_Satir("DELETE FROM PROMASYON")
-        ' Count - 2 skips the blank new-row line at the bottom. With 3 rows, Count is 4 and the
-        ' loop runs 0 to 2. An empty grid inserts nothing.
+        ' Count - 2 skips the empty row kept at the bottom for a new promotion. With 3 rows, Count
+        ' is 4 and the loop runs 0 to 2. An empty grid inserts nothing.
         For i = 0 To grd.Rows.Count - 2
             hasdizi = New Hashtable
             ' The grid's ID value is not passed on; ID is always an empty string.

@@ -302,21 +302,36 @@ Public Class RaporAyarTests
     End Sub
 
     <Fact>
-    Public Sub promasyon_kaydi_satirlari_yeniden_yazar_ve_kaydedildi_der()
+    Public Sub promasyon_yeni_satirlari_ve_eskileri_bos_satirsiz_yeniden_yazar()
         Dim saat As Windows.Forms.Timer = cevaplayici()
         Dim eski As String = dal.kaydet_Satir_ver("INSERT INTO PROMASYON (TIP, TIPDEGER, KACADETE, BARKOD, FIYAT) VALUES ('" & dil_Sec.MsgBox_Mesaj(Nothing, "promasyon_0") & "', '1', 3, '" & isaret & "', 10); SELECT ID FROM PROMASYON WHERE ID = SCOPE_IDENTITY()")
         Try
+            Dim bos As String = dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL")
             Using frm As New promasyonFrm
                 frm.Show()
-                ' the grid's rows replace the table: the promotion comes back under a new ID
+                ' a quantity and a total promotion typed into the empty row at the end, as a user does
+                Dim satir As Integer = frm.grd.Rows.Count - 1
+                For Each tip As String In {"promasyon_1", "promasyon_0"}
+                    Hucreye_yaz(frm.grd, 1, satir, dil_Sec.MsgBox_Mesaj(frm, tip))
+                    Hucreye_yaz(frm.grd, 2, satir, "1")
+                    Hucreye_yaz(frm.grd, 3, satir, "2")
+                    Hucreye_yaz(frm.grd, 4, satir, isaret & tip)
+                    Hucreye_yaz(frm.grd, 5, satir, "5")
+                    satir += 1
+                Next
+                ' the grid's rows replace the table: the promotion there before comes back under a new ID
                 frm.kayit.PerformClick()
                 Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE BARKOD = '" & isaret & "' AND KACADETE = 3 AND FIYAT = 10 AND ID <> " & eski))
+                For Each tip As String In {"promasyon_1", "promasyon_0"}
+                    Assert.Equal(dil_Sec.MsgBox_Mesaj(frm, tip), dal.Degerver("SELECT TIP FROM PROMASYON WHERE BARKOD = '" & isaret & tip & "' AND KACADETE = 2 AND FIYAT = 5"))
+                Next
+                Assert.Equal(bos, dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL"))
                 Assert.Equal({dil_Sec.MsgBox_Mesaj(frm, "kayityapildi")}, mesajlar)
                 frm.Close()
             End Using
         Finally
             saat.Stop()
-            dal.kaydet_Satir("DELETE FROM PROMASYON WHERE BARKOD = '" & isaret & "'")
+            dal.kaydet_Satir("DELETE FROM PROMASYON WHERE BARKOD LIKE '" & isaret & "%'")
         End Try
     End Sub
 
