@@ -217,7 +217,9 @@ Errorhandler:
                 p3.Height = p3.Tag
                 p4.Visible = False
                 p4.Height = 0
-                Me.Width = 930
+                ' As wide as the photo's right edge: under Mono's font scaling that lies past the
+                ' designed 930.
+                Me.Width = resim.Right + Me.Width - Me.ClientSize.Width
                 resim.Visible = True
                 webcambtn.Visible = True
 
@@ -230,7 +232,7 @@ Errorhandler:
                 p3.Height = p3.Tag
                 p4.Visible = True
                 p4.Height = p4.Tag
-                Me.Width = 930
+                Me.Width = resim.Right + Me.Width - Me.ClientSize.Width
                 resim.Visible = True
                 webcambtn.Visible = True
             Case 3

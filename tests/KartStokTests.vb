@@ -683,6 +683,8 @@ Public Class KartStokTests
                 frm.carituru.SelectedValue = 1
                 frm.TextBox1.Text = dosya
                 Assert.NotNull(frm.resim.BackgroundImage)
+                ' the photo and the camera button lie inside the form, not cut off at its right
+                Assert.InRange(frm.webcambtn.Right, frm.resim.Left, frm.ClientSize.Width)
                 frm.kayit.PerformClick()
             End Using
             Using frm As New stokFRM
