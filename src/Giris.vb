@@ -424,10 +424,14 @@ Public Class giris
    Private Sub Label1_Click(sender As System.Object, e As System.EventArgs) Handles Label1.DoubleClick
       On Error Resume Next
       If GARSONEKRANI = False Then
-         If Me.WindowState = FormWindowState.Maximized Then
+         ' Under Mono a maximized window reads as Normal, so the bar is told by its height; and the
+         ' window manager keeps a maximized window's size while it is shown, so it is hidden meanwhile.
+         If Me.Height > 60 Then
             Dim ey As Integer = Me.Width
+            Me.Hide()
             Me.WindowState = FormWindowState.Normal
             Me.Height = 60 : Me.Width = 600 : Me.Top = 0 : Me.Left = ey - 600
+            Me.Show()
          Else
             Me.WindowState = FormWindowState.Maximized
          End If

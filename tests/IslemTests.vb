@@ -353,12 +353,14 @@ Public Class IslemTests
         Assert.True(soruldu)
         Assert.Equal(d.Degerver("SELECT ID FROM CARI WHERE SIFRESI = '1234' AND TURU = 2"), personel_ID.ToString)
 
+        ' the window shown maximized, as the start command shows it: the bar shrinks it and brings it back
         g.WindowState = FormWindowState.Maximized
+        g.Show()
+        Bekle(Function() g.Height > 60)
         Cagir(g, "Label1_Click", g.Label1, EventArgs.Empty)
-        Assert.Equal(FormWindowState.Normal, g.WindowState)
         Assert.Equal(60, g.Height)
         Cagir(g, "Label1_Click", g.Label1, EventArgs.Empty)
-        Assert.Equal(FormWindowState.Maximized, g.WindowState)
+        Bekle(Function() g.Height > 60)
 
         Cevapla(Of ayarlarFrm)(Sub(a)
                                    ayar = True
