@@ -269,62 +269,69 @@ Public Class RaporAyarTests
     End Sub
 
     <Fact>
-    Public Sub parametreler_birim_ekler_degistirir_ve_siler()
+    Public Sub parametreler_her_kod_tablosunda_satir_ekler_degistirir_ve_siler()
         Dim saat As Windows.Forms.Timer = cevaplayici()
+        Dim tablolar() As String = {"PARABIRIMLERI", "ADISYONNOTLARI", "DEPARTMAN", "BIRIM", "IPTALSEBEPLARI"}
         Try
-            Using frm As New parametlerfRM With {.Tablosu = "BIRIM"}
-                frm.Show()
-                Dim tablo As DataTable = CType(frm.grd.DataSource, DataTable)
-                Dim yeni As DataRow = tablo.NewRow()
-                yeni("ADI") = isaret
-                tablo.Rows.Add(yeni)
-                frm.kayit.PerformClick()
-                Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM BIRIM WHERE ADI = '" & isaret & "'"))
-                frm.Close()
-            End Using
-            ' a new opening shows it; it is renamed, then deleted
-            Using frm As New parametlerfRM With {.Tablosu = "BIRIM"}
-                frm.Show()
-                Dim tablo As DataTable = CType(frm.grd.DataSource, DataTable)
-                tablo.Select("ADI = '" & isaret & "'")(0)("ADI") = isaret & "x"
-                frm.kayit.PerformClick()
-                Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM BIRIM WHERE ADI = '" & isaret & "x'"))
-                tablo.Select("ADI = '" & isaret & "x'")(0).Delete()
-                frm.kayit.PerformClick()
-                Assert.Equal("0", dal.Degerver("SELECT COUNT(*) FROM BIRIM WHERE ADI LIKE '" & isaret & "%'"))
-                Assert.DoesNotContain(dil_Sec.MsgBox_Mesaj(frm, "kayityapilamadi"), mesajlar)
-                frm.Close()
-            End Using
-            ' the other code tables of the settings show their rows in the same form
-            For Each ad As String In {"PARABIRIMLERI", "ADISYONNOTLARI", "DEPARTMAN", "FIYATADLARI", "IPTALSEBEPLARI"}
+            For Each ad As String In tablolar
+                Dim sayi As Integer = CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad))
                 Using frm As New parametlerfRM With {.Tablosu = ad}
                     frm.Show()
-                    Assert.Equal(CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)), CType(frm.grd.DataSource, DataTable).Rows.Count)
+                    ' typed into the empty row at the end, then changed and deleted in the same sitting
+                    Dim satir As Integer = frm.grd.Rows.Count - 1
+                    Hucreye_yaz(frm.grd, 1, satir, isaret)
+                    frm.kayit.PerformClick()
+                    Assert.Equal(sayi + 1, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
+                    Hucreye_yaz(frm.grd, 1, satir, isaret & "x")
+                    frm.kayit.PerformClick()
+                    Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM " & ad & " WHERE ADI = '" & isaret & "x'"))
+                    frm.grd.Rows(satir).Selected = True
+                    Cagir(frm.grd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                    frm.kayit.PerformClick()
+                    Assert.Equal(sayi, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
                     frm.Close()
                 End Using
             Next
+            Assert.DoesNotContain(dil_Sec.MsgBox_Mesaj(Nothing, "kayityapilamadi"), mesajlar)
         Finally
             saat.Stop()
-            dal.kaydet_Satir("DELETE FROM BIRIM WHERE ADI LIKE '" & isaret & "%'")
+            For Each ad As String In tablolar
+                dal.kaydet_Satir("DELETE FROM " & ad & " WHERE ADI LIKE '" & isaret & "%'")
+            Next
         End Try
     End Sub
 
     <Fact>
-    Public Sub promasyon_kaydi_satirlari_yeniden_yazar_ve_kaydedildi_der()
+    Public Sub promasyon_yeni_satirlari_ve_eskileri_bos_satirsiz_yeniden_yazar()
         Dim saat As Windows.Forms.Timer = cevaplayici()
         Dim eski As String = dal.kaydet_Satir_ver("INSERT INTO PROMASYON (TIP, TIPDEGER, KACADETE, BARKOD, FIYAT) VALUES ('" & dil_Sec.MsgBox_Mesaj(Nothing, "promasyon_0") & "', '1', 3, '" & isaret & "', 10); SELECT ID FROM PROMASYON WHERE ID = SCOPE_IDENTITY()")
         Try
+            Dim bos As String = dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL")
             Using frm As New promasyonFrm
                 frm.Show()
-                ' the grid's rows replace the table: the promotion comes back under a new ID
+                ' a quantity and a total promotion typed into the empty row at the end, as a user does
+                Dim satir As Integer = frm.grd.Rows.Count - 1
+                For Each tip As String In {"promasyon_1", "promasyon_0"}
+                    Hucreye_yaz(frm.grd, 1, satir, dil_Sec.MsgBox_Mesaj(frm, tip))
+                    Hucreye_yaz(frm.grd, 2, satir, "1")
+                    Hucreye_yaz(frm.grd, 3, satir, "2")
+                    Hucreye_yaz(frm.grd, 4, satir, isaret & tip)
+                    Hucreye_yaz(frm.grd, 5, satir, "5")
+                    satir += 1
+                Next
+                ' the grid's rows replace the table: the promotion there before comes back under a new ID
                 frm.kayit.PerformClick()
                 Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE BARKOD = '" & isaret & "' AND KACADETE = 3 AND FIYAT = 10 AND ID <> " & eski))
+                For Each tip As String In {"promasyon_1", "promasyon_0"}
+                    Assert.Equal(dil_Sec.MsgBox_Mesaj(frm, tip), dal.Degerver("SELECT TIP FROM PROMASYON WHERE BARKOD = '" & isaret & tip & "' AND KACADETE = 2 AND FIYAT = 5"))
+                Next
+                Assert.Equal(bos, dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL"))
                 Assert.Equal({dil_Sec.MsgBox_Mesaj(frm, "kayityapildi")}, mesajlar)
                 frm.Close()
             End Using
         Finally
             saat.Stop()
-            dal.kaydet_Satir("DELETE FROM PROMASYON WHERE BARKOD = '" & isaret & "'")
+            dal.kaydet_Satir("DELETE FROM PROMASYON WHERE BARKOD LIKE '" & isaret & "%'")
         End Try
     End Sub
 
