@@ -59,21 +59,6 @@ Public Class KartStokTests
         Return goruldu
     End Function
 
-    ''' <summary>A click on a grid's cell as the mouse gives it.</summary>
-    Private Shared Sub hucreye_tikla(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer)
-        Dim yer As Rectangle = g.GetCellDisplayRectangle(sutun, satir, False)
-        GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, yer.X + 5, yer.Y + 5, 0)})
-    End Sub
-
-    ''' <summary>Fills a grid's cell as a user does: a click on it, the value typed (or chosen in a combo cell), then the key that ends it.</summary>
-    Private Shared Sub hucreye_gir(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer, ByVal deger As Object, ByVal tus As Keys)
-        hucreye_tikla(g, sutun, satir)
-        g.BeginEdit(True)
-        If TypeOf g.EditingControl Is ComboBox Then CType(g.EditingControl, ComboBox).SelectedValue = deger Else g.EditingControl.Text = deger.ToString
-        g.EditingControl.PreProcessMessage(Message.Create(g.EditingControl.Handle, &H100, New IntPtr(tus), IntPtr.Zero))
-        Application.DoEvents()
-    End Sub
-
     <Fact>
     Public Sub kart_musteri_acar_duzeltir_hareketliyken_silmez_sonra_siler()
         Dim dal As New DAL, adi As String = isaret()
@@ -655,12 +640,12 @@ Public Class KartStokTests
                         Assert.Equal("YEMEKNOTLARI", p.Tablosu)
                         ' a note and its price typed into the empty row at the end, then changed and deleted
                         Dim satir As Integer = p.grd.Rows.Count - 1
-                        Hucreye_yaz(p.grd, 1, satir, adi)
-                        Hucreye_yaz(p.grd, 2, satir, "2.50")
+                        hucreye_gir(p.grd, 1, satir, adi, Keys.Enter)
+                        hucreye_gir(p.grd, 2, satir, "2.50", Keys.Enter)
                         p.kayit.PerformClick()
                         sonuc.Add(CDec(dal.Degerver("SELECT EKFIYAT FROM YEMEKNOTLARI WHERE ADI = '" & adi & "'")))
                         sonuc.Add(CDec(dal.Degerver("SELECT COUNT(*) FROM YEMEKNOTLARI")))
-                        Hucreye_yaz(p.grd, 2, satir, "3")
+                        hucreye_gir(p.grd, 2, satir, "3", Keys.Enter)
                         p.kayit.PerformClick()
                         sonuc.Add(CDec(dal.Degerver("SELECT EKFIYAT FROM YEMEKNOTLARI WHERE ADI = '" & adi & "'")))
                         p.grd.Rows(satir).Selected = True

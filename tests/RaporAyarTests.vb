@@ -279,10 +279,10 @@ Public Class RaporAyarTests
                     frm.Show()
                     ' typed into the empty row at the end, then changed and deleted in the same sitting
                     Dim satir As Integer = frm.grd.Rows.Count - 1
-                    Hucreye_yaz(frm.grd, 1, satir, isaret)
+                    hucreye_gir(frm.grd, 1, satir, isaret, Keys.Enter)
                     frm.kayit.PerformClick()
                     Assert.Equal(sayi + 1, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
-                    Hucreye_yaz(frm.grd, 1, satir, isaret & "x")
+                    hucreye_gir(frm.grd, 1, satir, isaret & "x", Keys.Enter)
                     frm.kayit.PerformClick()
                     Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM " & ad & " WHERE ADI = '" & isaret & "x'"))
                     frm.grd.Rows(satir).Selected = True
@@ -312,11 +312,11 @@ Public Class RaporAyarTests
                 ' a quantity and a total promotion typed into the empty row at the end, as a user does
                 Dim satir As Integer = frm.grd.Rows.Count - 1
                 For Each tip As String In {"promasyon_1", "promasyon_0"}
-                    Hucreye_yaz(frm.grd, 1, satir, dil_Sec.MsgBox_Mesaj(frm, tip))
-                    Hucreye_yaz(frm.grd, 2, satir, "1")
-                    Hucreye_yaz(frm.grd, 3, satir, "2")
-                    Hucreye_yaz(frm.grd, 4, satir, isaret & tip)
-                    Hucreye_yaz(frm.grd, 5, satir, "5")
+                    hucreye_gir(frm.grd, 1, satir, dil_Sec.MsgBox_Mesaj(frm, tip), Keys.Enter)
+                    hucreye_gir(frm.grd, 2, satir, "1", Keys.Enter)
+                    hucreye_gir(frm.grd, 3, satir, "2", Keys.Enter)
+                    hucreye_gir(frm.grd, 4, satir, isaret & tip, Keys.Enter)
+                    hucreye_gir(frm.grd, 5, satir, "5", Keys.Enter)
                     satir += 1
                 Next
                 ' the grid's rows replace the table: the promotion there before comes back under a new ID

@@ -17,12 +17,19 @@ Module SatisEkraniYardim
         Assert.True(kosul())
     End Sub
 
-    ''' <summary>Types a value into a grid cell as a user does: the cell made current, its text typed, then Enter.</summary>
-    Sub Hucreye_yaz(ByVal grd As DataGridView, ByVal sutun As Integer, ByVal satir As Integer, ByVal deger As String)
-        grd.CurrentCell = grd(sutun, satir)
-        grd.BeginEdit(True)
-        grd.EditingControl.Text = deger
-        grd.EditingControl.PreProcessMessage(Message.Create(grd.EditingControl.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
+    ''' <summary>A click on a grid's cell as the mouse gives it.</summary>
+    Sub hucreye_tikla(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer)
+        Dim yer As Rectangle = g.GetCellDisplayRectangle(sutun, satir, False)
+        GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, yer.X + 5, yer.Y + 5, 0)})
+    End Sub
+
+    ''' <summary>Fills a grid's cell as a user does: a click on it, the value typed (or chosen in a combo cell bound to a list), then the key that ends it.</summary>
+    Sub hucreye_gir(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer, ByVal deger As Object, ByVal tus As Keys)
+        hucreye_tikla(g, sutun, satir)
+        g.BeginEdit(True)
+        If TypeOf g.EditingControl Is ComboBox AndAlso CType(g.EditingControl, ComboBox).DataSource IsNot Nothing Then CType(g.EditingControl, ComboBox).SelectedValue = deger Else g.EditingControl.Text = deger.ToString
+        g.EditingControl.PreProcessMessage(Message.Create(g.EditingControl.Handle, &H100, New IntPtr(tus), IntPtr.Zero))
+        Application.DoEvents()
     End Sub
 End Module
 
