@@ -211,7 +211,6 @@ Partial Public Class satisEkrani
         End If
 
         Dim masa_ve_lokasyon() As String
-        Dim secilenToplam As Decimal
         Using tahsil As New Tahsilat
             ' Tag 0 means no lines are selected, so the whole remaining balance is charged.
             ' Otherwise only the TOPLAM values of the selected lines are summed; for example,
@@ -219,15 +218,7 @@ Partial Public Class satisEkrani
             If CDbl(urunlerPaneli.Tag.ToString) = 0 Then
                 tahsil.toplam.Text = _yuvarla(D_urunler_kalan_toplam.ToString)
             Else
-                secilenToplam = 0
-                For Each ctrl As Control In urunlerPaneli.Controls
-                    Dim se As New satir
-                    se = CType(ctrl, satir)
-                    If se.secim Then
-                        secilenToplam = secilenToplam + CDbl(se.TOPLAM)
-                    End If
-                Next
-                tahsil.toplam.Text = _yuvarla(secilenToplam.ToString)
+                tahsil.toplam.Text = _yuvarla(secilenlerin_toplami().ToString)
             End If
             tahsil.tahsilText.Text = tahsil.toplam.Text
             tahsil.toplam.Tag = tahsil.toplam.Text
@@ -482,13 +473,17 @@ Partial Public Class satisEkrani
             ydz.yaz_adisyon("adisyonsecilen")
         End If
     End Sub
-    Private Sub adisyon_Yazdir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles adisyon_Yazdir.MouseDown
-        ' The selected lines' total, as odemeYap_Click works it out (used only when lines are selected).
-        Dim secilenToplam As Double = 0
+    ''' <summary>The sum of TOPLAM over the selected lines.</summary>
+    Private Function secilenlerin_toplami() As Decimal
+        Dim toplam As Decimal = 0
         For Each se As satir In urunlerPaneli.Controls
-            If se.secim Then secilenToplam += CDbl(se.TOPLAM)
+            If se.secim Then toplam = toplam + CDbl(se.TOPLAM)
         Next
-        adisyonu_yaz(secilenToplam)
+        Return toplam
+    End Function
+    Private Sub adisyon_Yazdir_Click(ByVal sender As Object, ByVal e As EventArgs) Handles adisyon_Yazdir.MouseDown
+        ' The selected lines' total is used only when lines are selected.
+        adisyonu_yaz(secilenlerin_toplami())
 
         adet.Focus()
     End Sub

@@ -362,9 +362,7 @@ Public Class KartStokTests
                 frm.Show()
                 ' As a user types: the barcode into the new row's cell, then Enter on the editing control.
                 frm.grd.CurrentCell = frm.grd.Rows(0).Cells(1)
-                frm.grd.BeginEdit(True)
-                frm.grd.EditingControl.Text = barkod
-                frm.grd.EditingControl.PreProcessMessage(Message.Create(frm.grd.EditingControl.Handle, &H100, New IntPtr(Keys.Enter), IntPtr.Zero))
+                hucreye_yaz(frm.grd, barkod, Keys.Enter)
                 Bekle(Function() adi.Equals(frm.grd.Rows(0).Cells(2).Value))
                 Assert.Equal(stok.ToString, frm.grd.Rows(0).Cells(0).Value)
                 Assert.Equal(1D, CDec(frm.grd.Rows(0).Cells(3).Value))

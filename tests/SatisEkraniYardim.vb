@@ -23,9 +23,14 @@ Module SatisEkraniYardim
         GetType(DataGridView).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, New Object() {New MouseEventArgs(MouseButtons.Left, 1, yer.X + 5, yer.Y + 5, 0)})
     End Sub
 
-    ''' <summary>Fills a grid's cell as a user does: a click on it, the value typed (or chosen in a combo cell bound to a list), then the key that ends it.</summary>
+    ''' <summary>Fills a grid's cell as a user does: a click on it, then hucreye_yaz.</summary>
     Sub hucreye_gir(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer, ByVal deger As Object, ByVal tus As Keys)
         hucreye_tikla(g, sutun, satir)
+        hucreye_yaz(g, deger, tus)
+    End Sub
+
+    ''' <summary>Edits the grid's current cell as a user does: the value typed (or chosen in a combo cell bound to a list), then the key that ends it.</summary>
+    Sub hucreye_yaz(ByVal g As DataGridView, ByVal deger As Object, ByVal tus As Keys)
         g.BeginEdit(True)
         If TypeOf g.EditingControl Is ComboBox AndAlso CType(g.EditingControl, ComboBox).DataSource IsNot Nothing Then CType(g.EditingControl, ComboBox).SelectedValue = deger Else g.EditingControl.Text = deger.ToString
         g.EditingControl.PreProcessMessage(Message.Create(g.EditingControl.Handle, &H100, New IntPtr(tus), IntPtr.Zero))
