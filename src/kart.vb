@@ -244,7 +244,8 @@ Errorhandler:
                 p3.Height = 0
                 p4.Visible = False
                 p4.Height = 0
-                Me.Width = 810
+                ' Up to the photo's left edge, which Mono's font scaling moves past the designed 810.
+                Me.Width = resim.Left + Me.Width - Me.ClientSize.Width
                 resim.Visible = False
                 webcambtn.Visible = False
             Case 4
@@ -256,7 +257,7 @@ Errorhandler:
                 p3.Height = 0
                 p4.Visible = False
                 p4.Height = 0
-                Me.Width = 810
+                Me.Width = resim.Left + Me.Width - Me.ClientSize.Width
                 resim.Visible = False
                 webcambtn.Visible = False
         End Select

@@ -19,6 +19,8 @@ Public Class parametlerfRM
     '////////////////////////////////Kaydet/////////////////////////////////////////
     Private Sub kaydet()
         Try
+            ' A value the column refuses stays open in its cell and nothing is saved until it is mended.
+            If Not grd.EndEdit() Then Throw New FormatException(grd.CurrentCell.OwningColumn.Name)
             ' Update uses the commands SqlCommandBuilder generated from the SELECT. Those need a
             ' primary key or unique column in the table for edited and deleted rows. The grid leaves
             ' the row edited last open under Mono, so it is ended here; the empty row kept at the end
@@ -128,7 +130,14 @@ Public Class parametlerfRM
     End Sub
     Private Sub grd_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grd.CellEndEdit
         ' the empty row typed into is kept as a new row, and another empty row follows it
-        If sTable.DefaultView(e.RowIndex).Row Is yeniSatir Then yeniSatir = sTable.Rows.Add()
+        If sTable.DefaultView(e.RowIndex).Row Is yeniSatir AndAlso Convert.ToString(grd(e.ColumnIndex, e.RowIndex).Value) <> "" Then yeniSatir = sTable.Rows.Add()
+    End Sub
+    Private Sub grd_KeyDown(sender As Object, e As KeyEventArgs) Handles grd.KeyDown
+        ' Delete leaves the empty row, the place for a new row, as it left the grid's own new row
+        If e.KeyCode <> Keys.Delete Then Exit Sub
+        For Each r As DataGridViewRow In grd.Rows
+            If CType(r.DataBoundItem, DataRowView).Row Is yeniSatir Then r.Selected = False
+        Next
     End Sub
     '////////////////////////////////////////Çıkış///////////////////////////////////////
     Private Sub kapat_Click(sender As System.Object, e As System.EventArgs) Handles kapat.Click

@@ -95,7 +95,11 @@ Public Class promasyonFrm
     End Sub
     Private Sub grd_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grd.CellEndEdit
         ' the empty row at the end typed into is kept, and another empty row follows it
-        If e.RowIndex = grd.Rows.Count - 1 Then CType(grd.DataSource, DataTable).Rows.Add()
+        If e.RowIndex = grd.Rows.Count - 1 AndAlso Convert.ToString(grd(e.ColumnIndex, e.RowIndex).Value) <> "" Then CType(grd.DataSource, DataTable).Rows.Add()
+    End Sub
+    Private Sub grd_KeyDown(sender As Object, e As KeyEventArgs) Handles grd.KeyDown
+        ' Delete leaves the empty row at the end, the place for a new promotion, as it left the grid's own new row
+        If e.KeyCode = Keys.Delete Then grd.Rows(grd.Rows.Count - 1).Selected = False
     End Sub
     Private Sub kayit_Click(sender As System.Object, e As System.EventArgs) Handles kayit.Click
         On Error Resume Next

@@ -477,6 +477,8 @@ Partial Public Class satisEkrani
 
                         mktr = mktr - CDbl(reader("KACADETE").ToString)
 
+                        ' The count typed for the product is not the bonus line's.
+                        adetbtn.Text = ""
                         ' Passing True here lets the bonus barcode check its own promotions
                         ' recursively. Its line is marked "*", so it stays when the total
                         ' promotions' "**" lines are removed below.

@@ -580,10 +580,16 @@ Public Class stokFRM
         Err.Clear()
     End Sub
 
+    Private Sub bgrd_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles bgrd.KeyDown
+        ' Delete leaves the blank last row, the place for a new barcode, as it left the grid's own new row.
+        If e.KeyCode = Keys.Delete Then bgrd.Rows(bgrd.Rows.Count - 1).Selected = False
+    End Sub
+
     Private Sub bgrd_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles bgrd.CellEndEdit
         On Error Resume Next
-        ' Typing into the blank last row keeps a blank row after it (see gd_yap).
-        If e.RowIndex = bgrd.Rows.Count - 1 Then dv.Table.Rows.Add()
+        ' Typing into the blank last row keeps a blank row after it (see gd_yap); the unit, which
+        ' every row is given anyway, is not typing.
+        If e.RowIndex = bgrd.Rows.Count - 1 AndAlso e.ColumnIndex <> 2 AndAlso Convert.ToString(bgrd(e.ColumnIndex, e.RowIndex).Value) <> "" Then dv.Table.Rows.Add()
         Dim barkod_geldi As String = bgrd.Rows(e.RowIndex).Cells(3).Value.ToString
         Dim sql_text As String = ""
         ' A missing or non-numeric unit falls back to unit ID 1.
@@ -654,6 +660,13 @@ Public Class stokFRM
     Private Sub bgrd_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles bgrd.EditingControlShowing
         ' Runs each time an editing control is shown, routing its key presses through numeric_tus.
         AddHandler e.Control.KeyPress, AddressOf numeric_tus
+        ' Under Mono the unit combo's edit cannot be committed (see bgrd_DataError) and takes the
+        ' next click: the unit is written when its list closes.
+        If TypeOf e.Control Is ComboBox Then RemoveHandler CType(e.Control, ComboBox).DropDownClosed, AddressOf birim_secildi : AddHandler CType(e.Control, ComboBox).DropDownClosed, AddressOf birim_secildi
+    End Sub
+
+    Private Sub birim_secildi(ByVal sender As Object, ByVal e As EventArgs)
+        If bgrd.IsCurrentCellInEditMode Then bgrd.CurrentCell.Value = CType(sender, ComboBox).SelectedValue : bgrd.CancelEdit()
     End Sub
 
     Public Sub numeric_tus(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)

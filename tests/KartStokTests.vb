@@ -94,6 +94,27 @@ Public Class KartStokTests
         End Try
     End Sub
 
+    <Theory>
+    <InlineData(3)>
+    <InlineData(4)>
+    Public Sub kart_masraf_ve_banka_turu_her_kutuyu_ve_kaydeti_formun_icinde_gosterir(ByVal tur As Integer)
+        Using frm As New kart
+            frm.Show()
+            frm.yeni.PerformClick()
+            frm.carituru.SelectedValue = tur
+            Application.DoEvents()
+            Dim gorunenler = tum_alt_kontroller(frm).Where(Function(c) c.Visible)
+            Assert.Contains(frm.kayit, gorunenler)
+            For Each c As Control In gorunenler
+                Assert.InRange(frm.RectangleToClient(c.RectangleToScreen(c.ClientRectangle)).Right, 0, frm.ClientSize.Width)
+            Next
+        End Using
+    End Sub
+
+    Private Shared Function tum_alt_kontroller(ByVal ana As Control) As IEnumerable(Of Control)
+        Return ana.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(tum_alt_kontroller(c)))
+    End Function
+
     <Fact>
     Public Sub kart_personel_dort_haneli_benzersiz_sifre_ister()
         Dim dal As New DAL, adi As String = isaret()
@@ -236,8 +257,20 @@ Public Class KartStokTests
                         hucreye_gir(frm.bgrd, i + 2, satir, degerler(i), If(i = 7, Keys.Enter, Keys.Tab))
                     Next
                 Next
-                ' A click into the blank last row adds no line.
-                hucreye_tikla(frm.bgrd, 3, frm.bgrd.Rows.Count - 1)
+                ' A click into the blank last row, F2 and Esc there, its unit list opened and closed
+                ' (the next click then goes to its cell), and Delete on the row add no line and delete none.
+                Dim bos As Integer = frm.bgrd.Rows.Count - 1
+                hucreye_gir(frm.bgrd, 3, bos, "", Keys.Escape)
+                hucreye_tikla(frm.bgrd, 2, bos)
+                frm.bgrd.BeginEdit(True)
+                CType(frm.bgrd.EditingControl, ComboBox).DroppedDown = True
+                CType(frm.bgrd.EditingControl, ComboBox).DroppedDown = False
+                hucreye_tikla(frm.bgrd, 3, 0)
+                Assert.Equal(New Point(3, 0), frm.bgrd.CurrentCellAddress)
+                Assert.Equal(bos + 1, frm.bgrd.Rows.Count)
+                frm.bgrd.Rows(bos).Selected = True
+                Cagir(frm.bgrd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                Assert.Equal(bos + 1, frm.bgrd.Rows.Count)
                 frm.kayit.PerformClick()
                 id = frm.idisi.Text
                 Assert.True(IsNumeric(id))

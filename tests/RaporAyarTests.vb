@@ -277,8 +277,16 @@ Public Class RaporAyarTests
                 Dim sayi As Integer = CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad))
                 Using frm As New parametlerfRM With {.Tablosu = ad}
                     frm.Show()
-                    ' typed into the empty row at the end, then changed and deleted in the same sitting
+                    ' the empty row at the end entered and left untyped (F2 then Esc, then Tab) and
+                    ' Delete on it: it stays the only empty row
                     Dim satir As Integer = frm.grd.Rows.Count - 1
+                    hucreye_gir(frm.grd, 1, satir, "", Keys.Escape)
+                    hucreye_gir(frm.grd, 1, satir, "", Keys.Tab)
+                    Assert.Equal(satir + 1, frm.grd.Rows.Count)
+                    frm.grd.Rows(satir).Selected = True
+                    Cagir(frm.grd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                    Assert.Equal(satir + 1, frm.grd.Rows.Count)
+                    ' typed into the empty row at the end, then changed and deleted in the same sitting
                     hucreye_gir(frm.grd, 1, satir, isaret, Keys.Enter)
                     frm.kayit.PerformClick()
                     Assert.Equal(sayi + 1, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
@@ -302,6 +310,38 @@ Public Class RaporAyarTests
     End Sub
 
     <Fact>
+    Public Sub parametreler_reddedilen_degerle_kaydetmez_duzeltilince_kaydeder()
+        Dim saat As Windows.Forms.Timer = cevaplayici()
+        Dim hatalar As New List(Of String)
+        Dim hata_yakala As ThreadExceptionEventHandler = Sub(s, e) hatalar.Add(e.Exception.ToString)
+        AddHandler Application.ThreadException, hata_yakala
+        Try
+            Using frm As New parametlerfRM With {.Tablosu = "DEPARTMAN"}
+                frm.Show()
+                Dim satir As Integer = frm.grd.Rows.Count - 1
+                hucreye_gir(frm.grd, 1, satir, isaret, Keys.Tab)
+                ' KDV abc is refused and left in its cell: Kaydet stores nothing, the grid takes focus again
+                hucreye_gir(frm.grd, 2, satir, "abc", Keys.Enter)
+                frm.kayit.PerformClick()
+                Cagir(frm.grd, "OnLostFocus", EventArgs.Empty)
+                Cagir(frm.grd, "OnGotFocus", EventArgs.Empty)
+                Assert.Equal("0", dal.Degerver("SELECT COUNT(*) FROM DEPARTMAN WHERE ADI = '" & isaret & "'"))
+                Assert.Equal({dil_Sec.MsgBox_Mesaj(Nothing, "kayityapilamadi")}, mesajlar)
+                ' mended, it is saved
+                hucreye_yaz(frm.grd, "18", Keys.Enter)
+                frm.kayit.PerformClick()
+                Assert.Equal("18", dal.Degerver("SELECT KDV FROM DEPARTMAN WHERE ADI = '" & isaret & "'"))
+                frm.Close()
+            End Using
+            Assert.Empty(hatalar)
+        Finally
+            saat.Stop()
+            RemoveHandler Application.ThreadException, hata_yakala
+            dal.kaydet_Satir("DELETE FROM DEPARTMAN WHERE ADI = '" & isaret & "'")
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub promasyon_yeni_satirlari_ve_eskileri_bos_satirsiz_yeniden_yazar()
         Dim saat As Windows.Forms.Timer = cevaplayici()
         Dim eski As String = dal.kaydet_Satir_ver("INSERT INTO PROMASYON (TIP, TIPDEGER, KACADETE, BARKOD, FIYAT) VALUES ('" & dil_Sec.MsgBox_Mesaj(Nothing, "promasyon_0") & "', '1', 3, '" & isaret & "', 10); SELECT ID FROM PROMASYON WHERE ID = SCOPE_IDENTITY()")
@@ -309,8 +349,17 @@ Public Class RaporAyarTests
             Dim bos As String = dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL")
             Using frm As New promasyonFrm
                 frm.Show()
-                ' a quantity and a total promotion typed into the empty row at the end, as a user does
+                ' the empty row's TIP combo opened and left without a choice, and Delete on the row:
+                ' it stays the only empty row
                 Dim satir As Integer = frm.grd.Rows.Count - 1
+                hucreye_tikla(frm.grd, 1, satir)
+                frm.grd.BeginEdit(True)
+                hucreye_tikla(frm.grd, 2, 0)
+                Assert.Equal(satir + 1, frm.grd.Rows.Count)
+                frm.grd.Rows(satir).Selected = True
+                Cagir(frm.grd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+                Assert.Equal(satir + 1, frm.grd.Rows.Count)
+                ' a quantity and a total promotion typed into the empty row at the end, as a user does
                 For Each tip As String In {"promasyon_1", "promasyon_0"}
                     hucreye_gir(frm.grd, 1, satir, dil_Sec.MsgBox_Mesaj(frm, tip), Keys.Enter)
                     hucreye_gir(frm.grd, 2, satir, "1", Keys.Enter)

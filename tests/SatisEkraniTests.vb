@@ -229,6 +229,14 @@ Public Class SatisEkraniTests
             Assert.Equal(1.0, CDbl(Satirlar()(2).FIYAT))
             Assert.Equal("21.00", f.urunler_toplam.Text)
             Assert.Equal("2.10", f.urunler_iskonto_toplam.Text)
+
+            ' On a new ticket, 4 typed on the keypad before a Çay: two Simits of 1 at 1.00 each.
+            f.yeni_ekran()
+            For Each t As String In {"4", "*"}
+                Bas("tuslar_Click", f.tuslar.Controls.OfType(Of Button)().Single(Function(b) b.Text = t))
+            Next
+            Okut(Barkod("A"))
+            Assert.Equal({"Test Çay 4 10", "*Test Simit 1 1", "*Test Simit 1 1"}, Satirlar().Select(Function(s) s.ADI.ToString & " " & CDbl(s.MIKTAR) & " " & CDbl(s.FIYAT)).ToArray())
         Finally
             d.kaydet_Satir("DELETE FROM PROMASYON WHERE ID IN (" & promo & ", " & adet & ")")
         End Try
