@@ -83,6 +83,8 @@ Public Class promasyonFrm
                 fiyat.DefaultCellStyle.Format = "0.00"
                 fiyat.DefaultCellStyle.NullValue = "0.00"
                 Me.grd.Columns.Add(fiyat)
+                ' A sort would move the empty last row away from the end, where it is looked for.
+                For Each c As DataGridViewColumn In grd.Columns : c.SortMode = DataGridViewColumnSortMode.NotSortable : Next
 
         Finally
             baglan.Kapat()

@@ -543,6 +543,8 @@ Public Class stokFRM
             alisFiyatlCol.DefaultCellStyle.NullValue = "0.00"
             alisFiyatlCol.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
             bgrd.Columns.Add(alisFiyatlCol)
+            ' A sort would move the blank last row away from the end, where it is looked for.
+            For Each c As DataGridViewColumn In bgrd.Columns : c.SortMode = DataGridViewColumnSortMode.NotSortable : Next
 
             ' dv wraps the freshly loaded source. It must be rebuilt on every reload because
             ' callers add rows to its table. The grid has no new row of its own (under Mono a

@@ -271,6 +271,8 @@ Public Class KartStokTests
                 frm.bgrd.Rows(bos).Selected = True
                 Cagir(frm.bgrd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                 Assert.Equal(bos + 1, frm.bgrd.Rows.Count)
+                ' A click on the barcode column's header leaves the blank row at the end.
+                Cagir(frm.bgrd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(3, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
                 frm.kayit.PerformClick()
                 id = frm.idisi.Text
                 Assert.True(IsNumeric(id))

@@ -368,7 +368,9 @@ Public Class RaporAyarTests
                     hucreye_gir(frm.grd, 5, satir, "5", Keys.Enter)
                     satir += 1
                 Next
-                ' the grid's rows replace the table: the promotion there before comes back under a new ID
+                ' a click on a column header leaves the empty row at the end; the grid's rows replace the
+                ' table: the promotion there before comes back under a new ID
+                Cagir(frm.grd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(2, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
                 frm.kayit.PerformClick()
                 Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE BARKOD = '" & isaret & "' AND KACADETE = 3 AND FIYAT = 10 AND ID <> " & eski))
                 For Each tip As String In {"promasyon_1", "promasyon_0"}
