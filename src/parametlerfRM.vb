@@ -89,6 +89,9 @@ Public Class parametlerfRM
             ' Integer division, e.g. width 821 with 3 columns: 821\2 - 90\2 = 410 - 45 = 365 per
             ' column. With one column the loop never runs, so no divide by zero.
             grd.Columns(i).Width = grd.Width \ 2 - (90 \ (grd.ColumnCount - 1))
+            ' A sort would move the empty row, and Mono's grid loses its current cell when the next
+            ' empty row is added into a sorted view.
+            grd.Columns(i).SortMode = DataGridViewColumnSortMode.NotSortable
 
         Next
 

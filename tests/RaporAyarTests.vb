@@ -286,7 +286,9 @@ Public Class RaporAyarTests
                     frm.grd.Rows(satir).Selected = True
                     Cagir(frm.grd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                     Assert.Equal(satir + 1, frm.grd.Rows.Count)
-                    ' typed into the empty row at the end, then changed and deleted in the same sitting
+                    ' typed into the empty row at the end after a click on the column header, then changed
+                    ' and deleted in the same sitting
+                    Cagir(frm.grd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(1, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
                     hucreye_gir(frm.grd, 1, satir, isaret, Keys.Enter)
                     frm.kayit.PerformClick()
                     Assert.Equal(sayi + 1, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
