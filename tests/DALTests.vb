@@ -213,14 +213,7 @@ Public Class DALTests
         Try
             genleDegiskenler.personel_ID = 0
             Dim ana As New giris
-            Dim saat As New Timer With {.Interval = 100}
-            AddHandler saat.Tick, Sub()
-                                      Dim giris_ekrani As sifre = Application.OpenForms.OfType(Of sifre)().FirstOrDefault(Function(f) f.Visible AndAlso Not f.InvokeRequired)
-                                      If giris_ekrani Is Nothing Then Exit Sub
-                                      giris_ekrani.sifreText.Text = "1234"
-                                      giris_ekrani.okbtn.PerformClick()
-                                  End Sub
-            saat.Start()
+            Dim saat As Timer = oturum_acan()
             Dim bitis As Date = Now.AddSeconds(60)
             While genleDegiskenler.personel_ID = 0 AndAlso Now < bitis : Application.DoEvents() : Threading.Thread.Sleep(20) : End While
             saat.Stop()

@@ -134,21 +134,6 @@ Public Class ReportChartTests
         End Try
     End Sub
 
-    ''' <summary>Logs in with the seed staff password (README) whenever the login screen is up.</summary>
-    Private Shared Function oturum_acan() As Timer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               For Each f As sifre In Application.OpenForms.OfType(Of sifre)().ToList()
-                                   If f.Visible AndAlso Not f.InvokeRequired Then
-                                       f.sifreText.Text = "1234"
-                                       f.okbtn.PerformClick()
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return t
-    End Function
-
     ''' <summary>The table behind the main window's payment-type pie (Chart2), as mWorker1 fills it.</summary>
     Private Shared Function odeme_grafigi(ByVal g As giris) As DataTable
         Dim bitti As Boolean = False

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports IXVERA
 
-''' <summary>What the form tests share: a handler of a form called by name, a wait that keeps the forms' messages running and a grid cell typed into.</summary>
+''' <summary>What the form tests share: a handler of a form called by name, a wait that keeps the forms' messages running, the staff login answered and a grid cell typed into.</summary>
 Module SatisEkraniYardim
     Sub Cagir(ByVal nesne As Object, ByVal yontem As String, ParamArray ByVal degerler() As Object)
         nesne.GetType().GetMethod(yontem, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(nesne, degerler)
@@ -16,6 +16,21 @@ Module SatisEkraniYardim
         End While
         Assert.True(kosul())
     End Sub
+
+    ''' <summary>Logs in with the seed staff password (README) whenever the login screen is up.</summary>
+    Function oturum_acan() As Timer
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               For Each f As sifre In Application.OpenForms.OfType(Of sifre)().ToList()
+                                   If f.Visible AndAlso Not f.InvokeRequired Then
+                                       f.sifreText.Text = "1234"
+                                       f.okbtn.PerformClick()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
 
     ''' <summary>A click on a grid's cell as the mouse gives it.</summary>
     Sub hucreye_tikla(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer)

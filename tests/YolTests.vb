@@ -26,18 +26,11 @@ Public Class YolTests
     Public Sub Yedek_bak_dosyasini_bulur_ve_sikistirir()
         ' yedek_al writes on the main form's exit button: start-up through giris, the seed staff
         ' account answering the password
-        Dim saat As New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler saat.Tick, Sub()
-                                  Dim giris_ekrani As sifre = Application.OpenForms.OfType(Of sifre)().FirstOrDefault(Function(f) f.Visible AndAlso Not f.InvokeRequired)
-                                  If giris_ekrani Is Nothing Then Exit Sub
-                                  giris_ekrani.sifreText.Text = "1234"
-                                  giris_ekrani.okbtn.PerformClick()
-                              End Sub
         ' the password is asked when the pictures are fetched, back on this thread
         Dim onceki_baglam As SynchronizationContext = SynchronizationContext.Current
         SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
         genleDegiskenler.personel_ID = 0
-        saat.Start()
+        Dim saat As Windows.Forms.Timer = oturum_acan()
         Dim ana As giris = Global.IXVERA.My.MyProject.Forms.giris
         Dim bitis As Date = Now.AddSeconds(60)
         While genleDegiskenler.personel_ID = 0 AndAlso Now < bitis : Application.DoEvents() : Thread.Sleep(20) : End While
