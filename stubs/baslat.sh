@@ -39,14 +39,17 @@ case "${1:-program}" in
     # each test class in a test host of its own: the forms, their default instances and the
     # dialogs one class leaves behind cannot reach the next (a test left waiting on a dialog ends
     # its class after 15 minutes instead of holding CI)
-    rc=0; gecen=0; kalan=0; sonuc=$(mktemp)
+    rc=0; gecen=0; kalan=0; durdurulan=""; sonuc=$(mktemp)
     for sinif in $(grep -ho "^Public Class [A-Za-z]*Tests$" "$kok"/tests/*.vb | awk '{print $3}'); do
       timeout 900 dotnet test "$kok/tests/IXVERA.Tests.vbproj" --no-build --filter "FullyQualifiedName~IXVERA.Tests.$sinif." 2>&1 | tee "$sonuc"
-      [ "${PIPESTATUS[0]}" = 0 ] || rc=1
+      durum=${PIPESTATUS[0]}
+      [ "$durum" = 0 ] || rc=1
       g=$(grep -oE 'Passed: +[0-9]+' "$sonuc" | tail -1 | grep -oE '[0-9]+'); k=$(grep -oE 'Failed: +[0-9]+' "$sonuc" | tail -1 | grep -oE '[0-9]+')
       gecen=$((gecen + ${g:-0})); kalan=$((kalan + ${k:-0}))
+      # a host stopped by the timeout prints no count: its class counts as one failed
+      [ "$durum" = 124 ] && { kalan=$((kalan + 1)); durdurulan="$durdurulan $sinif"; }
     done
-    echo "$gecen passed, $kalan failed"
+    echo "$gecen passed, $kalan failed${durdurulan:+ (stopped after 15 minutes:$durdurulan)}"
     exit $rc
     ;;
   program)

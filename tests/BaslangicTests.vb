@@ -22,7 +22,7 @@ Public Class BaslangicTests
         Dim girisSoruldu As Boolean = False
         Dim saat As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler saat.Tick, Sub()
-                                  Dim giris_ekrani As sifre = Application.OpenForms.OfType(Of sifre)().FirstOrDefault(Function(f) f.Visible AndAlso Not f.InvokeRequired)
+                                  Dim giris_ekrani As sifre = Application.OpenForms.OfType(Of sifre)().FirstOrDefault(Function(f) Not f.InvokeRequired AndAlso acildi(f))
                                   If giris_ekrani Is Nothing Then Exit Sub
                                   girisSoruldu = True
                                   giris_ekrani.sifreText.Text = "1234"

@@ -31,7 +31,7 @@ Public Class CihazTests
         Dim saat As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler saat.Tick, Sub()
                                   For Each f As OtomatikMesaj In Application.OpenForms.OfType(Of OtomatikMesaj)().ToList()
-                                      If f.Visible Then mesajlar.Add(f.ekran_mesaji & " " & f.ek_masaj) : f.Close()
+                                      If acildi(f) Then mesajlar.Add(f.ekran_mesaji & " " & f.ek_masaj) : f.Close()
                                   Next
                               End Sub
         saat.Start()

@@ -201,7 +201,7 @@ Public Class ServisTests
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If TypeOf f Is mesajBoxfrm Then
+                                   If TypeOf f Is mesajBoxfrm AndAlso acildi(f) Then
                                        t.Stop()
                                        CType(f.Controls.Find("okbtn", True)(0), Button).PerformClick()
                                        Exit For

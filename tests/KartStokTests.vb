@@ -26,7 +26,7 @@ Public Class KartStokTests
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If TypeOf f Is mesajBoxfrm AndAlso f.Visible Then
+                                   If TypeOf f Is mesajBoxfrm AndAlso acildi(f) Then
                                        t.Stop()
                                        CType(f.Controls.Find("okbtn", True)(0), Button).PerformClick()
                                        Exit For
@@ -43,7 +43,7 @@ Public Class KartStokTests
         Dim goruldu As Boolean = False
         Dim saat As New Timer With {.Interval = 200}
         AddHandler saat.Tick, Sub()
-                                  Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Modal)
+                                  Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) acildi(x) AndAlso x.Modal)
                                   If f Is Nothing Then Exit Sub
                                   saat.Stop()
                                   goruldu = True

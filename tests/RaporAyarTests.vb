@@ -22,7 +22,7 @@ Public Class RaporAyarTests
         Dim saat As New Windows.Forms.Timer With {.Interval = 100}
         AddHandler saat.Tick, Sub()
                                   For Each acik As Form In Application.OpenForms.Cast(Of Form)().ToList()
-                                      If acik.InvokeRequired OrElse Not acik.Visible OrElse Not acik.Modal Then Continue For
+                                      If acik.InvokeRequired OrElse Not acildi(acik) OrElse Not acik.Modal Then Continue For
                                       If TypeOf acik Is OtomatikMesaj Then
                                           mesajlar.Add(CType(acik, OtomatikMesaj).ekran_mesaji.ToString)
                                           acik.Close()

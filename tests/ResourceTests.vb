@@ -18,10 +18,10 @@ Public Class ResourceTests
         AddHandler kapatici.Tick, Sub()
                                       For Each acik As Form In Application.OpenForms.Cast(Of Form)().ToList()
                                           If acik.InvokeRequired Then Continue For
-                                          If TypeOf acik Is sifre AndAlso acik.Visible Then
+                                          If TypeOf acik Is sifre AndAlso acildi(acik) Then
                                               CType(acik, sifre).sifreText.Text = "1234"
                                               CType(acik, sifre).okbtn.PerformClick()
-                                          ElseIf acik.Modal Then
+                                          ElseIf acik.Modal AndAlso acildi(acik) Then
                                               acik.Close()
                                           End If
                                       Next

@@ -17,12 +17,21 @@ Module SatisEkraniYardim
         Assert.True(kosul())
     End Sub
 
+    ''' <summary>
+    ''' True once the form is on screen and its Load has ended, the moment a user can answer it: Mono
+    ''' raises Shown right after Load and notes it in the form's field shown_raised. A timer that
+    ''' answers a dialog before that may tick in a DoEvents of its Load, before its controls exist.
+    ''' </summary>
+    Function acildi(ByVal frm As Form) As Boolean
+        Return frm.Visible AndAlso CBool(GetType(Form).GetField("shown_raised", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm))
+    End Function
+
     ''' <summary>Logs in with the seed staff password (README) whenever the login screen is up.</summary>
     Function oturum_acan() As Timer
         Dim t As New Timer With {.Interval = 100}
         AddHandler t.Tick, Sub()
                                For Each f As sifre In Application.OpenForms.OfType(Of sifre)().ToList()
-                                   If f.Visible AndAlso Not f.InvokeRequired Then
+                                   If Not f.InvokeRequired AndAlso acildi(f) Then
                                        f.sifreText.Text = "1234"
                                        f.okbtn.PerformClick()
                                    End If
@@ -132,12 +141,12 @@ Public MustInherit Class SatisEkraniTabani
         Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Enter))
     End Sub
 
-    ''' <summary>Answers the next dialog of type T once it is shown (its modal loop runs the timer).</summary>
+    ''' <summary>Answers the next dialog of type T once it has loaded and is shown (its modal loop runs the timer).</summary>
     Protected Sub Cevapla(Of T As Form)(ByVal islem As Action(Of T))
         Dim z As New Timer With {.Interval = 100}
         bekleyenler.Add(z)
         AddHandler z.Tick, Sub()
-                               Dim acik As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                               Dim acik As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) acildi(x))
                                If acik IsNot Nothing Then
                                    z.Stop()
                                    islem(acik)
