@@ -114,7 +114,8 @@ Partial Public Class satisEkrani
 
             End If
             _dr.Close()
-            toplam_al()
+            ' The totals, and the total promotions they reach, as after a change to the lines.
+            promasyon_bak(0, 0)
         End If
 
         adet.Focus()
@@ -415,6 +416,7 @@ Partial Public Class satisEkrani
         _urunIndirimleri = 0
         _altIndirimler = 0
         _GeciciIndirim = 0
+        _altPromasyon_Indirimi = 0
 
         _okunan_barkod = ""
         AdetText = ""

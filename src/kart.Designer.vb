@@ -770,7 +770,7 @@ Partial Class kart
         '
         Me.TextBox6.Font = New System.Drawing.Font("Arial", 18.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.TextBox6.Location = New System.Drawing.Point(207, 43)
-        Me.TextBox6.MaxLength = 20
+        Me.TextBox6.MaxLength = 34
         Me.TextBox6.Name = "TextBox6"
         Me.TextBox6.Size = New System.Drawing.Size(590, 35)
         Me.TextBox6.TabIndex = 12

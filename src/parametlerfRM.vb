@@ -20,7 +20,7 @@ Public Class parametlerfRM
     Private Sub kaydet()
         Try
             ' A value the column refuses stays open in its cell and nothing is saved until it is mended.
-            If Not grd.EndEdit() Then Throw New FormatException(grd.CurrentCell.OwningColumn.Name)
+            If Not grd.EndEdit() AndAlso grd.IsCurrentCellInEditMode Then Throw New FormatException(grd.CurrentCell.OwningColumn.Name)
             ' Update uses the commands SqlCommandBuilder generated from the SELECT. Those need a
             ' primary key or unique column in the table for edited and deleted rows. The grid leaves
             ' the row edited last open under Mono, so it is ended here; the empty row kept at the end
@@ -134,6 +134,14 @@ Public Class parametlerfRM
     Private Sub grd_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grd.CellEndEdit
         ' the empty row typed into is kept as a new row, and another empty row follows it
         If sTable.DefaultView(e.RowIndex).Row Is yeniSatir AndAlso Convert.ToString(grd(e.ColumnIndex, e.RowIndex).Value) <> "" Then yeniSatir = sTable.Rows.Add()
+    End Sub
+    Private Sub bos_duzenlemeyi_bitir(sender As Object, e As EventArgs) Handles grd.MouseDown, grd.DataError
+        ' Mono hands an empty edit to a number column's converter, which refuses it and keeps the edit
+        ' open, losing the click that ends it: an empty edit ends as an empty value, as in the
+        ' framework the form was made for, before the click is taken.
+        If grd.IsCurrentCellInEditMode AndAlso Convert.ToString(grd.CurrentCell.EditedFormattedValue) = "" Then grd.CurrentCell.Value = DBNull.Value : grd.CancelEdit()
+        ' An edit ended under Mono leaves the keys with its hidden editor; the grid takes them back.
+        If Not grd.IsCurrentCellInEditMode Then grd.Focus()
     End Sub
     Private Sub grd_KeyDown(sender As Object, e As KeyEventArgs) Handles grd.KeyDown
         ' Delete leaves the empty row, the place for a new row, as it left the grid's own new row

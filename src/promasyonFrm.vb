@@ -103,13 +103,22 @@ Public Class promasyonFrm
         ' Delete leaves the empty row at the end, the place for a new promotion, as it left the grid's own new row
         If e.KeyCode = Keys.Delete Then grd.Rows(grd.Rows.Count - 1).Selected = False
     End Sub
+    Private Sub grd_MouseDown(sender As Object, e As MouseEventArgs) Handles grd.MouseDown
+        ' An edit ended with Esc under Mono leaves the keys with its hidden editor; the grid takes them back.
+        If Not grd.IsCurrentCellInEditMode Then grd.Focus()
+    End Sub
     Private Sub kayit_Click(sender As System.Object, e As System.EventArgs) Handles kayit.Click
         On Error Resume Next
         Dim i As Integer
         Dim hasdizi As Hashtable
         Dim baglan As New DAL
         Dim arrldizi As New ArrayList
-
+        ' A value the column refuses stays open in its cell and nothing is saved until it is mended.
+        If Not grd.EndEdit() Then
+            OtomatikMesaj.ekran_mesaji = "kayityapilamadi"
+            OtomatikMesaj.ShowDialog()
+            Exit Sub
+        End If
 
         ' All rows are deleted first, then every grid row is inserted again.
         baglan.kaydet_Satir("DELETE FROM PROMASYON")

@@ -517,12 +517,11 @@ Partial Public Class satisEkrani
                 kacadete = reader("TIPDEGER").ToString
                 If toplam_miktar >= kacadete Then
 
-                    ' Sets the quantity for the bonus scan, so a total of 250 with a threshold of
-                    ' 100 adds 2.
-                    adetbtn.Text = toplam_miktar \ kacadete
-
                     If reader("BARKOD").ToString.Trim <> "" Then
 
+                        ' Sets the quantity for the bonus scan, so a total of 250 with a threshold of
+                        ' 100 adds 2.
+                        adetbtn.Text = toplam_miktar \ kacadete
                         Barkoddan_ara(reader("BARKOD").ToString, CDbl(reader("FIYAT").ToString), "**", False)
                     Else
                         ' An empty BARKOD means a plain discount on the subtotal instead of a

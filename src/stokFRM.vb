@@ -126,7 +126,8 @@ Public Class stokFRM
             ER.SetError(grp, "")
         End If
 
-        vt.row_Save("STOK", kyd.doldur(Me), DAL.Tur.Kaydet)
+        ' A value the barcode grid refuses stays open in its cell and nothing is saved until it is mended.
+        If bgrd.EndEdit() Then vt.row_Save("STOK", kyd.doldur(Me), DAL.Tur.Kaydet) Else vt.E = "E"
 
         ' vt.E is "E" when the save failed; otherwise it holds the stock ID.
         If vt.E = "E" Then
@@ -587,6 +588,11 @@ Public Class stokFRM
         If e.KeyCode = Keys.Delete Then bgrd.Rows(bgrd.Rows.Count - 1).Selected = False
     End Sub
 
+    Private Sub bgrd_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles bgrd.MouseDown
+        ' An edit ended under Mono (Esc, or the unit list closed) leaves the keys with its hidden editor; the grid takes them back.
+        If Not bgrd.IsCurrentCellInEditMode Then bgrd.Focus()
+    End Sub
+
     Private Sub bgrd_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles bgrd.CellEndEdit
         On Error Resume Next
         ' Typing into the blank last row keeps a blank row after it (see gd_yap); the unit, which
@@ -663,12 +669,21 @@ Public Class stokFRM
         ' Runs each time an editing control is shown, routing its key presses through numeric_tus.
         AddHandler e.Control.KeyPress, AddressOf numeric_tus
         ' Under Mono the unit combo's edit cannot be committed (see bgrd_DataError) and takes the
-        ' next click: the unit is written when its list closes.
+        ' next click: the edit ends when its list closes.
         If TypeOf e.Control Is ComboBox Then RemoveHandler CType(e.Control, ComboBox).DropDownClosed, AddressOf birim_secildi : AddHandler CType(e.Control, ComboBox).DropDownClosed, AddressOf birim_secildi
+        ' The combo shows the unit last chosen on any row: only a unit chosen in this edit is written.
+        If TypeOf e.Control Is ComboBox Then birim_secimi = False : RemoveHandler CType(e.Control, ComboBox).SelectionChangeCommitted, AddressOf birim_degisti : AddHandler CType(e.Control, ComboBox).SelectionChangeCommitted, AddressOf birim_degisti
+    End Sub
+
+    Private birim_secimi As Boolean
+    Private Sub birim_degisti(ByVal sender As Object, ByVal e As EventArgs)
+        birim_secimi = True
     End Sub
 
     Private Sub birim_secildi(ByVal sender As Object, ByVal e As EventArgs)
-        If bgrd.IsCurrentCellInEditMode Then bgrd.CurrentCell.Value = CType(sender, ComboBox).SelectedValue : bgrd.CancelEdit()
+        If Not bgrd.IsCurrentCellInEditMode Then Exit Sub
+        If birim_secimi Then bgrd.CurrentCell.Value = CType(sender, ComboBox).SelectedValue
+        bgrd.CancelEdit()
     End Sub
 
     Public Sub numeric_tus(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
@@ -995,7 +1010,7 @@ Public Class stokFRM
     Private Sub bgrd_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles bgrd.DataError
         ' Mono's unit combo commits the unit's name, which BIRIMID refuses: the chosen unit's ID is
         ' written instead and the edit closed.
-        If TypeOf bgrd.EditingControl Is ComboBox Then bgrd.CurrentCell.Value = CType(bgrd.EditingControl, ComboBox).SelectedValue : bgrd.CancelEdit() : Exit Sub
+        If TypeOf bgrd.EditingControl Is ComboBox Then birim_secildi(bgrd.EditingControl, e) : Exit Sub
         Using OtomatikMesaj
             ' Handling DataError replaces the grid's default error dialog.
             OtomatikMesaj.ekran_mesaji = "yanlisdegergirdiniz"

@@ -111,6 +111,28 @@ Public Class KartStokTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub kart_banka_tam_ibani_yazilir_ve_saklanir()
+        Dim dal As New DAL, adi As String = isaret()
+        Const iban As String = "TR330006100519786457841326"
+        Try
+            Using frm As New kart
+                frm.Show()
+                frm.yeni.PerformClick()
+                frm.cra.Text = adi
+                frm.carituru.SelectedValue = 4
+                ' typed key by key, as the box's length limit applies only to typing
+                For Each c As Char In iban
+                    Cagir(frm.TextBox6, "WndProc", Message.Create(frm.TextBox6.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero))
+                Next
+                frm.kayit.PerformClick()
+            End Using
+            Assert.Equal(iban, dal.Degerver("SELECT IBAN FROM CARI WHERE ADI = '" & adi & "'"))
+        Finally
+            dal.kaydet_Satir("DELETE FROM CARI WHERE ADI = '" & adi & "'")
+        End Try
+    End Sub
+
     Private Shared Function tum_alt_kontroller(ByVal ana As Control) As IEnumerable(Of Control)
         Return ana.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(tum_alt_kontroller(c)))
     End Function
@@ -233,7 +255,7 @@ Public Class KartStokTests
     End Sub
 
     <Fact>
-    Public Sub stokFRM_barkodlu_fiyatli_karti_acar_duzeltir_hareketliyken_silmez()
+    Public Sub stokFRM_barkodlu_fiyatli_karti_acar_reddedilen_fiyatla_kaydetmez_duzeltir_hareketliyken_silmez()
         Dim dal As New DAL, adi As String = isaret()
         Dim barkod As String = "29" & DateTime.Now.Ticks.ToString.Substring(7)
         Dim id As String = ""
@@ -273,12 +295,19 @@ Public Class KartStokTests
                 Assert.Equal(bos + 1, frm.bgrd.Rows.Count)
                 ' A click on the barcode column's header leaves the blank row at the end.
                 Cagir(frm.bgrd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(3, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                ' The blank row typed into after its unit list was left without a choice takes unit 1,
+                ' not the unit chosen on the row above; a price the grid refuses saves nothing until mended.
+                hucreye_gir(frm.bgrd, 3, bos, barkod & "2", Keys.Tab)
+                hucreye_gir(frm.bgrd, 4, bos, "1.2.3", Keys.Tab)
+                frm.kayit.PerformClick()
+                Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM STOK WHERE ADI = '" & adi & "'"))
+                hucreye_yaz(frm.bgrd, 7, Keys.Enter)
                 frm.kayit.PerformClick()
                 id = frm.idisi.Text
                 Assert.True(IsNumeric(id))
                 Assert.Equal(adi, dal.Degerver("SELECT ADI FROM STOK WHERE ID = " & id))
                 Dim dt As DataTable = dal.data_table("SELECT BIRIMID, BARKOD, FIYAT1, FIYAT5, ALISFIYATI FROM STOKBARKOD WHERE STOKID = " & id & " ORDER BY BARKOD", "Tablo")
-                Assert.Equal({"1 " & barkod & "0 12 8 6", "2 " & barkod & "1 13 8 6"}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1} {2:0} {3:0} {4:0}", r.ItemArray)).ToArray)
+                Assert.Equal({"1 " & barkod & "0 12 8 6", "2 " & barkod & "1 13 8 6", "1 " & barkod & "2 7  "}, dt.Rows.Cast(Of DataRow).Select(Function(r) String.Format("{0} {1} {2:0} {3:0} {4:0}", r.ItemArray)).ToArray)
                 ' Looked up again by a barcode typed into the name box while a price is still in its
                 ' editor (the grid is reloaded under it), then the price edited.
                 hucreye_tikla(frm.bgrd, 4, 0)
@@ -290,7 +319,7 @@ Public Class KartStokTests
                 frm.kayit.PerformClick()
                 Assert.Equal(id, frm.idisi.Text)
                 Assert.Equal(14D, CDec(dal.Degerver("SELECT FIYAT1 FROM STOKBARKOD WHERE BARKOD = '" & frm.bgrd.Rows(0).Cells(3).Value.ToString & "'")))
-                Assert.Equal("2", dal.Degerver("SELECT COUNT(ID) FROM STOKBARKOD WHERE STOKID = " & id))
+                Assert.Equal("3", dal.Degerver("SELECT COUNT(ID) FROM STOKBARKOD WHERE STOKID = " & id))
                 ' A card with movements is refused.
                 dal.kaydet_Satir("INSERT INTO FISDETAY (FISID, STOKID, MIKTAR) VALUES (0, " & id & ", 1)")
                 frm.bul(CInt(id))

@@ -312,7 +312,7 @@ Public Class RaporAyarTests
     End Sub
 
     <Fact>
-    Public Sub parametreler_reddedilen_degerle_kaydetmez_duzeltilince_kaydeder()
+    Public Sub parametreler_bos_sayi_hucresinden_tikla_cikilir_reddedilen_degerle_kaydetmez_duzeltilince_kaydeder()
         Dim saat As Windows.Forms.Timer = cevaplayici()
         Dim hatalar As New List(Of String)
         Dim hata_yakala As ThreadExceptionEventHandler = Sub(s, e) hatalar.Add(e.Exception.ToString)
@@ -321,7 +321,11 @@ Public Class RaporAyarTests
             Using frm As New parametlerfRM With {.Tablosu = "DEPARTMAN"}
                 frm.Show()
                 Dim satir As Integer = frm.grd.Rows.Count - 1
+                ' the empty row's KDV entered without typing and left with a click: the name goes to its own cell
+                hucreye_tikla(frm.grd, 2, satir)
+                frm.grd.BeginEdit(True)
                 hucreye_gir(frm.grd, 1, satir, isaret, Keys.Tab)
+                Assert.Equal(isaret, frm.grd(1, satir).Value)
                 ' KDV abc is refused and left in its cell: Kaydet stores nothing, the grid takes focus again
                 hucreye_gir(frm.grd, 2, satir, "abc", Keys.Enter)
                 frm.kayit.PerformClick()
@@ -329,12 +333,16 @@ Public Class RaporAyarTests
                 Cagir(frm.grd, "OnGotFocus", EventArgs.Empty)
                 Assert.Equal("0", dal.Degerver("SELECT COUNT(*) FROM DEPARTMAN WHERE ADI = '" & isaret & "'"))
                 Assert.Equal({dil_Sec.MsgBox_Mesaj(Nothing, "kayityapilamadi")}, mesajlar)
-                ' mended, it is saved
+                ' mended, it is saved; the next empty row's KDV left open untyped at Kaydet is not a row
                 hucreye_yaz(frm.grd, "18", Keys.Enter)
+                hucreye_tikla(frm.grd, 2, satir + 1)
+                frm.grd.BeginEdit(True)
                 frm.kayit.PerformClick()
                 Assert.Equal("18", dal.Degerver("SELECT KDV FROM DEPARTMAN WHERE ADI = '" & isaret & "'"))
+                Assert.Equal("0", dal.Degerver("SELECT COUNT(*) FROM DEPARTMAN WHERE ADI IS NULL"))
                 frm.Close()
             End Using
+            Assert.Equal({"kayityapilamadi", "kayityapildi"}.Select(Function(m) dil_Sec.MsgBox_Mesaj(Nothing, m)), mesajlar)
             Assert.Empty(hatalar)
         Finally
             saat.Stop()
@@ -344,7 +352,7 @@ Public Class RaporAyarTests
     End Sub
 
     <Fact>
-    Public Sub promasyon_yeni_satirlari_ve_eskileri_bos_satirsiz_yeniden_yazar()
+    Public Sub promasyon_yeni_satirlari_ve_eskileri_bos_satirsiz_yeniden_yazar_reddedilen_fiyatla_yazmaz()
         Dim saat As Windows.Forms.Timer = cevaplayici()
         Dim eski As String = dal.kaydet_Satir_ver("INSERT INTO PROMASYON (TIP, TIPDEGER, KACADETE, BARKOD, FIYAT) VALUES ('" & dil_Sec.MsgBox_Mesaj(Nothing, "promasyon_0") & "', '1', 3, '" & isaret & "', 10); SELECT ID FROM PROMASYON WHERE ID = SCOPE_IDENTITY()")
         Try
@@ -370,6 +378,11 @@ Public Class RaporAyarTests
                     hucreye_gir(frm.grd, 5, satir, "5", Keys.Enter)
                     satir += 1
                 Next
+                ' a price the column refuses left in its cell: Kaydet stores nothing until it is mended
+                hucreye_gir(frm.grd, 5, satir - 1, "1,00", Keys.Tab)
+                frm.kayit.PerformClick()
+                Assert.Equal(eski, dal.Degerver("SELECT ID FROM PROMASYON WHERE BARKOD LIKE '" & isaret & "%'"))
+                hucreye_yaz(frm.grd, "5", Keys.Enter)
                 ' a click on a column header leaves the empty row at the end; the grid's rows replace the
                 ' table: the promotion there before comes back under a new ID
                 Cagir(frm.grd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(2, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
@@ -379,7 +392,7 @@ Public Class RaporAyarTests
                     Assert.Equal(dil_Sec.MsgBox_Mesaj(frm, tip), dal.Degerver("SELECT TIP FROM PROMASYON WHERE BARKOD = '" & isaret & tip & "' AND KACADETE = 2 AND FIYAT = 5"))
                 Next
                 Assert.Equal(bos, dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL"))
-                Assert.Equal({dil_Sec.MsgBox_Mesaj(frm, "kayityapildi")}, mesajlar)
+                Assert.Equal({"kayityapilamadi", "kayityapildi"}.Select(Function(m) dil_Sec.MsgBox_Mesaj(frm, m)), mesajlar)
                 frm.Close()
             End Using
         Finally

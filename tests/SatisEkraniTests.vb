@@ -509,8 +509,57 @@ Public Class SatisEkraniTests
             Assert.Equal(Barkod("B"), d.Degerver("SELECT BARKOD FROM GECICIFISDETAY WHERE FISID IN (SELECT ID FROM GECICIBASLIK WHERE MASAID = " & masa & ")"))
         Finally
             d.masa_kapat_ac(DAL.kapat_ac.kullanima_ac, masa)
+            d.kaydet_Satir("DELETE FROM BASLIK WHERE MASAID IN (" & masa & ", " & oteki & ")")
             d.kaydet_Satir("DELETE FROM GECICIBASLIK WHERE MASAID IN (" & masa & ", " & oteki & ")")
             d.kaydet_Satir("DELETE FROM LOKASYON WHERE ID IN (" & masa & ", " & oteki & ")")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Toplam_promosyonu_masadan_acilan_adisyona_yeniden_bakilir_sonraki_masaya_gecmez()
+        RESTORANTMI = True
+        ' 10 percent off from a total of 15.
+        Dim promo As Integer = d.kaydet_Satir_ver("INSERT INTO PROMASYON (TIP, TIPDEGER, KACADETE, BARKOD, FIYAT) VALUES ('" & dil_Sec.MsgBox_Mesaj(New Form, "promasyon_0") & "', '15', 0, '', 10); SELECT ID FROM PROMASYON WHERE ID = SCOPE_IDENTITY()")
+        Dim masalar As New List(Of Integer)
+        For Each x As Integer In {450, 560}
+            masalar.Add(d.kaydet_Satir_ver("INSERT INTO LOKASYON (USTID, ADI, ZEMINRENGI, MOUSERENGI, KISISAYISI, X, Y, W, H, TIP) VALUES (2, 'Test Masa " & on_ek & "', '#228B22', '#32CD32', 4, " & x & ", 10, 100, 100, 0); SELECT ID FROM LOKASYON WHERE ID = SCOPE_IDENTITY()"))
+        Next
+        Dim masada_ac As Action(Of Integer) = Sub(masa)
+                                                  Aktif_masaNo = masa
+                                                  Aktif_masaAdi = "Test Masa"
+                                                  MASALOKASYONID = 2
+                                                  Ac()
+                                              End Sub
+        Try
+            ' A Simit (2.50) parked on the second table, two Çay (20.00, 2.00 off) on the first.
+            masada_ac(masalar(1))
+            Okut(Barkod("B"))
+            Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Escape))
+            masada_ac(masalar(0))
+            Okut(Barkod("A"))
+            Okut(Barkod("A"))
+            Assert.Equal("2.00", f.urunler_iskonto_toplam.Text)
+            Cagir(f, "satisEkrani_KeyDown", f, New KeyEventArgs(Keys.Escape))
+
+            ' Opened again, the first table's ticket has its discount.
+            masada_ac(masalar(0))
+            Assert.Equal("20.00", f.urunler_toplam.Text)
+            Assert.Equal("2.00", f.urunler_iskonto_toplam.Text)
+            ' Cleared as after its payment, the second table chosen on the same screen: under the
+            ' threshold, no discount.
+            f.yeni_ekran()
+            Cevapla(Of masalarFrm)(Sub(m) Cagir(m, "masa_Click", Dugmeler(m).First(Function(b) b.Tag IsNot Nothing AndAlso b.Tag.ToString.EndsWith("~" & masalar(1))), EventArgs.Empty))
+            Bas("masaSec_Click", f.masaSec)
+            Assert.Equal("2.50", f.urunler_toplam.Text)
+            Assert.Equal("0.00", f.urunler_iskonto_toplam.Text)
+        Finally
+            d.kaydet_Satir("DELETE FROM PROMASYON WHERE ID = " & promo)
+            For Each masa As Integer In masalar
+                d.masa_kapat_ac(DAL.kapat_ac.kullanima_ac, masa)
+            Next
+            d.kaydet_Satir("DELETE FROM BASLIK WHERE MASAID IN (" & String.Join(", ", masalar) & ")")
+            d.kaydet_Satir("DELETE FROM GECICIBASLIK WHERE MASAID IN (" & String.Join(", ", masalar) & ")")
+            d.kaydet_Satir("DELETE FROM LOKASYON WHERE ID IN (" & String.Join(", ", masalar) & ")")
         End Try
     End Sub
 
@@ -550,6 +599,7 @@ Public Class SatisEkraniTests
             Assert.Equal("1.25", f.urunler_iskonto_toplam.Text)
         Finally
             If f IsNot Nothing AndAlso Not f.IsDisposed Then f.yeni_ekran()
+            d.kaydet_Satir("DELETE FROM BASLIK WHERE MASAID = " & masa)
             d.kaydet_Satir("DELETE FROM GECICIBASLIK WHERE MASAID = " & masa)
             d.kaydet_Satir("DELETE FROM LOKASYON WHERE ID = " & masa)
             d.kaydet_Satir("DELETE FROM CARIHESAP WHERE CARIID = " & cari)

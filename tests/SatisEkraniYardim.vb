@@ -53,10 +53,10 @@ Module SatisEkraniYardim
         hucreye_yaz(g, deger, tus)
     End Sub
 
-    ''' <summary>Edits the grid's current cell as a user does: the value typed (or chosen in a combo cell bound to a list), then the key that ends it.</summary>
+    ''' <summary>Edits the grid's current cell as a user does: the value typed (or chosen in a combo cell bound to a list, which commits the choice), then the key that ends it.</summary>
     Sub hucreye_yaz(ByVal g As DataGridView, ByVal deger As Object, ByVal tus As Keys)
         g.BeginEdit(True)
-        If TypeOf g.EditingControl Is ComboBox AndAlso CType(g.EditingControl, ComboBox).DataSource IsNot Nothing Then CType(g.EditingControl, ComboBox).SelectedValue = deger Else g.EditingControl.Text = deger.ToString
+        If TypeOf g.EditingControl Is ComboBox AndAlso CType(g.EditingControl, ComboBox).DataSource IsNot Nothing Then CType(g.EditingControl, ComboBox).SelectedValue = deger : Cagir(g.EditingControl, "OnSelectionChangeCommitted", EventArgs.Empty) Else g.EditingControl.Text = deger.ToString
         g.EditingControl.PreProcessMessage(Message.Create(g.EditingControl.Handle, &H100, New IntPtr(tus), IntPtr.Zero))
         Application.DoEvents()
     End Sub
