@@ -668,11 +668,15 @@ Public Class stokFRM
     Private Sub bgrd_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles bgrd.EditingControlShowing
         ' Runs each time an editing control is shown, routing its key presses through numeric_tus.
         AddHandler e.Control.KeyPress, AddressOf numeric_tus
-        ' Under Mono the unit combo's edit cannot be committed (see bgrd_DataError) and takes the
-        ' next click: the edit ends when its list closes.
-        If TypeOf e.Control Is ComboBox Then RemoveHandler CType(e.Control, ComboBox).DropDownClosed, AddressOf birim_secildi : AddHandler CType(e.Control, ComboBox).DropDownClosed, AddressOf birim_secildi
-        ' The combo shows the unit last chosen on any row: only a unit chosen in this edit is written.
-        If TypeOf e.Control Is ComboBox Then birim_secimi = False : RemoveHandler CType(e.Control, ComboBox).SelectionChangeCommitted, AddressOf birim_degisti : AddHandler CType(e.Control, ComboBox).SelectionChangeCommitted, AddressOf birim_degisti
+        If TypeOf e.Control Is ComboBox Then
+            Dim birim As ComboBox = CType(e.Control, ComboBox)
+            ' Under Mono the unit combo's edit cannot be committed (see bgrd_DataError) and takes the
+            ' next click: the edit ends when its list closes.
+            RemoveHandler birim.DropDownClosed, AddressOf birim_secildi : AddHandler birim.DropDownClosed, AddressOf birim_secildi
+            ' The combo shows the unit last chosen on any row: only a unit chosen in this edit is written.
+            birim_secimi = False
+            RemoveHandler birim.SelectionChangeCommitted, AddressOf birim_degisti : AddHandler birim.SelectionChangeCommitted, AddressOf birim_degisti
+        End If
     End Sub
 
     Private birim_secimi As Boolean

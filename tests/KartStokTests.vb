@@ -103,7 +103,7 @@ Public Class KartStokTests
             frm.yeni.PerformClick()
             frm.carituru.SelectedValue = tur
             Application.DoEvents()
-            Dim gorunenler = tum_alt_kontroller(frm).Where(Function(c) c.Visible)
+            Dim gorunenler = tum_kontroller(frm).Where(Function(c) c.Visible)
             Assert.Contains(frm.kayit, gorunenler)
             For Each c As Control In gorunenler
                 Assert.InRange(frm.RectangleToClient(c.RectangleToScreen(c.ClientRectangle)).Right, 0, frm.ClientSize.Width)
@@ -132,10 +132,6 @@ Public Class KartStokTests
             dal.kaydet_Satir("DELETE FROM CARI WHERE ADI = '" & adi & "'")
         End Try
     End Sub
-
-    Private Shared Function tum_alt_kontroller(ByVal ana As Control) As IEnumerable(Of Control)
-        Return ana.Controls.Cast(Of Control)().SelectMany(Function(c) {c}.Concat(tum_alt_kontroller(c)))
-    End Function
 
     <Fact>
     Public Sub kart_personel_dort_haneli_benzersiz_sifre_ister()

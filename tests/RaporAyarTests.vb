@@ -49,15 +49,6 @@ Public Class RaporAyarTests
         Return saat
     End Function
 
-    Private Shared Function tum_kontroller(ByVal ana As Control) As IEnumerable(Of Control)
-        Dim liste As New List(Of Control)
-        For Each c As Control In ana.Controls
-            liste.Add(c)
-            liste.AddRange(tum_kontroller(c))
-        Next
-        Return liste
-    End Function
-
     Private Function yeni_cari(ByVal ek As String) As Integer
         Return dal.kaydet_Satir_ver("INSERT INTO CARI (TURU, ADI) VALUES (1, '" & isaret & ek & "'); SELECT ID FROM CARI WHERE ID = SCOPE_IDENTITY()")
     End Function

@@ -41,6 +41,16 @@ Module SatisEkraniYardim
         Return t
     End Function
 
+    ''' <summary>Every control of a form or panel, however deep, parents before their children.</summary>
+    Function tum_kontroller(ByVal ana As Control) As IEnumerable(Of Control)
+        Dim liste As New List(Of Control)
+        For Each c As Control In ana.Controls
+            liste.Add(c)
+            liste.AddRange(tum_kontroller(c))
+        Next
+        Return liste
+    End Function
+
     ''' <summary>A click on a grid's cell as the mouse gives it.</summary>
     Sub hucreye_tikla(ByVal g As DataGridView, ByVal sutun As Integer, ByVal satir As Integer)
         Dim yer As Rectangle = g.GetCellDisplayRectangle(sutun, satir, False)
