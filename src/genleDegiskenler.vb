@@ -575,6 +575,34 @@ Module genleDegiskenler
         Return True
     End Function
 
+    ''' <summary>
+    ''' For the MouseDown and DataError of a grid with number columns: Mono hands an empty edit to the
+    ''' column's converter, which refuses it and keeps the edit open, losing the click that ends it. An
+    ''' empty text edit ends as an empty value, as in the framework the forms were made for, before the
+    ''' click is taken (True when it did); an edit ended under Mono leaves the keys with its hidden
+    ''' editor, so the grid takes them back.
+    ''' </summary>
+    Public Function bos_duzenlemeyi_bitir(ByVal grd As DataGridView) As Boolean
+        Dim bos As Boolean = grd.IsCurrentCellInEditMode AndAlso TypeOf grd.EditingControl Is TextBox AndAlso grd.EditingControl.Text = ""
+        If bos Then grd.CurrentCell.Value = DBNull.Value : grd.CancelEdit()
+        If Not grd.IsCurrentCellInEditMode Then grd.Focus()
+        Return bos
+    End Function
+
+    ''' <summary>
+    ''' For a grid that keeps an empty row at the end in place of its own new row, once CellEndEdit
+    ''' has added the next empty row after e's: Mono's Enter looks for a row below before it ends the
+    ''' edit, so it found none. When the edit has ended and the current cell is still e's, it moves
+    ''' down to the new empty row, as Enter does with the grid's own new row.
+    ''' </summary>
+    Public Sub bos_satira_in(ByVal grd As DataGridView, ByVal e As DataGridViewCellEventArgs)
+        Dim satir As DataRow = CType(grd.Rows(e.RowIndex).DataBoundItem, DataRowView).Row
+        grd.BeginInvoke(New MethodInvoker(Sub()
+                                              Dim h As DataGridViewCell = grd.CurrentCell
+                                              If h IsNot Nothing AndAlso h.ColumnIndex = e.ColumnIndex AndAlso h.RowIndex = e.RowIndex AndAlso h.RowIndex < grd.Rows.Count - 1 AndAlso CType(h.OwningRow.DataBoundItem, DataRowView).Row Is satir Then grd.CurrentCell = grd(e.ColumnIndex, e.RowIndex + 1)
+                                          End Sub))
+    End Sub
+
     Public Sub program_kapat(ByVal sTitle As String)
         On Error Resume Next
         Dim mycol As Process() = Process.GetProcessesByName(sTitle)

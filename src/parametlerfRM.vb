@@ -132,16 +132,11 @@ Public Class parametlerfRM
         End If
     End Sub
     Private Sub grd_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grd.CellEndEdit
-        ' the empty row typed into is kept as a new row, and another empty row follows it
-        If sTable.DefaultView(e.RowIndex).Row Is yeniSatir AndAlso Convert.ToString(grd(e.ColumnIndex, e.RowIndex).Value) <> "" Then yeniSatir = sTable.Rows.Add()
+        ' the empty row typed into is kept as a new row, and another empty row follows it; Enter moves down to it
+        If sTable.DefaultView(e.RowIndex).Row Is yeniSatir AndAlso Convert.ToString(grd(e.ColumnIndex, e.RowIndex).Value) <> "" Then yeniSatir = sTable.Rows.Add() : bos_satira_in(grd, e)
     End Sub
-    Private Sub bos_duzenlemeyi_bitir(sender As Object, e As EventArgs) Handles grd.MouseDown, grd.DataError
-        ' Mono hands an empty edit to a number column's converter, which refuses it and keeps the edit
-        ' open, losing the click that ends it: an empty edit ends as an empty value, as in the
-        ' framework the form was made for, before the click is taken.
-        If grd.IsCurrentCellInEditMode AndAlso Convert.ToString(grd.CurrentCell.EditedFormattedValue) = "" Then grd.CurrentCell.Value = DBNull.Value : grd.CancelEdit()
-        ' An edit ended under Mono leaves the keys with its hidden editor; the grid takes them back.
-        If Not grd.IsCurrentCellInEditMode Then grd.Focus()
+    Private Sub grd_MouseDown(sender As Object, e As EventArgs) Handles grd.MouseDown, grd.DataError
+        bos_duzenlemeyi_bitir(grd)
     End Sub
     Private Sub grd_KeyDown(sender As Object, e As KeyEventArgs) Handles grd.KeyDown
         ' Delete leaves the empty row, the place for a new row, as it left the grid's own new row

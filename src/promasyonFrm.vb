@@ -96,16 +96,15 @@ Public Class promasyonFrm
         gd_yap()
     End Sub
     Private Sub grd_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles grd.CellEndEdit
-        ' the empty row at the end typed into is kept, and another empty row follows it
-        If e.RowIndex = grd.Rows.Count - 1 AndAlso Convert.ToString(grd(e.ColumnIndex, e.RowIndex).Value) <> "" Then CType(grd.DataSource, DataTable).Rows.Add()
+        ' the empty row at the end typed into is kept, and another empty row follows it; Enter moves down to it
+        If e.RowIndex = grd.Rows.Count - 1 AndAlso Convert.ToString(grd(e.ColumnIndex, e.RowIndex).Value) <> "" Then CType(grd.DataSource, DataTable).Rows.Add() : bos_satira_in(grd, e)
     End Sub
     Private Sub grd_KeyDown(sender As Object, e As KeyEventArgs) Handles grd.KeyDown
         ' Delete leaves the empty row at the end, the place for a new promotion, as it left the grid's own new row
         If e.KeyCode = Keys.Delete Then grd.Rows(grd.Rows.Count - 1).Selected = False
     End Sub
-    Private Sub grd_MouseDown(sender As Object, e As MouseEventArgs) Handles grd.MouseDown
-        ' An edit ended with Esc under Mono leaves the keys with its hidden editor; the grid takes them back.
-        If Not grd.IsCurrentCellInEditMode Then grd.Focus()
+    Private Sub grd_MouseDown(sender As Object, e As EventArgs) Handles grd.MouseDown, grd.DataError
+        bos_duzenlemeyi_bitir(grd)
     End Sub
     Private Sub kayit_Click(sender As System.Object, e As System.EventArgs) Handles kayit.Click
         On Error Resume Next
@@ -114,7 +113,7 @@ Public Class promasyonFrm
         Dim baglan As New DAL
         Dim arrldizi As New ArrayList
         ' A value the column refuses stays open in its cell and nothing is saved until it is mended.
-        If Not grd.EndEdit() Then
+        If Not grd.EndEdit() AndAlso grd.IsCurrentCellInEditMode Then
             OtomatikMesaj.ekran_mesaji = "kayityapilamadi"
             OtomatikMesaj.ShowDialog()
             Exit Sub

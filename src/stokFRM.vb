@@ -127,7 +127,7 @@ Public Class stokFRM
         End If
 
         ' A value the barcode grid refuses stays open in its cell and nothing is saved until it is mended.
-        If bgrd.EndEdit() Then vt.row_Save("STOK", kyd.doldur(Me), DAL.Tur.Kaydet) Else vt.E = "E"
+        If bgrd.EndEdit() OrElse Not bgrd.IsCurrentCellInEditMode Then vt.row_Save("STOK", kyd.doldur(Me), DAL.Tur.Kaydet) Else vt.E = "E"
 
         ' vt.E is "E" when the save failed; otherwise it holds the stock ID.
         If vt.E = "E" Then
@@ -589,15 +589,14 @@ Public Class stokFRM
     End Sub
 
     Private Sub bgrd_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles bgrd.MouseDown
-        ' An edit ended under Mono (Esc, or the unit list closed) leaves the keys with its hidden editor; the grid takes them back.
-        If Not bgrd.IsCurrentCellInEditMode Then bgrd.Focus()
+        bos_duzenlemeyi_bitir(bgrd)
     End Sub
 
     Private Sub bgrd_CellEndEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles bgrd.CellEndEdit
         On Error Resume Next
         ' Typing into the blank last row keeps a blank row after it (see gd_yap); the unit, which
         ' every row is given anyway, is not typing.
-        If e.RowIndex = bgrd.Rows.Count - 1 AndAlso e.ColumnIndex <> 2 AndAlso Convert.ToString(bgrd(e.ColumnIndex, e.RowIndex).Value) <> "" Then dv.Table.Rows.Add()
+        If e.RowIndex = bgrd.Rows.Count - 1 AndAlso e.ColumnIndex <> 2 AndAlso Convert.ToString(bgrd(e.ColumnIndex, e.RowIndex).Value) <> "" Then dv.Table.Rows.Add() : bos_satira_in(bgrd, e)
         Dim barkod_geldi As String = bgrd.Rows(e.RowIndex).Cells(3).Value.ToString
         Dim sql_text As String = ""
         ' A missing or non-numeric unit falls back to unit ID 1.
@@ -1015,6 +1014,7 @@ Public Class stokFRM
         ' Mono's unit combo commits the unit's name, which BIRIMID refuses: the chosen unit's ID is
         ' written instead and the edit closed.
         If TypeOf bgrd.EditingControl Is ComboBox Then birim_secildi(bgrd.EditingControl, e) : Exit Sub
+        If bos_duzenlemeyi_bitir(bgrd) Then Exit Sub
         Using OtomatikMesaj
             ' Handling DataError replaces the grid's default error dialog.
             OtomatikMesaj.ekran_mesaji = "yanlisdegergirdiniz"

@@ -292,12 +292,17 @@ Public Class KartStokTests
                 ' A click on the barcode column's header leaves the blank row at the end.
                 Cagir(frm.bgrd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(3, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
                 ' The blank row typed into after its unit list was left without a choice takes unit 1,
-                ' not the unit chosen on the row above; a price the grid refuses saves nothing until mended.
-                hucreye_gir(frm.bgrd, 3, bos, barkod & "2", Keys.Tab)
+                ' not the unit chosen on the row above (Enter goes down to the next blank row); a price
+                ' the grid refuses saves nothing until mended.
+                hucreye_gir(frm.bgrd, 3, bos, barkod & "2", Keys.Enter)
+                Assert.Equal(New Point(3, bos + 1), frm.bgrd.CurrentCellAddress)
                 hucreye_gir(frm.bgrd, 4, bos, "1.2.3", Keys.Tab)
                 frm.kayit.PerformClick()
                 Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM STOK WHERE ADI = '" & adi & "'"))
                 hucreye_yaz(frm.bgrd, 7, Keys.Enter)
+                ' a price cell entered and left untyped at Kaydet stays empty
+                hucreye_tikla(frm.bgrd, 5, bos)
+                frm.bgrd.BeginEdit(True)
                 frm.kayit.PerformClick()
                 id = frm.idisi.Text
                 Assert.True(IsNumeric(id))

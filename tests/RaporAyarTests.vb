@@ -280,16 +280,18 @@ Public Class RaporAyarTests
                     ' typed into the empty row at the end after a click on the column header, then changed
                     ' and deleted in the same sitting
                     Cagir(frm.grd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(1, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                    ' Enter moves down to the next empty row, so the next name typed is a row of its own
                     hucreye_gir(frm.grd, 1, satir, isaret, Keys.Enter)
+                    hucreye_yaz(frm.grd, isaret & "y", Keys.Enter)
                     frm.kayit.PerformClick()
-                    Assert.Equal(sayi + 1, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
+                    Assert.Equal(sayi + 2, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
                     hucreye_gir(frm.grd, 1, satir, isaret & "x", Keys.Enter)
                     frm.kayit.PerformClick()
                     Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM " & ad & " WHERE ADI = '" & isaret & "x'"))
                     frm.grd.Rows(satir).Selected = True
                     Cagir(frm.grd, "OnKeyDown", New KeyEventArgs(Keys.Delete))
                     frm.kayit.PerformClick()
-                    Assert.Equal(sayi, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
+                    Assert.Equal(sayi + 1, CInt(dal.Degerver("SELECT COUNT(*) FROM " & ad)))
                     frm.Close()
                 End Using
             Next
@@ -363,8 +365,9 @@ Public Class RaporAyarTests
                 ' a quantity and a total promotion typed into the empty row at the end, as a user does
                 For Each tip As String In {"promasyon_1", "promasyon_0"}
                     hucreye_gir(frm.grd, 1, satir, dil_Sec.MsgBox_Mesaj(frm, tip), Keys.Enter)
+                    Assert.Equal(New Point(1, satir + 1), frm.grd.CurrentCellAddress)
                     hucreye_gir(frm.grd, 2, satir, "1", Keys.Enter)
-                    hucreye_gir(frm.grd, 3, satir, "2", Keys.Enter)
+                    If tip = "promasyon_1" Then hucreye_gir(frm.grd, 3, satir, "2", Keys.Enter)
                     hucreye_gir(frm.grd, 4, satir, isaret & tip, Keys.Enter)
                     hucreye_gir(frm.grd, 5, satir, "5", Keys.Enter)
                     satir += 1
@@ -377,10 +380,13 @@ Public Class RaporAyarTests
                 ' a click on a column header leaves the empty row at the end; the grid's rows replace the
                 ' table: the promotion there before comes back under a new ID
                 Cagir(frm.grd, "OnColumnHeaderMouseClick", New DataGridViewCellMouseEventArgs(2, -1, 5, 5, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)))
+                ' the total promotion's quantity entered and left untyped at Kaydet: stored empty
+                hucreye_tikla(frm.grd, 3, satir - 1)
+                frm.grd.BeginEdit(True)
                 frm.kayit.PerformClick()
                 Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE BARKOD = '" & isaret & "' AND KACADETE = 3 AND FIYAT = 10 AND ID <> " & eski))
                 For Each tip As String In {"promasyon_1", "promasyon_0"}
-                    Assert.Equal(dil_Sec.MsgBox_Mesaj(frm, tip), dal.Degerver("SELECT TIP FROM PROMASYON WHERE BARKOD = '" & isaret & tip & "' AND KACADETE = 2 AND FIYAT = 5"))
+                    Assert.Equal(dil_Sec.MsgBox_Mesaj(frm, tip), dal.Degerver("SELECT TIP FROM PROMASYON WHERE BARKOD = '" & isaret & tip & "' AND " & If(tip = "promasyon_1", "KACADETE = 2", "KACADETE IS NULL") & " AND FIYAT = 5"))
                 Next
                 Assert.Equal(bos, dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL"))
                 Assert.Equal({"kayityapilamadi", "kayityapildi"}.Select(Function(m) dil_Sec.MsgBox_Mesaj(frm, m)), mesajlar)
