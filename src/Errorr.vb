@@ -96,6 +96,9 @@ Public Class Errorr
                     IO.File.Delete(dosya_adi)
 
                 Catch ex As Exception
+                Finally
+                    mail.Dispose()
+                    smtpClient.Dispose()
                 End Try
             End If
         End If
