@@ -65,9 +65,9 @@ Public Class Form_Hastable
     End Sub
 
     Private Sub doldur_combo(ByRef gelen As ComboBox)
-        ' With no items there is nothing to select, so "0" is stored without reading
-        ' SelectedValue.
-        If gelen.Items.Count > 0 Then
+        ' With no items or no selected value there is nothing to read, so "0" is stored
+        ' without reading SelectedValue.
+        If gelen.Items.Count > 0 AndAlso gelen.SelectedValue IsNot Nothing Then
             If gelen.Tag <> "" Then
                 hstbl.Add(gelen.Tag, gelen.SelectedValue.ToString)
             End If
