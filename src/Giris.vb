@@ -37,6 +37,7 @@ Public Class giris
             Dim okuyak As New IO.StreamReader(b)
             okuyak = New IO.StreamReader(b, System.Text.Encoding.GetEncoding("windows-1254"))
             Dim dsz As String = okuyak.ReadToEnd()
+            okuyak.Close()
             If dsz <> "1.0.0.37" Then
                Process.Start(Environment.CurrentDirectory & "/GNC.exe")
             End If
@@ -46,8 +47,10 @@ Public Class giris
       End If
       A.Baglan()
       If A.con.State <> ConnectionState.Open Then
-         Dim instances() As String = DirectCast(Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Microsoft SQL Server").GetValue("InstalledInstances"), String())
-         If instances.Length > 0 Then
+         Dim sqlKey As RegistryKey = Registry.LocalMachine.OpenSubKey("SOFTWARE\Microsoft\Microsoft SQL Server")
+         Dim instances() As String = Nothing
+         If sqlKey IsNot Nothing Then instances = DirectCast(sqlKey.GetValue("InstalledInstances"), String())
+         If instances IsNot Nothing AndAlso instances.Length > 0 Then
             For Each element As String In instances
                If element = "MSSQLSERVER" Then
                   k_adi = Environment.MachineName
@@ -60,7 +63,7 @@ Public Class giris
                   .Mesaj_text = "sqlserveryok" : .sekli = mesajBoxfrm.tip.uyari : .ShowDialog()
                End With
             End Using
-            Exit Sub
+            End
          End If
          k_adi2 = "Data Source=" & k_adi & ";Initial Catalog=master;Integrated Security=True"
          Dim varmiSql As String = "SELECT name FROM sys.sysdatabases Where name='CYDAZO'"
