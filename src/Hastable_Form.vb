@@ -7,7 +7,7 @@ Public Class Hastable_Form
     Dim dt As New DAL
 
     Public Sub datadan_oku(ByVal tablo As String, ByVal ID As String, ByVal frm As Form)
-        dt.bul_hastable("SELECT * FROM " & tablo & " WHERE ID=" & ID, hstbl)
+        dt.bul_hastable("SELECT * FROM " & tablo & " WHERE ID='" & Replace(ID, "'", "''") & "'", hstbl)
         doldur(frm)
     End Sub
 
@@ -60,7 +60,12 @@ Public Class Hastable_Form
     Private Sub doldur_N_textbox(ByRef gelen As NumericUpDown)
         On Error Resume Next
         If gelen.Tag <> "" Then
-            gelen.Value = hstbl(gelen.Tag)
+            Dim deger As Object = hstbl(gelen.Tag)
+            If IsNumeric(deger) Then
+                gelen.Value = Math.Min(Math.Max(CDec(deger), gelen.Minimum), gelen.Maximum)
+            Else
+                gelen.Value = Math.Min(Math.Max(0D, gelen.Minimum), gelen.Maximum)
+            End If
         End If
         Err.Clear()
     End Sub
@@ -85,7 +90,7 @@ Public Class Hastable_Form
     Private Sub doldur_maskTex(ByRef gelen As MaskedTextBox)
         On Error Resume Next
         If gelen.Tag <> "" Then
-            gelen.Text = hstbl(gelen.Tag)
+            gelen.Text = hstbl(gelen.Tag) & ""
         End If
         Err.Clear()
     End Sub
@@ -93,7 +98,15 @@ Public Class Hastable_Form
     Private Sub doldur_tarih(ByRef gelen As DateTimePicker)
         On Error Resume Next
         If gelen.Tag <> "" Then
-            gelen.Value = hstbl(gelen.Tag)
+            Dim deger As Object = hstbl(gelen.Tag)
+            If IsDate(deger) Then
+                Dim tarih As Date = CDate(deger)
+                If tarih < gelen.MinDate Then tarih = gelen.MinDate
+                If tarih > gelen.MaxDate Then tarih = gelen.MaxDate
+                gelen.Value = tarih
+            Else
+                gelen.Value = Date.Today
+            End If
         End If
         Err.Clear()
     End Sub
