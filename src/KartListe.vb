@@ -54,6 +54,10 @@ Public Class kartListe
         h = 1
         butontable = veri.data_table(sorgu, "LOKASYON")
         harfler.Visible = False
+        For k As Integer = harfler.Controls.Count - 1 To 0 Step -1
+            harfler.Controls(k).Font.Dispose()
+            harfler.Controls(k).Dispose()
+        Next
         harfler.Controls.Clear()
         harfler.ColumnStyles.Clear()
         harfler.RowStyles.Clear()
@@ -125,7 +129,7 @@ Public Class kartListe
         For Each dr As DataGridViewRow In grd.Rows
             ' Column 3 holds the balance. Positive rows are painted RoyalBlue, zero or negative
             ' rows DeepPink. The value is rounded for display in both cases.
-            If CDbl(dr.Cells(3).Value.ToString) > 0 Then
+            If IsNumeric(dr.Cells(3).Value) AndAlso CDbl(dr.Cells(3).Value.ToString) > 0 Then
                 dr.Cells(3).Value = _yuvarla(dr.Cells(3).Value)
                 dr.DefaultCellStyle.BackColor = Color.RoyalBlue
             Else
@@ -196,7 +200,7 @@ Public Class kartListe
         If secilen < 0 Then Return
         ' The receipt lines are emptied before a movement is added, since that grid belongs to the
         ' previously clicked movement.
-        fis_detay.DataSource = ""
+        fis_detay.DataSource = Nothing
         Using sayfa = New karthareket
             sayfa.listedenmi = True
             sayfa.cariadi.Text = grd.Item(1, secilen).Value.ToString.Trim
@@ -340,6 +344,7 @@ Public Class kartListe
                     ' only offered for rows whose FISID column is numeric.
                     kolonlar.Add("ID", detay_grd.Item(0, i).Value)
                     sdal.row_Save("CARIHESAP", kolonlar, DAL.Tur.Sil)
+                    cari_extre_Liste()
                     listeyi_doldur()
                     grd_boy_ayarla(grd)
                 End If
