@@ -20,7 +20,7 @@ Public Class Language
 			' This local rm hides the field, so this call leaves the field rm that degis reads
 			' unchanged.
 			Dim rm As New Resources.ResourceManager("IXVERA.Login", myAssembly)
-			msg = rm.GetString(gelen_ID, dil)
+			msg = rm.GetString(gelen_ID, dil) & " "
 			If msg.ToString.Trim <> "" Then
 				MsgBox_Mesaj = msg.ToString.Trim
 			Else
