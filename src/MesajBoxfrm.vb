@@ -10,7 +10,7 @@ Public Class mesajBoxfrm
 
     Public Property sekli() As tip
         Get
-            Return tip.uyari
+            Return t
         End Get
 
         Set(ByVal value As tip)
