@@ -15,10 +15,13 @@ Public Class musteriekrani
         resimdizi = Directory.GetFiles(resim_yolu & "reklam")
         ' With no picture in the folder there is nothing to show (indexing the empty list would end the program).
         If resimdizi.Length = 0 Then Exit Sub
+        If resim_sira > UBound(resimdizi) Then resim_sira = 0
 
         resim.ImageAlign = ContentAlignment.MiddleCenter
 
+        Dim eski_resim As Image = resim.Image
         resim.Image = Image.FromFile(resimdizi(resim_sira))
+        If eski_resim IsNot Nothing Then eski_resim.Dispose()
 
         resim_sira = resim_sira + 1
 
