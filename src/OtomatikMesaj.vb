@@ -61,7 +61,7 @@ Public Class OtomatikMesaj
 
     End Sub
 
-    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+    Private Async Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Stop the timer first so this closing step runs only once.
         Timer1.Enabled = False
 
@@ -69,9 +69,9 @@ Public Class OtomatikMesaj
         ' is shown.
         If ek_hata_mesaji = "" Then
 
-            Threading.Thread.Sleep(1000)
+            Await Threading.Tasks.Task.Delay(1000)
         Else
-            Threading.Thread.Sleep(1500)
+            Await Threading.Tasks.Task.Delay(1500)
         End If
 
         Application.DoEvents()
