@@ -46,6 +46,7 @@ Partial Public Class satisEkrani
             End While
         Else
             ck.ID = _PESINSATISCARIKODU_
+            _dr.Close()
             Exit Sub
         End If
         _dr.Close()
