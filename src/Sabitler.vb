@@ -20,7 +20,7 @@ Public Class sabitler
         Dim y As Int32 = 10
         Dim lbl As Label
         ' Each column takes one 31 px row from y = 10, so the third row sits at 72.
-        While dr.Read = True
+        While dr IsNot Nothing AndAlso dr.Read = True
             kolonadi = dr.Item(0).ToString
             ka = dr.Item(1).ToString
             kt = dr.Item(2).ToString
@@ -104,13 +104,14 @@ Public Class sabitler
             End If
             y += 31
         End While
+        If dr IsNot Nothing Then dr.Close()
         ' The rows are fixed heights: where they are taller than the form (Mono scales the settings
         ' window down), the form scrolls to the last of them.
         pnl.Dock = DockStyle.Top : pnl.Height = y
         Me.AutoScroll = True
         ' kaydet buton
         Dim kayit As New Button
-        kayit.Height = 40
+        kayit.Height = 30
         kayit.Top = (Me.Height \ 2) - (kayit.Height \ 2)
         kayit.Left = 800
         kayit.Text = "K AY DET"
