@@ -326,6 +326,13 @@ Public Class Tahsilat
             sepet.Add(s4)
         End If
 
+        If satisEkrani._ANA_FIS_ID = 0 Then
+            Using mesajform As OtomatikMesaj = OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "hatakayityapilamadi"
+                OtomatikMesaj.ShowDialog()
+            End Using
+            Exit Sub
+        End If
         d.row_Save_TRANS(sepet)
         ' E equal to "E" is treated as a failed save and only shows a message.
         If d.E = "E" Then
@@ -546,6 +553,7 @@ Public Class Tahsilat
                     sepet.Add(s2_secimler)
                 Loop
             End If
+            rd_secimler.Close()
             s.Add("ID", satisEkrani._ID)
             s.Add("FISID", satisEkrani._ANA_FIS_ID)
             s.Add("TABLO", "GECICITOASIL")
@@ -611,7 +619,7 @@ Public Class Tahsilat
                 ' Example with a period as decimal separator: 250 for department 4 sends two
                 ' packets of 99 ("270100499000" before the checksum) and one of 52
                 ' ("270100452000").
-                bolum = ToplamKasaTtr \ 99
+                bolum = Math.Floor(ToplamKasaTtr / 99)
                 If bolum > 0 Then
                     For i As Integer = 1 To bolum
                         pakat = ""
@@ -626,7 +634,7 @@ Public Class Tahsilat
                 End If
                 ToplamKasaTtr = ToplamKasaTtr - cıkarılacakTutar
                 If ToplamKasaTtr > 0 Then
-                    tutar = ToplamKasaTtr.ToString.Replace(",", "") & "."
+                    tutar = ToplamKasaTtr.ToString(System.Globalization.CultureInfo.InvariantCulture).Replace(",", "") & "."
                     Dim bakiye As String() = Split(tutar, ".")
                     ' The amount field is two integer digits and three decimal digits; after the
                     ' 99 packets the remainder is always below 99, so it fits.
@@ -638,6 +646,7 @@ Public Class Tahsilat
                 End If
             Loop
         End If
+        rdKasaDep.Close()
 
         Err.Clear()
     End Sub
@@ -666,11 +675,11 @@ Public Class Tahsilat
     Private Sub yuvarlama_Click(sender As System.Object, e As System.EventArgs) Handles yuvarlama.Click
         On Error Resume Next
         Using yuv As yuvarlaFRM = yuvarlaFRM
-            yuvarlaFRM.gelen.Text = toplam.Tag
+            yuvarlaFRM.gelen.Text = toplam.Text
             yuvarlaFRM.ShowDialog()
-            ' The dialog receives the owed amount. The gap between the shown total and the amount
+            ' The dialog receives the shown total. The gap between the owed amount and the amount
             ' typed there becomes the discount, e.g. 103.40 rounded to 100 gives 3.40.
-            indirilen.Text = _yuvarla(CDbl(toplam.Text.ToString) - CDbl(yuvarlaFRM.tutar.Text.ToString))
+            indirilen.Text = _yuvarla(CDbl(toplam.Tag.ToString) - CDbl(yuvarlaFRM.tutar.Text.ToString))
             toplam.Text = CDbl(toplam.Tag.ToString) - CDbl(indirilen.Text.ToString)
             tahsilText.Text = toplam.Text
         End Using
