@@ -44,8 +44,8 @@ Public Class analizFRM
         grd.Rows(1).Cells(3).Value = _yuvarla(data.Degerver(str))
 
 
-        ' If any asset cell is empty, ToString fails, this line is skipped and toplam stays 0.
-        Dim toplam As Double = CDbl(grd.Rows(0).Cells(1).Value.ToString) + CDbl(grd.Rows(1).Cells(1).Value.ToString) + CDbl(grd.Rows(2).Cells(1).Value.ToString) + CDbl(grd.Rows(3).Cells(1).Value.ToString)
+        ' An empty asset cell counts as 0 in the total.
+        Dim toplam As Double = hucreDegeri(grd.Rows(0).Cells(1).Value) + hucreDegeri(grd.Rows(1).Cells(1).Value) + hucreDegeri(grd.Rows(2).Cells(1).Value) + hucreDegeri(grd.Rows(3).Cells(1).Value)
 
         grd.Rows(4).Cells(0).Value = dil_Sec.MsgBox_Mesaj(Me, "toplam")
         grd.Rows(4).Cells(1).Value = _yuvarla(CStr(toplam))
@@ -120,6 +120,12 @@ Public Class analizFRM
         End If
         Err.Clear()
     End Sub
+
+    Private Function hucreDegeri(deger As Object) As Double
+        Dim s As String = Convert.ToString(deger)
+        If String.IsNullOrWhiteSpace(s) Then Return 0
+        Return CDbl(s)
+    End Function
 
     Private Sub analizFRM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim lang As New Language
