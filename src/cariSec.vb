@@ -55,7 +55,9 @@ Public Class cariSec
                     If genleDegiskenler.cari_resim.ToString.Trim <> "" Then
                         If System.IO.File.Exists(genleDegiskenler.cari_resim.ToString.Trim) Then
                             ' FromFile keeps the file locked while the image is in use.
+                            Dim eskiResim As Image = resim.BackgroundImage
                             resim.BackgroundImage = System.Drawing.Image.FromFile(genleDegiskenler.cari_resim.ToString.Trim)
+                            If eskiResim IsNot Nothing Then eskiResim.Dispose()
                             resim.BackgroundImageLayout = ImageLayout.Zoom
                             resim.Refresh()
                         Else
@@ -82,8 +84,13 @@ Public Class cariSec
         Else
             ' Text matching no loaded name leaves cID at 0, so pressing sec then returns 0.
             cID = 0
+            lEvlilikTarihi.Text = ""
+            lDogumTarihi.Text = ""
+            lIndirim.Text = ""
+            lLimit.Text = ""
+            lBakiye.Text = ""
         End If
-        ' Only the photo is cleared; the labels keep the last customer's values.
+        ' Empty text also clears the photo; the labels were cleared above.
         If cari_Adi.Text = "" Then
             resim.BackgroundImage = Nothing
         End If
