@@ -125,6 +125,7 @@ Public Class depodanistek
             End While
 
         End If
+        If dr IsNot Nothing Then dr.Close()
 
         If Err.Number <> 0 Then
             Dim hatasayfasi As New Errorr
@@ -154,6 +155,7 @@ Public Class depodanistek
             End While
 
         End If
+        If dr IsNot Nothing Then dr.Close()
 
         If Err.Number <> 0 Then
             Dim hatasayfasi As New Errorr
@@ -184,13 +186,10 @@ Public Class depodanistek
         hsbaslik = New Hashtable
         hstDetay = New Hashtable
 
-        ' A loaded slip is deleted and then written again as a new slip, so its ID changes on
-        ' every save.
-        If _ID <> 0 Then
-            hstDetay.Add("ID", _ID)
-            dal.row_Save("ISTEKBASLIK", hstDetay, DAL.Tur.Sil)
-            _ID = 0
-        End If
+        ' A loaded slip is written again as a new slip and the old one is then deleted, so its ID
+        ' changes on every save.
+        Dim eskiID As Integer = _ID
+        _ID = 0
 
         myArrChil.Clear()
 
@@ -223,8 +222,17 @@ Public Class depodanistek
         ' saves and deletes use.
         If dal.E <> "E" Then
             _ID = dal.E
+            If eskiID <> 0 Then
+                hstDetay = New Hashtable
+                hstDetay.Add("ID", eskiID)
+                dal.row_Save("ISTEKBASLIK", hstDetay, DAL.Tur.Sil)
+            End If
         Else
-            _ID = 0
+            _ID = eskiID
+            Using OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "hatakayityapilamadi"
+                OtomatikMesaj.ShowDialog()
+            End Using
         End If
 
         If Err.Number <> 0 Then
@@ -278,11 +286,12 @@ Public Class depodanistek
     End Sub
 
     ''' <summary>
-    ''' Only the rows are cleared. _ID, the locations and the date are kept, so the next save still
-    ''' deletes the slip that was loaded before.
+    ''' The rows are cleared and _ID is reset. The locations and the date are kept, so the next
+    ''' save creates a new slip.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles yeni.Click
         grd.Rows.Clear()
+        _ID = 0
     End Sub
 
     Private Sub grd_EditingControlShowing(ByVal sender As Object, ByVal e As DataGridViewEditingControlShowingEventArgs) Handles grd.EditingControlShowing
@@ -355,10 +364,10 @@ Public Class depodanistek
 
                 sayac = sayac + 1
             Loop
-            ' _ID is set only when the slip has detail rows. An empty slip leaves the previous _ID
-            ' in place.
-            _ID = gelen_ID
         End If
+        ' _ID is set to the loaded slip even when it has no detail rows.
+        _ID = gelen_ID
+        If dr IsNot Nothing Then dr.Close()
 
         If Err.Number <> 0 Then
             Dim hatasayfasi As New Errorr
@@ -370,6 +379,7 @@ Public Class depodanistek
         On Error Resume Next
         Using secFrm As New depoisteklistesiFRM
             secFrm.ShowDialog()
+            If secFrm.ID = 0 Then Exit Sub
             bul(secFrm.ID)
             kim.SelectedValue = secFrm.KIMID
             nerden.SelectedValue = secFrm.NERDENID
