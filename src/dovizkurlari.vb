@@ -57,6 +57,11 @@ Public Class dovizkurlari
             geri_don = geri_don & Kod_G & "***-***" & Alis_G & "***-***" & Satis_G & "%%%-%%%"
         Next
 
+        If Err.Number <> 0 Then
+            Dim hata As New Errorr
+            hata.WriteLog("dovizkurlari_kurver" & Err.Description, "")
+        End If
+        WebServis.Close()
         Return geri_don
 
     End Function
@@ -78,10 +83,13 @@ Public Class dovizkurlari
         root.LoadXml(WebServis.GetCurrency(Kullanici))
         NodeList = root.SelectNodes("Kurlar/Kur[Kod='" & DVZ.ToString & "']")
         For Each XMLNODE As Xml.XmlNode In NodeList
-            Return XMLNODE("Alis").InnerText.Trim
+            RetVal = XMLNODE("Alis").InnerText.Trim
+            WebServis.Close()
+            Return RetVal
         Next
 
         Err.Clear()
+        WebServis.Close()
 
     End Function
 
