@@ -44,7 +44,7 @@ Public Class excel
             Dim dosya_v = "C:\Aktar\" & dosya & ".xml"
 
             Dt5.WriteXml(dosya_v)
-            Process.Start("EXCEL.EXE", dosya_v)
+            Process.Start("EXCEL.EXE", """" & dosya_v & """")
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
