@@ -13,7 +13,7 @@ Public Class fastreportCLS
     End Enum
     Sub Rapor(ByVal sql As String, ByVal raporadi As String, ByVal QUERYADI As String, ByVal islemi As islem)
         Dim DA As New DAL
-        Dim Rapor_1 As New Report
+        Dim Rapor_1 As Report = Nothing
 
         Try
             If DA.varmi(sql, DAL.varmi_tip.deger_kontrol) = True Then
@@ -48,11 +48,13 @@ Public Class fastreportCLS
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If Rapor_1 IsNot Nothing Then Rapor_1.Dispose()
         End Try
     End Sub
     Sub etiket(ByVal barkod As String, ByVal islemi As islem, ByVal tur As Integer)
         Dim DA As New DAL
-        Dim Rapor_1 As New Report
+        Dim Rapor_1 As Report = Nothing
 
         Try
             Dim sql As String = "SELECT * FROM ETIKET WHERE (BARKOD IN(" & barkod & "))"
@@ -106,12 +108,14 @@ Public Class fastreportCLS
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If Rapor_1 IsNot Nothing Then Rapor_1.Dispose()
         End Try
     End Sub
 
     Sub terazi_Liste(ByVal islemi As islem)
         Dim DA As New DAL
-        Dim Rapor_1 As New Report
+        Dim Rapor_1 As Report = Nothing
 
         Try
             Dim sql As String = "SELECT * FROM TERAZIURUNLARI"
@@ -149,6 +153,8 @@ Public Class fastreportCLS
             End If
         Catch ex As Exception
             MsgBox(ex.ToString)
+        Finally
+            If Rapor_1 IsNot Nothing Then Rapor_1.Dispose()
         End Try
     End Sub
 

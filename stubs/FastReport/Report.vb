@@ -1,6 +1,6 @@
 ' Stand-in for the FastReport report engine, which is not to be had here. Only what
 ' src/fastreportCLS.vb uses: Load(frx), Dictionary.Connections(0).ConnectionString,
-' RegisterData(DataTable, name), PrintSettings.ShowDialog, Print, Show (a preview that can print), Design.
+' RegisterData(DataTable, name), PrintSettings.ShowDialog, Print, Show (a preview that can print), Design, and Dispose (a Component).
 ' The .frx is read as XML: an element with a ConnectionString attribute is a connection;
 ' an element whose name ends in "Band" is a band, its child elements with a Text attribute
 ' are its cells, and a band with a DataSource attribute repeats for every row of the table
@@ -35,6 +35,7 @@ Namespace FastReport
     End Class
 
     Public Class Report
+        Inherits System.ComponentModel.Component
         Private Shared ReadOnly Ifade As New Regex("\[([^\[\]]+)\]")
 
         Public ReadOnly Property Dictionary As New RaporSozlugu
