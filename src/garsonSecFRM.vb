@@ -41,7 +41,9 @@ Public Class garsonSecFRM
                 ' the button stays plain red.
                 If tb.Rows(i).Item(2).ToString.Trim <> "" Then
                     If My.Computer.FileSystem.FileExists(tb.Rows(i).Item(2).ToString.Trim) Then
-                        .BackgroundImage = Bitmap.FromFile(tb.Rows(i).Item(2))
+                        Using img As Image = Image.FromFile(tb.Rows(i).Item(2).ToString)
+                            .BackgroundImage = New Bitmap(img)
+                        End Using
                         .BackgroundImageLayout = ImageLayout.Zoom
                         .TextAlign = ContentAlignment.BottomCenter
                     End If
@@ -59,6 +61,11 @@ Public Class garsonSecFRM
 
         If Err.Number <> 0 Then Dim lw As New Errorr : lw.WriteLog(Me.Name & "garsonlari_listele" & Err.Description, "")
         Err.Clear()
+    End Sub
+    Private Sub garsonSecFRM_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        For Each c As Control In ugrp.Controls
+            If c.BackgroundImage IsNot Nothing Then c.BackgroundImage.Dispose() : c.BackgroundImage = Nothing
+        Next
     End Sub
     Private Sub not_click(sender As Object, e As EventArgs)
         Dim btn As New Button : btn = sender
