@@ -20,7 +20,10 @@ Public Class gundurodemeYapmayanCariler
         ' gives a running total in the same order as ORDER BY ADI. With gun = 30, only debt
         ' entries from the last 30 days count.
         sorgu = "SELECT  ID, ADI,TELEFONCEP, ISNULL(PARABIRIMI, 'TL') AS PARABIRIMI, ISNULL(SUM(BORC - ALACAK), 0) AS BAKIYE, " &
-                "(SELECT ISNULL(SUM(BORC - ALACAK), 0) AS KBAKIYE FROM CARIBAKIYE WHERE (ADI <= T1.ADI)) AS DEVİR" &
+                "(SELECT ISNULL(SUM(BORC - ALACAK), 0) AS KBAKIYE FROM CARIBAKIYE AS T2 WHERE (T2.ADI <= T1.ADI) AND T2.TURU=1 AND (T2.ID > 0) AND " &
+                "ISNULL(T2.PARABIRIMI, 'TL') = ISNULL(T1.PARABIRIMI, 'TL') AND " &
+                "(T2.ID IN (SELECT CARIID FROM CARIHESAP GROUP BY CARIID,BORC HAVING (BORC > 0) AND (MAX(TARIH) >= " &
+                "CONVERT(datetime,'" & tarih_cevir(DateAdd(DateInterval.Day, 0 - CInt(Me.gun.Text), Date.Now.Date), Tarih.son) & "'))))) AS DEVİR" &
                 " FROM CARIBAKIYE AS T1 WHERE TURU=1 AND (ID > 0) GROUP BY ID, ADI, PARABIRIMI, TELEFONCEP HAVING " &
                 "(ID IN (SELECT CARIID FROM CARIHESAP GROUP BY CARIID,BORC HAVING (BORC > 0) AND (MAX(TARIH) >= " &
                 "CONVERT(datetime,'" & tarih_cevir(DateAdd(DateInterval.Day, 0 - CInt(Me.gun.Text), Date.Now.Date), Tarih.son) & "')))) ORDER BY ADI"
@@ -30,10 +33,6 @@ Public Class gundurodemeYapmayanCariler
 
         grd_boy_ayarla(grd)
 
-        If Err.Number <> 0 Then
-            Dim logg As New Errorr
-            logg.WriteLog(Me.Name & "_rapor" & Err.Description, "")
-        End If
         If Err.Number <> 0 Then
             Dim logg As New Errorr
             logg.WriteLog(Me.Name & "_rapor" & Err.Description, "")
