@@ -221,8 +221,10 @@ Public Class gunlukSatis
             Exit Sub
         End If
         ' Open account rows carry ZNO 0. Stamping them with the new number closes them out of the
-        ' open day, so this must run before RaporVer, which selects by ZNO. Only CARIHESAP rows
-        ' are stamped here.
+        ' open day, so this must run before RaporVer, which selects by ZNO. Open cancellation
+        ' headers are stamped too.
+        sorgu = "UPDATE IPTALBASLIK SET ZNO =" & strZno & "  WHERE (KASANO=" & KASANO & ") AND (ZNO = 0)"
+        Da.kaydet_Satir(sorgu)
         sorgu = "UPDATE CARIHESAP SET ZNO =" & strZno & "  WHERE (KASANO=" & KASANO & ") AND (ZNO = 0)"
         If Da.kaydet_Satir(sorgu) Then
             RaporVer(strZno, strNot, yazdirmaSekli.urunsuz, "zraporu")
