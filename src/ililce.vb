@@ -103,8 +103,8 @@ Public Class ililce
         gurup.Text = ""
         ' The root has no ToolTipText, so Val yields 0 here.
         Dim secilenId As Integer = CInt(Val(id.Text))
-        ' Delete is disabled while any customer row uses this ID as IL or ILCE.
-        If dba.varmi("SELECT COUNT(ID) AS ADET FROM CARI WHERE IL =" & secilenId & " OR ILCE=" & secilenId, DAL.varmi_tip.sayi_kontrol) = True Then
+        ' Delete is disabled while any customer row uses this ID as IL or ILCE, or any place has it as USTID.
+        If dba.varmi("SELECT COUNT(ID) AS ADET FROM CARI WHERE IL =" & secilenId & " OR ILCE=" & secilenId, DAL.varmi_tip.sayi_kontrol) = True OrElse dba.varmi("SELECT COUNT(ID) AS ADET FROM IL WHERE USTID=" & secilenId, DAL.varmi_tip.sayi_kontrol) = True Then
             sil.Enabled = False
             sil.Text = dil_Sec.MsgBox_Mesaj(Me, "baglantivar")
         Else
@@ -142,7 +142,6 @@ Public Class ililce
                 RecursiveTreeAdd(nodeRoot, 0)
                 tw.ExpandAll()
             Else
-                id.Text = "0"
                 Using OtomatikMesaj
                     OtomatikMesaj.ekran_mesaji = "kayityapilamadi"
                     OtomatikMesaj.ShowDialog()
