@@ -20,6 +20,8 @@ Public Class karraporuFrm
             sorgu = "SELECT STOK.ADI,SUM(FISDETAY.MIKTAR) AS MIKTAR,FISDETAY.FIYAT,FISDETAY.ALISFIYATI, SUM(FISDETAY.MIKTAR * FISDETAY.FIYAT - FISDETAY.MIKTAR * FISDETAY.ALISFIYATI) AS KAR FROM FISDETAY INNER JOIN STOK ON FISDETAY.STOKID = STOK.ID LEFT OUTER JOIN BASLIK ON FISDETAY.FISID = BASLIK.ID WHERE (FISDETAY.ISLEMTURU=0) AND " & lokasyon_sorgu(lokasyonlar.SelectedValue) & " AND" & _
      " (BASLIK.TARIH >= CONVERT(datetime,'" & tarih_cevir(t1.Value, Tarih.ilk) & "') and BASLIK.TARIH < CONVERT(datetime,'" & tarih_cevir(t2.Value, Tarih.son) & "')) " & _
      "GROUP BY BASLIK.LOKASYONID,STOK.ADI, FISDETAY.FIYAT, FISDETAY.ALISFIYATI"
+            sorgu2 = "SELECT  SUM(CARIHESAP.BORC) AS TUTAR FROM CARIHESAP INNER JOIN CARI ON CARIHESAP.CARIID = CARI.ID WHERE (CARI.TURU = 3) AND (CARIHESAP.TARIH >= CONVERT(datetime,'" & tarih_cevir(t1.Value, Tarih.ilk) & "') AND CARIHESAP.TARIH < CONVERT(datetime,'" & tarih_cevir(t2.Value, Tarih.son) & "'))"
+            masraf.Text = _yuvarla(dal.Degerver(sorgu2)) 'toplam masraf degeri
         End If
         ' The code below relies on the SELECT column order: cell 0 is ADI and cell 4 is KAR.
         Call dal.data_Grid_doldur(sorgu, "KARRAPORU", grd, True)
