@@ -102,6 +102,7 @@ Errorhandler:
         DAL.row_Save("CARI", hst_gonder.doldur(Me), DAL.Tur.Kaydet)
         If DAL.E <> "E" Then
             idisi.Text = DAL.E
+            kartlar_hst = DAL.auto_Complate_text("SELECT ID, ADI FROM CARI ", cra, False)
             With OtomatikMesaj
                 OtomatikMesaj.ekran_mesaji = "kayityapildi"
                 OtomatikMesaj.SES = False
@@ -143,6 +144,10 @@ Errorhandler:
         End If
         cra.Focus()
 
+        If Err.Number <> 0 Then
+            Dim errr As New Errorr
+            errr.WriteLog(Me.Name & "_bul" & Err.Description, Nothing)
+        End If
         Err.Clear()
 
     End Sub
@@ -155,6 +160,7 @@ Errorhandler:
         hst.Add("ID", idisi.Text)
         DAL.row_Save("CARI", hst, DAL.Tur.Sil)
         If DAL.E <> "E" Then
+            kartlar_hst = DAL.auto_Complate_text("SELECT ID, ADI FROM CARI ", cra, False)
             Dim yeni_hasta As New bsn
             yeni_hasta.doldur_text(Me)
             With OtomatikMesaj
@@ -197,7 +203,11 @@ Errorhandler:
         If TextBox1.Text.Trim = "" Then Exit Sub
 
         If File.Exists(TextBox1.Text) Then
-            resim.BackgroundImage = Image.FromFile(TextBox1.Text)
+            Dim eski As Image = resim.BackgroundImage
+            Using img As Image = Image.FromFile(TextBox1.Text)
+                resim.BackgroundImage = New Bitmap(img)
+            End Using
+            If eski IsNot Nothing Then eski.Dispose()
             resim.BackgroundImageLayout = ImageLayout.Zoom
             resim.Refresh()
         End If
@@ -277,12 +287,12 @@ Errorhandler:
             Exit Sub
         End If
         If Asc(e.KeyChar) = 44 Then
-            e.KeyChar = Chr(46)
+            e.Handled = True
             Exit Sub
         End If
 
         If Asc(e.KeyChar) < 46 Then
-            e.KeyChar = Chr(46)
+            e.Handled = True
             Exit Sub
         End If
         If e.KeyChar = "c" Or e.KeyChar = "C" Then
