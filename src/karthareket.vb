@@ -153,7 +153,7 @@ Public Class karthareket
             TextBox1.Text = _yuvarla(tablom.Rows(0)("KUR"))
             TextBox2.Text = _yuvarla(tablom.Rows(0)("ALACAK"))
             TextBox3.Text = _yuvarla(tablom.Rows(0)("BORC"))
-            notu.Text = CStr(tablom.Rows(0)("NOTU"))
+            notu.Text = tablom.Rows(0)("NOTU").ToString
         End If
         ' Bul reloads hstblL above so that setting this text fires cariadi_TextChanged, which
         ' finds the name and sets carikodu again; a name not in the list resets it to 0.
@@ -194,6 +194,7 @@ Public Class karthareket
         If nsn.E <> "E" Then
             Dim bos_doldur As New bsn
             bos_doldur.doldur_text(Me)
+            islemID = 0
 
             Using OtomatikMesaj
                 OtomatikMesaj.ekran_mesaji = "silindi"
