@@ -26,7 +26,7 @@ Public Class kasaDefteri
         Err.Clear()
     End Sub
     Private Sub hesapla()
-        On Error Resume Next
+        On Error GoTo hata
         Dim dal As New DAL
 
         Dim dt As New Data.DataTable
@@ -147,6 +147,11 @@ Public Class kasaDefteri
 
         grd_boy_ayarla(GRD)
 
+        Err.Clear()
+        Exit Sub
+hata:
+        GRD.Rows.Clear()
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
         Err.Clear()
     End Sub
     Private Sub raporla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles raporla.Click
