@@ -37,6 +37,7 @@ Public Class kasayarlari
             YEDEKSURUCUSU.Text = oku.Item("YEDEKYOLU").ToString
             siparismi.Checked = oku.Item("GARSONEKRANI")
         End While
+        oku.Close()
         Err.Clear()
     End Sub
 
@@ -52,7 +53,7 @@ Public Class kasayarlari
         If siparismi.Checked Then siparis = 1
 
 
-        Sorgu = "UPDATE KASA SET GARSONEKRANI =" & siparis & " ,RESTORANTMI = " & resto & ",YAZICIMI= " & yazsipmi & ",YAZICIYOLU ='" & YAZICIYOLUC.Text & "',YEDEKYOLU='" & YEDEKSURUCUSU.Text & "'  WHERE KASAID='" & genleDegiskenler._CpuId & "'"
+        Sorgu = "UPDATE KASA SET GARSONEKRANI =" & siparis & " ,RESTORANTMI = " & resto & ",YAZICIMI= " & yazsipmi & ",YAZICIYOLU ='" & YAZICIYOLUC.Text.Replace("'", "''") & "',YEDEKYOLU='" & YEDEKSURUCUSU.Text.Replace("'", "''") & "'  WHERE KASAID='" & genleDegiskenler._CpuId & "'"
         If dbl.kaydet_Satir(Sorgu) Then
             Using OtomatikMesaj
                 OtomatikMesaj.ekran_mesaji = "kayityapildi"
