@@ -12,7 +12,9 @@ Public Class renk
             buton.FlatAppearance.MouseDownBackColor = Drawing.Color.Black
         End If
 
-        buton.FlatAppearance.MouseOverBackColor = Drawing.ColorTranslator.FromHtml(moColor)
+        If moColor <> "" Then
+            buton.FlatAppearance.MouseOverBackColor = Drawing.ColorTranslator.FromHtml(moColor)
+        End If
         buton.FlatStyle = FlatStyle.Flat
 
     End Sub
