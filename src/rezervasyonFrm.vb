@@ -53,7 +53,7 @@ Public Class rezervasyonFrm
         ' as the root, yields id 0, which cikarXX_Click ignores.
         Dim dal As New DAL, yazi As String = e.Node.ToolTipText & "~0~~~~", ayir As String() = Split(yazi, "~")
         Dim renkk As New renk
-        id = ayir(0).ToString.Trim
+        id = Val(ayir(0).ToString.Trim)
         USTID = e.Node.Tag
         adiX = e.Node.Text
         USTADI = dal.Degerver("SELECT ADI FROM LOKASYON WHERE (ID = " & USTID & ")")
@@ -83,14 +83,11 @@ Public Class rezervasyonFrm
         On Error Resume Next
         Dim dal As DAL = New DAL, yaz2 As String, C2() As String, replace As String, arrayList_2 As New ArrayList, gelen As Boolean = False
         Dim ekx As String = "DATEPART(YEAR, TARIH)  =" & TRH.Value.Year & " AND DATEPART(MONTH, TARIH)  =" & TRH.Value.Month & " AND DATEPART(DAY, TARIH)  =" & TRH.Value.Day
+        Dim eskiNo As Integer = rezervasy_NO
         arrayList_2.Clear()
         If km.Text.Trim = "" Or lb1.Items.Count = 0 Then Exit Sub
-        ' In edit mode the old rows are deleted first, so the booking's own tables do not count as
-        ' clashes in the check below. The booking is then saved under a fresh number.
-        If rezervasy_NO <> 0 Then
-            replace = "DELETE FROM REZERVASYON WHERE REZERVASYONNO=" & rezervasy_NO
-            dal.kaydet_Satir(replace)
-        End If
+        ' In edit mode the booking's own rows are left out of the clash check below. The booking
+        ' is saved under a fresh number and the old rows are deleted only after that save succeeds.
 ' Removing an item shifts the later indexes, so the scan restarts from the top after every clash.
 ' It ends once no remaining table clashes.
 LOOPBACK:
@@ -99,7 +96,7 @@ LOOPBACK:
             C2 = lb1.SelectedItem.ToString.Split("~")
             ' A clash means the same table, the same calendar day (time of day ignored) and the
             ' same hour. Minutes are not compared.
-            yaz2 = "SELECT MASAID FROM REZERVASYON WHERE (MASAID=" & C2(1) & ") AND (" & ekx & ") AND (SAAT = '" & saatx.Value & "')"
+            yaz2 = "SELECT MASAID FROM REZERVASYON WHERE (MASAID=" & C2(1) & ") AND (" & ekx & ") AND (SAAT = '" & saatx.Value & "') AND (REZERVASYONNO <> " & eskiNo & ")"
             If dal.varmi(yaz2, DAL.varmi_tip.deger_kontrol) Then
                 gelen = True
                 lb1.Items.RemoveAt(i)
@@ -131,6 +128,12 @@ LOOPBACK:
             arrayList_2.Add(ht)
         Next
         dal.row_Save_TRANS(arrayList_2)
+        If dal.E <> "E" And arrayList_2.Count > 0 And eskiNo <> 0 Then
+            replace = "DELETE FROM REZERVASYON WHERE REZERVASYONNO=" & eskiNo
+            dal.kaydet_Satir(replace)
+        ElseIf dal.E = "E" Or arrayList_2.Count = 0 Then
+            rezervasy_NO = eskiNo
+        End If
         If dal.E <> "E" Then
             Using OtomatikMesaj
                 OtomatikMesaj.ekran_mesaji = "kayityapildi"
@@ -179,6 +182,7 @@ LOOPBACK:
                 lb1.Items.Add(USTADI & "-->" & adiX & "                                                                                                                                                        ~" & id & "~" & adiX & "~" & USTID & "~" & USTADI)
             Loop
         End If
+        chara.Close()
         If Err.Number <> 0 Then
             Dim h As Errorr = New Errorr
             h.WriteLog(Me.Name & "_bul" & Err.Description, "")
