@@ -52,6 +52,10 @@ Public Class rezervasyon_liste
             Next
         Next
 
+        If Err.Number <> 0 Then
+            Dim eror As New Errorr
+            eror.WriteLog(Me.Name & "_listele" & Err.Description, "")
+        End If
         Err.Clear()
 
 
@@ -82,7 +86,12 @@ Public Class rezervasyon_liste
         Dim IslemVt As New DAL
         Dim ındx As Integer = grd.CurrentCell.RowIndex
         Dim rz As String = CInt(grd.Item(0, ındx).Value).ToString()
-        IslemVt.kaydet_Satir("DELETE FROM REZERVASYON WHERE REZERVASYONNO=" & rz)
+        If Err.Number <> 0 OrElse Not IslemVt.kaydet_Satir("DELETE FROM REZERVASYON WHERE REZERVASYONNO=" & rz) Then
+            Using OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "silinemedi"
+                OtomatikMesaj.ShowDialog()
+            End Using
+        End If
         ' Reloads so the cancelled reservation leaves the grid.
         listele()
         Err.Clear()
