@@ -3,9 +3,9 @@ Public Class satilmayanurunler
         rapor()
     End Sub
     Sub rapor()
-        ' Any failing step, such as CInt on non-numeric day text or a failed query, skips to the
-        ' next line; only the error still in Err at the end is logged.
-        On Error Resume Next
+        ' Any failing step, such as CInt on non-numeric day text or a failed query, stops the
+        ' report; that error is logged and shown.
+        On Error GoTo hata_yakala
         Dim dal As New DAL
         ' An empty box becomes 0, making the cutoff today.
         If gun.Text.Trim = "" Then
@@ -44,9 +44,12 @@ Public Class satilmayanurunler
         grd.Columns("ID").Visible = False
         grd.ReadOnly = True
         grd_boy_ayarla(grd)
+        Exit Sub
+hata_yakala:
         If Err.Number <> 0 Then
             Dim hata As New Errorr
             hata.WriteLog(Me.Name & "_rapor" & Err.Description, "")
+            MsgBox(Err.Description)
         End If
         Err.Clear()
     End Sub
