@@ -58,7 +58,12 @@ Partial Public Class satisEkrani
 
         'butonların boyut ayarlamaları
         grp.Visible = False
+        Dim eskiler(grp.Controls.Count - 1) As Control
+        grp.Controls.CopyTo(eskiler, 0)
         grp.Controls.Clear()
+        For Each eski As Control In eskiler
+            eski.Dispose()
+        Next
         grp.ColumnStyles.Clear()
         grp.RowStyles.Clear()
 
