@@ -157,7 +157,7 @@ Partial Public Class satisEkrani
     End Sub
     Private Sub tuslar_Click(sender As Object, e As EventArgs)
         ' Digits, ".", "*" and "F" are appended as typed. For example, 3, * and 2 give "3*2".
-        If sender.tag.ToString <> "0.5" And sender.tag.ToString <> "1.5" And sender.tag.ToString <> "D" Then
+        If sender.Name <> "b05" And sender.Name <> "b15" And sender.tag.ToString <> "D" Then
             adetbtn.Text = adetbtn.Text & sender.tag
         ElseIf InStr(adetbtn.Text, "*") > 0 Then
             Dim xY() = Split(adetbtn.Text, "*")
@@ -193,6 +193,16 @@ Partial Public Class satisEkrani
         Dim aktarColon As DataTable = DAL.data_table(STOK_TABLO, "STOK")
         Dim USATIR As Integer = aktarColon.Rows.Count
         ugrp.Visible = False
+        Do While ugrp.Controls.Count > 0
+            Dim eski As Control = ugrp.Controls(0)
+            For Each alt As Control In eski.Controls
+                If alt.Font IsNot eski.Font Then alt.Font.Dispose()
+            Next
+            If eski.Font IsNot ugrp.Font Then eski.Font.Dispose()
+            If eski.BackgroundImage IsNot Nothing Then eski.BackgroundImage.Dispose()
+            ugrp.Controls.RemoveAt(0)
+            eski.Dispose()
+        Loop
         ugrp.Controls.Clear()
         ugrp.ColumnStyles.Clear()
         ugrp.RowStyles.Clear()
