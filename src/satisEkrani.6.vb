@@ -378,6 +378,14 @@ Partial Public Class satisEkrani
         ' Only the one line is written; the screen and the other lines are left as they are.
         veri.row_Save_TRANS(ARR)
 
+        If veri.E = "E" Then
+            Using OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "kayityapilamadi"
+                OtomatikMesaj.ShowDialog()
+            End Using
+            Exit Sub
+        End If
+
         If Err.Number <> 0 Then
             Dim LOGYAZ As New Errorr
             LOGYAZ.WriteLog(Me.Name & "_IPTAL_Satir_kaydet" & Err.Description, "")
