@@ -26,17 +26,28 @@ Module sikistirma
         If IO.File.Exists(hangi_dosyayi) Then
             Dim ByteDizi() As Byte
             Dim DosyaYaz As New IO.FileStream(hangiisimle, IO.FileMode.Create)
-            Dim Sikistir As New IO.Compression.GZipStream(DosyaYaz, IO.Compression.CompressionMode.Compress, True)
-            StreamReder = New IO.FileStream(hangi_dosyayi, IO.FileMode.Open)
-
-            ReDim ByteDizi(StreamReder.Length - 1)
-            Dim DosyayooYaz As Integer
-            DosyayooYaz = StreamReder.Read(ByteDizi, 0, ByteDizi.Length)
-            StreamReder.Close()
-
-            Sikistir.Write(ByteDizi, 0, ByteDizi.Length)
-            Sikistir.Close()
-            DosyaYaz.Close()
+            Dim Sikistir As IO.Compression.GZipStream = Nothing
+            Try
+                Sikistir = New IO.Compression.GZipStream(DosyaYaz, IO.Compression.CompressionMode.Compress, True)
+                StreamReder = New IO.FileStream(hangi_dosyayi, IO.FileMode.Open)
+                Try
+                    ReDim ByteDizi(81919)
+                    Dim DosyayooYaz As Integer
+                    DosyayooYaz = StreamReder.Read(ByteDizi, 0, ByteDizi.Length)
+                    While DosyayooYaz > 0
+                        Sikistir.Write(ByteDizi, 0, DosyayooYaz)
+                        DosyayooYaz = StreamReder.Read(ByteDizi, 0, ByteDizi.Length)
+                    End While
+                Finally
+                    StreamReder.Close()
+                End Try
+            Finally
+                Try
+                    If Sikistir IsNot Nothing Then Sikistir.Close()
+                Finally
+                    DosyaYaz.Close()
+                End Try
+            End Try
         End If
     End Sub
 
