@@ -28,17 +28,17 @@ Public Class stokEnvanter
 
         Dim sql As String
         If tumlokasyonlar.Checked = True Then
-            ' Zero, negative and missing quantities are dropped. Every non-summed column in the
+            ' Items whose summed quantity is zero, negative or missing are dropped. Every non-summed column in the
             ' SELECT must also appear in GROUP BY.
             sql = "SELECT STOKBARKOD.BARKOD,STOK.ADI,SUM(ISNULL(STOKMIKTAR.MIKTAR,0)) AS MIKTAR,STOKBARKOD." & personel_fiyat_ADI & ",  SUM(ISNULL(STOKMIKTAR.MIKTAR,0) * STOKBARKOD." & personel_fiyat_ADI & ") AS SATISAGORE, STOKBARKOD.ALISFIYATI, SUM(ISNULL(STOKMIKTAR.MIKTAR,0) * STOKBARKOD.ALISFIYATI) AS ALISAGORE " &
                  "FROM STOKMIKTAR RIGHT OUTER JOIN STOK INNER JOIN STOKBARKOD ON STOK.ID = STOKBARKOD.STOKID ON STOKMIKTAR.BARKOD = STOKBARKOD.BARKOD " &
-                 "WHERE (ISNULL(STOKMIKTAR.MIKTAR, 0) > 0) " &
-                 "GROUP BY STOK.ADI,STOKBARKOD.BARKOD,STOKBARKOD." & personel_fiyat_ADI & ", STOKBARKOD.ALISFIYATI"
+                 "GROUP BY STOK.ADI,STOKBARKOD.BARKOD,STOKBARKOD." & personel_fiyat_ADI & ", STOKBARKOD.ALISFIYATI " &
+                 "HAVING (SUM(ISNULL(STOKMIKTAR.MIKTAR, 0)) > 0)"
         Else
             sql = "SELECT STOKBARKOD.BARKOD,STOK.ADI,SUM(ISNULL(STOKMIKTAR.MIKTAR,0)) AS MIKTAR,STOKBARKOD." & personel_fiyat_ADI & ", SUM(ISNULL(STOKMIKTAR.MIKTAR,0) * STOKBARKOD." & personel_fiyat_ADI & ") AS SATISAGORE, STOKBARKOD.ALISFIYATI, " &
                  "SUM(ISNULL(STOKMIKTAR.MIKTAR,0) * STOKBARKOD.ALISFIYATI) AS ALISAGORE FROM STOKMIKTAR RIGHT OUTER JOIN STOK INNER JOIN STOKBARKOD ON STOK.ID = STOKBARKOD.STOKID ON STOKMIKTAR.BARKOD = STOKBARKOD.BARKOD " &
-                 " WHERE (ISNULL(STOKMIKTAR.MIKTAR, 0) > 0) AND " & lokasyon_sorgu_STOKMIKTAR(lokasyonlar.SelectedValue) &
-                 " GROUP BY STOK.ADI,STOKBARKOD.BARKOD,STOKBARKOD." & personel_fiyat_ADI & ", STOKBARKOD.ALISFIYATI"
+                 " WHERE " & lokasyon_sorgu_STOKMIKTAR(lokasyonlar.SelectedValue) &
+                 " GROUP BY STOK.ADI,STOKBARKOD.BARKOD,STOKBARKOD." & personel_fiyat_ADI & ", STOKBARKOD.ALISFIYATI HAVING (SUM(ISNULL(STOKMIKTAR.MIKTAR, 0)) > 0)"
         End If
 
 
