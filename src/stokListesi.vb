@@ -79,7 +79,7 @@ Public Class stokListesi
         If e.KeyCode = Keys.Enter Then
             ' Numeric input is matched exactly against BARKOD. Anything else is a prefix search.
             If IsNumeric(ara.Text.Trim) Then
-                dv.RowFilter = "BARKOD = '" & ara.Text & "'"
+                dv.RowFilter = "BARKOD = '" & ara.Text.Trim & "'"
                 grd.DataSource = dv
                 If dv.Count = 0 Then
                     Dim sdal As New DAL
@@ -297,6 +297,12 @@ Public Class stokListesi
         Dim tbl As DataTable = sdal.data_table(sqls, "LOKASYON")
 
         harfler.Visible = False
+        For eskiSira As Integer = harfler.Controls.Count - 1 To 0 Step -1
+            Dim eskiBtn As Control = harfler.Controls(eskiSira)
+            Dim eskiFont As Font = eskiBtn.Font
+            eskiBtn.Dispose()
+            eskiFont.Dispose()
+        Next
         harfler.Controls.Clear()
         harfler.ColumnStyles.Clear()
         harfler.RowStyles.Clear()
@@ -366,7 +372,7 @@ Public Class stokListesi
     Private Sub harf_click(sender As Object, e As EventArgs)
         On Error Resume Next
         arama_ne_ile = "ADI"
-        dv.RowFilter = "ADI Like '" & sender.Text.Trim & "%'"
+        dv.RowFilter = "ADI Like '" & sender.Text.Trim.Replace("'", "''") & "%'"
         grd.DataSource = dv
         Err.Clear()
     End Sub
