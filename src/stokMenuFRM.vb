@@ -187,6 +187,7 @@ Public Class stokMenuFRM
                 grd.Rows(satir).Cells(5).Value = False
             End While
         End If
+        If data_reader IsNot Nothing Then data_reader.Close()
         If Err.Number <> 0 Then
             Dim errs As New Errorr
             errs.WriteLog(Me.Name & "_stok_getir_stk_kodu" & Err.Description, "")
@@ -211,6 +212,7 @@ Public Class stokMenuFRM
                 grd.Rows(satir).Cells(5).Value = False
             End While
         End If
+        If data_reader IsNot Nothing Then data_reader.Close()
         If Err.Number <> 0 Then
             Dim errs As New Errorr
             errs.WriteLog(Me.Name & "_stok_getir_barkod" & Err.Description, "")
@@ -247,6 +249,7 @@ Public Class stokMenuFRM
             comboBox.AutoCompleteSource = AutoCompleteSource.CustomSource
             comboBox.AutoCompleteCustomSource = stok.AutoCompleteCustomSource
         End If
+        RemoveHandler e.Control.KeyPress, AddressOf numeric_tus
         AddHandler e.Control.KeyPress, AddressOf numeric_tus
         If Err.Number <> 0 Then
             Dim errs As New Errorr
@@ -283,9 +286,9 @@ Public Class stokMenuFRM
         On Error Resume Next
         Using listeFrm As New stokMenulistesi
             listeFrm.ShowDialog()
-            ' bul runs after the list closes whatever the dialog result, using whatever ID the
-            ' list holds.
-            bul(listeFrm.ID, listeFrm.stokADI)
+            ' bul runs after the list closes whatever the dialog result, as long as the list
+            ' holds a nonzero ID.
+            If listeFrm.ID <> 0 Then bul(listeFrm.ID, listeFrm.stokADI)
 
         End Using
         If Err.Number <> 0 Then
@@ -322,6 +325,7 @@ Public Class stokMenuFRM
             anastokadi.Text = gelen_adi
             _ID = gelen_ID
         End If
+        If dr IsNot Nothing Then dr.Close()
         If Err.Number <> 0 Then
             Dim errs As New Errorr
             errs.WriteLog(Me.Name & "_bul" & Err.Description, "")
