@@ -14,6 +14,12 @@ Public Class stokMenulistesi
         Me.Top = 62
         sql = "SELECT  MENU.USTSTOKID,STOK.ADI  FROM MENU INNER JOIN STOK ON MENU.USTSTOKID = STOK.ID GROUP BY MENU.USTSTOKID,STOK.ADI"
         dal.data_Grid_doldur(sql, "SAYIM", liste, False)
+        If liste.Columns.Count = 0 Then
+            Using OtomatikMesaj
+                OtomatikMesaj.ekran_mesaji = "hataolustu"
+                OtomatikMesaj.ShowDialog()
+            End Using
+        End If
         liste.ReadOnly = False
         liste.Columns(0).Visible = False
         genleDegiskenler.grd_boy_ayarla(liste)
