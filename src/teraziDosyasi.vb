@@ -19,7 +19,7 @@ Public Class teraziDosyasi
                 ' Price goes in whole hundredths, so 12.5 becomes 1250 and is written as
                 ' 000001250.
                 fiyat = _yuvarla(rs("FIYAT")) * 100
-                aciklamas = rs("ACIKLAMA").ToString().Split(CChar(vbCrLf))
+                aciklamas = rs("ACIKLAMA").ToString().Split(New String() {vbCrLf, vbCr, vbLf}, StringSplitOptions.None)
                 ' This is a fixed-width record, so the scale reads fields by position: barcode,
                 ' name padded to 25, barcode digits 3-7, "0", 9-digit price, then a fixed trailer.
                 teransatir = rs("BARKOD") & Mid(rs("ADI"), 1, 25).PadRight(25, CChar(" ")) & Mid(rs("BARKOD"), 3, 5).PadLeft(4, CChar("0")) & "0" & CStr(fiyat).PadLeft(9, CChar("0")) & "0100701"
@@ -33,6 +33,7 @@ Public Class teraziDosyasi
                 dosya.terazi_dosya(yol.Text, teransatir)
             Loop
         End If
+        rs.Close()
         Using OtomatikMesaj
             OtomatikMesaj.ekran_mesaji = "islemtamamlandi"
             OtomatikMesaj.ShowDialog()
@@ -40,7 +41,7 @@ Public Class teraziDosyasi
     End Sub
 
     Private Sub CasLPI()
-        On Error Resume Next
+        On Error GoTo hataYakala
         Dim db As New DAL
         Dim dosya As New dosya
         Dim aciklamas() As String
@@ -65,8 +66,18 @@ Public Class teraziDosyasi
                 dosya.terazi_dosya(yol.Text, teransatir)
             Loop
         End If
+        rs.Close()
         Using OtomatikMesaj
             OtomatikMesaj.ekran_mesaji = "islemtamamlandi"
+            OtomatikMesaj.ShowDialog()
+        End Using
+        Exit Sub
+hataYakala:
+        Dim hata As New Errorr
+        hata.WriteLog(Me.Name & "_CasLPI" & Err.Description, "")
+        If rs IsNot Nothing AndAlso Not rs.IsClosed Then rs.Close()
+        Using OtomatikMesaj
+            OtomatikMesaj.ekran_mesaji = "hataolustu"
             OtomatikMesaj.ShowDialog()
         End Using
     End Sub
