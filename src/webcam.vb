@@ -119,10 +119,10 @@ Public Class webcam
             ' "S" stores the path on STOK and "C" on CARI. Any other value saves no file, and the
             ' form still closes.
             If kimacti = "S" Then
-                ' The file name is the record ID followed by the current time with colons, spaces
+                ' The file name is the record ID followed by the current time with colons, slashes, spaces
                 ' and dots removed, so 13:45:10 becomes 134510. Each snapshot therefore gets a new
                 ' file unless two land in the same second.
-                yol = genleDegiskenler.resim_yolu & "\Kart\" & resimadi.ToString & Now.ToString.Replace(":", "").Replace(" ", "").Replace(".", "") & ".JPG"
+                yol = genleDegiskenler.resim_yolu & "\Kart\" & resimadi.ToString & Now.ToString.Replace(":", "").Replace(" ", "").Replace(".", "").Replace("/", "") & ".JPG"
                 ' A file with the same name is deleted first so the save writes the new image in
                 ' its place.
                 If My.Computer.FileSystem.FileExists(yol) Then
@@ -133,7 +133,7 @@ Public Class webcam
                 Dim kayit As String = "Update STOK SET [RESIM] ='" & yol.Replace("'", "''") & "' WHERE ID=" & resimadi
                 DAL.kaydet_Satir(kayit)
             ElseIf kimacti = "C" Then
-                yol = genleDegiskenler.resim_yolu & "\Kart\" & resimadi.ToString & Now.ToString.Replace(":", "").Replace(" ", "").Replace(".", "") & ".JPG"
+                yol = genleDegiskenler.resim_yolu & "\Kart\" & resimadi.ToString & Now.ToString.Replace(":", "").Replace(" ", "").Replace(".", "").Replace("/", "") & ".JPG"
                 If My.Computer.FileSystem.FileExists(yol) Then
                     My.Computer.FileSystem.DeleteFile(yol)
                 End If
