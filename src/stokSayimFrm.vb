@@ -366,12 +366,12 @@ Public Class stokSayimFrm
     End Sub
 
     ''' <summary>
-    ''' _ID and bgrd are left as they are, so saving after this still replaces the document that was
-    ''' loaded before.
+    ''' _ID is reset, so the next save creates a new document; bgrd is left as it is.
     ''' </summary>
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles yeni.Click
         TOPLAM.Text = "0.00"
         grd.Rows.Clear()
+        _ID = 0
     End Sub
 
     Private Sub grd_EditingControlShowing(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grd.EditingControlShowing
@@ -566,11 +566,9 @@ Public Class stokSayimFrm
                 grd.Rows(i).Cells(3).Value = _yuvarla(_SDR.Item("MIKTAR").ToString)
                 i += 1
             End While
-            ' _ID changes only when the document has rows. An ID with no STOKSAYIM rows leaves an
-            ' empty grid and keeps the previous _ID.
-            _ID = gelen_ID
-
         End If
+        ' _ID is set to the loaded document even when it has no rows.
+        _ID = gelen_ID
         If Err.Number <> 0 Then
             Dim Vserror As New Errorr
             Vserror.WriteLog(Me.Name & "_bul" & Err.Description, "")
@@ -582,7 +580,7 @@ Public Class stokSayimFrm
         On Error Resume Next
         Using VfrmSTF As New stokSayimListesiFrm
             VfrmSTF.ShowDialog()
-            ' This runs however the list dialog was closed.
+            If VfrmSTF.ID = 0 Then Exit Sub
             bul(VfrmSTF.ID)
             lokasyonlar.SelectedValue = VfrmSTF.sayim_Lokasyon
             If IsDate(VfrmSTF.sayim_tarihi) Then
