@@ -464,12 +464,14 @@ Public Class stokdeposefk
     End Sub
 
     ''' <summary>
-    ''' Clears only grd and the total. _ID, _ID2, bgrd and both locations remain, so a later save
-    ''' replaces the details of the last loaded transfer.
+    ''' Clears grd and the total and resets _ID and _ID2, so a later save creates a new transfer.
+    ''' bgrd and both locations remain.
     ''' </summary>
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles yeni.Click
         TOPLAM.Text = "0.00"
         grd.Rows.Clear()
+        _ID = 0
+        _ID2 = 0
     End Sub
 
     Private Sub grd_EditingControlShowing(sender As Object, e As System.Windows.Forms.DataGridViewEditingControlShowingEventArgs) Handles grd.EditingControlShowing
@@ -550,7 +552,7 @@ Public Class stokdeposefk
     End Sub
 
     ''' <summary>
-    ''' Reloads only grd. bgrd and the total are rebuilt on the next save. _ID is set only when
+    ''' Reloads only grd. bgrd and the total are rebuilt on the next save. _ID is set even when no
     ''' lines were found.
     ''' </summary>
     Public Sub bul(ByVal gelen_ID As Integer)
@@ -570,8 +572,8 @@ Public Class stokdeposefk
                 grd.Rows(row_sayisi).Cells(3).Value = _yuvarla(dr.Item("MIKTAR").ToString)
                 row_sayisi += 1
             End While
-            _ID = gelen_ID
         End If
+        _ID = gelen_ID
         ' Reads the incoming location through _ID2, so _ID2 must already be set before this runs.
         ' The ID is made a number, as the list's values are: a text ID selects nothing under Mono.
         giris.SelectedValue = CInt(Val(_dal.Degerver("SELECT LOKASYONID FROM BASLIK WHERE ID=" & _ID2 & " GROUP BY LOKASYONID")))
@@ -586,6 +588,7 @@ Public Class stokdeposefk
 
         Using _deposefk As New stokdeposefkListesiFRM
             _deposefk.ShowDialog()
+            If _deposefk.ID = 0 Then Exit Sub
             ' Must precede bul, which uses _ID2 to select the incoming location.
             _ID2 = _deposefk.ID2
             Call bul(_deposefk.ID)
