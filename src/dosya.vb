@@ -17,10 +17,10 @@ Public Class dosya
     Sub yeni(ByVal mas As String, ByVal sat As String)
         masa = mas
         satici = sat
-        ' Removing ":", "." and spaces from the current time, and adding its milliseconds, gives
+        ' Removing ":", ".", "/" and spaces from the current time, and adding its milliseconds, gives
         ' the file name suffix. Every line added until the next yeni call goes to the same file per
         ' printer, and calling yeni starts new files (also within the same second).
-        dosyaisim_eki = DateTime.Now.ToString.Replace(":", "").Replace(".", "").Replace(" ", "") & DateTime.Now.ToString("fff")
+        dosyaisim_eki = DateTime.Now.ToString.Replace(":", "").Replace(".", "").Replace(" ", "").Replace("/", "") & DateTime.Now.ToString("fff")
     End Sub
 
 
