@@ -106,7 +106,7 @@ Partial Class grupsecf
         Me.vazgec.Name = "vazgec"
         Me.vazgec.Size = New System.Drawing.Size(161, 75)
         Me.vazgec.TabIndex = 3
-        Me.vazgec.Text = "Seç"
+        Me.vazgec.Text = "Vazgeç"
         Me.vazgec.UseVisualStyleBackColor = false
         '
         'sec

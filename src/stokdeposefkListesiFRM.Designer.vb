@@ -79,7 +79,7 @@ Partial Class stokdeposefkListesiFRM
         Me.vazgec.Name = "vazgec"
         Me.vazgec.Size = New System.Drawing.Size(247, 75)
         Me.vazgec.TabIndex = 2
-        Me.vazgec.Text = "Seç"
+        Me.vazgec.Text = "Vazgeç"
         Me.vazgec.UseVisualStyleBackColor = False
         '
         'liste
