@@ -222,6 +222,7 @@ Public Class stokGrisFrm
 
         End If
 
+        If Dr IsNot Nothing Then Dr.Close()
         If Err.Number <> 0 Then
             Dim errr As New Errorr
             errr.WriteLog(Me.Name & "_stok_getir_barkod" & Err.Description, "")
@@ -253,6 +254,7 @@ Public Class stokGrisFrm
             Loop
         End If
 
+        If Dr IsNot Nothing Then Dr.Close()
         If Err.Number <> 0 Then
             Dim errr As New Errorr
             errr.WriteLog(Me.Name & "_stok_getir_stk_kodu" & Err.Description, "")
@@ -556,6 +558,7 @@ Public Class stokGrisFrm
             Loop
         End If
 
+        If Dr IsNot Nothing Then Dr.Close()
         If Err.Number <> 0 Then
             Dim errr As New Errorr
             errr.WriteLog(Me.Name & "_bul" & Err.Description, "")

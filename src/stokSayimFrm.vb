@@ -141,6 +141,7 @@ Public Class stokSayimFrm
         End If
 
 
+        If _SDR IsNot Nothing Then _SDR.Close()
         If Err.Number <> 0 Then
             Dim Vserror As New Errorr
             Vserror.WriteLog(Me.Name & "_stok_getir_barkod" & Err.Description, "")
@@ -169,6 +170,7 @@ Public Class stokSayimFrm
             End While
         End If
 
+        If _SDR IsNot Nothing Then _SDR.Close()
         If Err.Number <> 0 Then
             Dim Vserror As New Errorr
             Vserror.WriteLog(Me.Name & "_stok_getir_stk_kodu" & Err.Description, "")
@@ -569,6 +571,7 @@ Public Class stokSayimFrm
         End If
         ' _ID is set to the loaded document even when it has no rows.
         _ID = gelen_ID
+        If _SDR IsNot Nothing Then _SDR.Close()
         If Err.Number <> 0 Then
             Dim Vserror As New Errorr
             Vserror.WriteLog(Me.Name & "_bul" & Err.Description, "")

@@ -150,6 +150,7 @@ Public Class stokdeposefk
                 grd.Rows(satir).Cells(3).Value = adet
             End While
         End If
+        If dr IsNot Nothing Then dr.Close()
         If Err.Number <> 0 Then
             Dim _errorr As New Errorr
 
@@ -176,6 +177,7 @@ Public Class stokdeposefk
                 grd.Rows(satir).Cells(3).Value = 1
             End While
         End If
+        If dr IsNot Nothing Then dr.Close()
         If Err.Number <> 0 Then
             Dim _errorr As New Errorr
             _errorr.WriteLog(Me.Name & "stok_getir_stk_kod" & Err.Description, "")
@@ -577,6 +579,7 @@ Public Class stokdeposefk
         ' Reads the incoming location through _ID2, so _ID2 must already be set before this runs.
         ' The ID is made a number, as the list's values are: a text ID selects nothing under Mono.
         giris.SelectedValue = CInt(Val(_dal.Degerver("SELECT LOKASYONID FROM BASLIK WHERE ID=" & _ID2 & " GROUP BY LOKASYONID")))
+        If dr IsNot Nothing Then dr.Close()
         If Err.Number <> 0 Then
             Dim _errorr As New Errorr
             _errorr.WriteLog(Me.Name & "bul" & Err.Description, "")
