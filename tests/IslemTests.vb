@@ -159,6 +159,13 @@ Public Class IslemTests
                 Cagir(t, "r1_Click", t.r0, EventArgs.Empty)
                 Cagir(t, "indirim_Click", t.indirim, EventArgs.Empty)
                 indirimli = t.indirilen.Text & "/" & t.toplam.Text
+                ' Rounded while the discount stands, the discount is kept: 12.50 to 11 is 1.50 off.
+                Cevapla(Of yuvarlaFRM)(Sub(y)
+                                           y.tutar.Text = "11"
+                                           y.okbtn.PerformClick()
+                                       End Sub)
+                Cagir(t, "yuvarlama_Click", t.yuvarlama, EventArgs.Empty)
+                indirimli &= "/" & t.indirilen.Text & "/" & t.toplam.Text
                 Cagir(t, "indirilen_Click", t.indirilen, EventArgs.Empty)
                 geri = t.toplam.Text
                 Cevapla(Of yuvarlaFRM)(Sub(y)
@@ -170,7 +177,7 @@ Public Class IslemTests
                 yuvarlanan = t.toplam.Text
             End Sub)
 
-        Assert.Equal("1.25/11.25", indirimli)
+        Assert.Equal("1.25/11.25/1.50/11", indirimli)
         Assert.Equal("12.50", geri)
         Assert.Equal(0.5, CDbl(fark))
         Assert.Equal("12", yuvarlanan)
@@ -415,8 +422,15 @@ Public Class IslemTests
     Public Sub Bilinen_numara_arama_acar_ve_paket_siparisi_pos_ekranina_aktarilir()
         Dim g As giris = Global.IXVERA.My.MyProject.Forms.giris
         Dim tel As String = "(538) " & on_ek.Substring(0, 3) & "-" & on_ek.Substring(3, 2) & "-" & on_ek.Substring(5, 2)
-        Dim cari As Integer = d.kaydet_Satir_ver("INSERT INTO CARI (TURU, ADI, TELEFONCEP, DOGUMTARIHI, EVLILIKTARIHI) VALUES (1, '" & isaret & "', '" & tel & "', '2000-01-02', '2000-01-02'); SELECT ID FROM CARI WHERE ID = SCOPE_IDENTITY()")
+        Dim cari As Integer = d.kaydet_Satir_ver("INSERT INTO CARI (TURU, ADI, TELEFONCEP) VALUES (1, '" & isaret & "', '" & tel & "'); SELECT ID FROM CARI WHERE ID = SCOPE_IDENTITY()")
         Try
+            ' A customer with no birth or marriage date is shown as well, with no greeting.
+            Cagir(g, "AxCIDv51_OnCallerID", g.AxCIDv51, New Axcidv5callerid.ICIDv5Events_OnCallerIDEvent("0538" & on_ek))
+            Using tarihsiz As arama = Application.OpenForms.OfType(Of arama)().Single()
+                Assert.Equal(isaret, tarihsiz.ad.Text)
+                Assert.Equal("", tarihsiz.mesaj.Text.Trim)
+            End Using
+            d.kaydet_Satir("UPDATE CARI SET DOGUMTARIHI = '2000-01-02', EVLILIKTARIHI = '2000-01-02' WHERE ID = " & cari)
             Cagir(g, "AxCIDv51_OnCallerID", g.AxCIDv51, New Axcidv5callerid.ICIDv5Events_OnCallerIDEvent("0538" & on_ek))
             Dim a As arama = Application.OpenForms.OfType(Of arama)().Single()
             Assert.Equal(cari, a.cari_ID)

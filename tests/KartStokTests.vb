@@ -199,8 +199,13 @@ Public Class KartStokTests
                 Assert.Equal("1", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari))
                 Assert.Equal(25D, CDec(dal.Degerver("SELECT ALACAK FROM CARIHESAP WHERE CARIID = " & cari)))
                 frm.sil.PerformClick()
+                Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari))
+                ' An amount entered after the delete is a new entry.
+                frm.cariadi.Text = adi
+                frm.TextBox2.Text = "15"
+                frm.kayit.PerformClick()
             End Using
-            Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari))
+            Assert.Equal(15D, CDec(dal.Degerver("SELECT ALACAK FROM CARIHESAP WHERE CARIID = " & cari)))
         Finally
             dal.kaydet_Satir("DELETE FROM CARIHESAP WHERE CARIID = " & cari)
             dal.kaydet_Satir("DELETE FROM CARI WHERE ID = " & cari)
@@ -238,9 +243,14 @@ Public Class KartStokTests
                                                                                      End Sub))
                 Assert.Equal(3, CInt(tipi))
                 Assert.Equal("3", dal.Degerver("SELECT ODEMETIPI FROM CARIHESAP WHERE CARIID = " & cari & " AND ALACAK = 35"))
-                ' Delete the collection from the statement.
+                ' Delete the collection from the statement of the account found again (saving reloaded the
+                ' list); the statement then shows the rest.
+                GetType(kartListe).GetMethod("ara_KeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, New Object() {frm.ara, New KeyEventArgs(Keys.Enter)})
+                frm.grd.CurrentCell = frm.grd.Item(1, 0)
+                tikla(frm.grd)
                 ekstre.CurrentCell = ekstre.Item(2, 1)
                 onaylayarak_tikla(frm.Sil)
+                Assert.Equal(1, frm.detay_grd.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
             End Using
             Assert.Equal("0", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari & " AND ALACAK > 0"))
             Assert.Equal("1", dal.Degerver("SELECT COUNT(ID) FROM CARIHESAP WHERE CARIID = " & cari))
@@ -347,7 +357,7 @@ Public Class KartStokTests
         dal.kaydet_Satir("INSERT INTO STOKBARKOD (STOKID, BARKOD) VALUES (" & stok & ", '" & barkod & "')")
         ' The form turns saving off while there is only one location, as in the seed data.
         Dim depo As Integer = dal.kaydet_Satir_ver("INSERT INTO LOKASYON (ADI, USTID) VALUES ('" & adi & "', 0); SELECT ID FROM LOKASYON WHERE ID = SCOPE_IDENTITY()")
-        Dim istek As Integer = 0
+        Dim istek As Integer = 0, ikinci As Integer = 0, yuklenen As String = ""
         Try
             Using frm As New stokListesi
                 frm.Show()
@@ -359,13 +369,27 @@ Public Class KartStokTests
                         f.nerden.SelectedIndex = 0
                         f.kayit.PerformClick()
                         istek = f._ID
+                        ' Picked from the list, the slip is loaded; New then starts another slip beside it.
+                        Assert.True(modalda(Of depoisteklistesiFRM)(Sub() f.deposefklistekler.PerformClick(),
+                            Sub(l)
+                                l.liste.CurrentCell = l.liste.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = istek).Cells(1)
+                                l.sec.PerformClick()
+                            End Sub))
+                        yuklenen = f._ID & "/" & f.grd.Rows(0).Cells(1).Value
+                        f.yeni.PerformClick()
+                        f.grd.Rows.Add()
+                        f.stok_getir_barkod(barkod, 0, 2)
+                        f.kayit.PerformClick()
+                        ikinci = f._ID
                     End Sub))
             End Using
             Assert.NotEqual(0, istek)
+            Assert.Equal(istek & "/" & barkod, yuklenen)
             Assert.Equal(3D, CDec(dal.Degerver("SELECT MIKTAR FROM ISTEKDETAY WHERE FISID = " & istek & " AND STOKID = " & stok)))
+            Assert.Equal(2D, CDec(dal.Degerver("SELECT MIKTAR FROM ISTEKDETAY WHERE FISID = " & ikinci & " AND STOKID = " & stok)))
         Finally
             dal.kaydet_Satir("DELETE FROM ISTEKDETAY WHERE STOKID = " & stok)
-            dal.kaydet_Satir("DELETE FROM ISTEKBASLIK WHERE ID = " & istek)
+            dal.kaydet_Satir("DELETE FROM ISTEKBASLIK WHERE ID IN (" & istek & ", " & ikinci & ")")
             dal.kaydet_Satir("DELETE FROM STOK WHERE ID = " & stok)
             dal.kaydet_Satir("DELETE FROM LOKASYON WHERE ID = " & depo)
         End Try

@@ -438,18 +438,23 @@ Public Class RaporAyarTests
     ' The reports over the sales of satislar_hazirla, each as it opens from its button.
     <Fact>
     Public Sub stok_envanteri_eldeki_miktari_satis_ve_alis_fiyatiyla_degerler()
+        Dim baska As Integer = 0
         Try
             satislar_hazirla()
+            baska = dal.kaydet_Satir_ver("INSERT INTO BASLIK (LOKASYONID, TARIH, TUTAR) VALUES (2, GETDATE(), 24); SELECT ID FROM BASLIK WHERE ID = SCOPE_IDENTITY()")
+            dal.kaydet_Satir("INSERT INTO FISDETAY (FISID, STOKID, BARKOD, YON, MIKTAR, FIYAT, TUTAR, ALISFIYATI, ISLEMTURU) VALUES (" & baska & ", " & stok & ", '" & isaret & "', -1, 2, 12, 24, 5, 0)")
             Using frm As New stokEnvanter
                 frm.Show()
-                ' 10 in, 3 out: 7 on hand, worth 84 at the sales price and 35 at cost
+                ' 10 in, 3 out and 2 out at another location: 5 on hand, worth 60 at the sales price and 25 at cost
                 Dim r As DataGridViewRow = satir(frm.grd, "BARKOD", isaret)
-                Assert.Equal(7D, CDec(r.Cells("MIKTAR").Value))
-                Assert.Equal(84D, CDec(r.Cells("SATISAGORE").Value))
-                Assert.Equal(35D, CDec(r.Cells("ALISAGORE").Value))
+                Assert.Equal(5D, CDec(r.Cells("MIKTAR").Value))
+                Assert.Equal(60D, CDec(r.Cells("SATISAGORE").Value))
+                Assert.Equal(25D, CDec(r.Cells("ALISAGORE").Value))
                 frm.Close()
             End Using
         Finally
+            dal.kaydet_Satir("DELETE FROM FISDETAY WHERE FISID = " & baska)
+            dal.kaydet_Satir("DELETE FROM BASLIK WHERE ID = " & baska)
             satislari_sil()
         End Try
     End Sub
