@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The forms of issue 7 driven through their own controls (found by name) against the CYDAZO
+''' The forms driven through their own controls (found by name) against the CYDAZO
 ''' database behind the "SQL" connection string. Rows are marked with a unique text and removed
 ''' again. Saves show the auto-closing notice, so each save takes about a second and a half.
 ''' </summary>

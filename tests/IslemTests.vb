@@ -4,8 +4,8 @@ Imports IXVERA
 Imports Xunit
 
 ''' <summary>
-''' The jobs of issue 17 (payment screen Tahsilat, tables screen masalarFrm, main window giris) and
-''' the incoming call of issue 5, driven through the forms' own handlers as a user runs them. The
+''' The jobs of the payment screen Tahsilat, the tables screen masalarFrm, the main window giris and
+''' the incoming call, driven through the forms' own handlers as a user runs them. The
 ''' program is started as giris starts it (staff 1234 logged in), the sales screen is its default
 ''' instance. Rows the tests make are marked with a unique text or kept by ID and removed again.
 ''' </summary>
@@ -402,7 +402,7 @@ Public Class IslemTests
         Assert.False(g.IsDisposed)
     End Sub
 
-    ' ---------------------------------------------------------------- incoming call (issue 5)
+    ' ---------------------------------------------------------------- incoming call
 
     <Fact>
     Public Sub Bilinmeyen_numara_paket_modunda_yeni_kart_acar()

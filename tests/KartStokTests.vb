@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' The accounts and stock jobs of issue 18 driven through their forms' own controls against the
+''' The accounts and stock jobs driven through their forms' own controls against the
 ''' CYDAZO database. Rows are marked with a unique text and removed again. Saves show the
 ''' auto-closing notice, so each save takes about a second and a half.
 ''' </summary>

@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' Reports, day-end, reservations and settings of issue 19, driven through the forms' own controls
+''' Reports, day-end, reservations and settings, driven through the forms' own controls
 ''' against the CYDAZO database. Ledger rows are entered through karthareket (account collections
 ''' and payments) on a till number of the test's own, so the day-end of other tills is untouched;
 ''' every row made is marked and removed again.
