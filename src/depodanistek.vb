@@ -17,7 +17,7 @@ Public Class depodanistek
         dal.auto_Complate_text_hazirHastable_stok(stok)
     End Sub
 
-    Private Sub stokdeposefk_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub depodanistek_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' With Resume Next every failing step is skipped, and only the last error's description is
         ' logged at the end.
         On Error Resume Next

@@ -4,7 +4,7 @@ Public Class depoisteklistesiFRM
     Public NERDENID As Integer
     Public TARIH As String
 
-    Private Sub stokSayimListesi_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub depoisteklistesiFRM_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         Dim db As New DAL(), sql As String = ""
         Dim dil As New Language
         Me.Top = 62

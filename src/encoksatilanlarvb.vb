@@ -37,7 +37,7 @@ Public Class encoksatilanlarvb
         End If
         Err.Clear()
     End Sub
-    Private Sub satilmayanurunler_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+    Private Sub encoksatilanlarvb_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
         Dim dal As New DAL : Dim izinli_gorunum_ As New Language
         ' The combo is filled before the first report, since the single-warehouse query reads its

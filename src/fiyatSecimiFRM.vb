@@ -1,7 +1,7 @@
 Public Class fiyatSecimiFRM
     Public fiyatid As Integer
 
-    Private Sub cariSec_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub fiyatSecimiFRM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dal As New DAL
         Dim dil As New Language
         Me.Location = New System.Drawing.Point(80, 120)

@@ -5,7 +5,7 @@ Public Class garsonSecFRM
     Public cID As Integer
     Public cri As String
 
-    Private Sub cariSec_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub garsonSecFRM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim DAL As New DAL
         Dim lng As New Language
         Me.Location = New System.Drawing.Point(80, 120)

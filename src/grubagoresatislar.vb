@@ -34,7 +34,7 @@ Public Class grubagoresatislar
         Err.Clear()
     End Sub
 
-    Private Sub satilmayanurunler_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub grubagoresatislar_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         On Error Resume Next
         Dim dal As New DAL
         Dim dil As New Language

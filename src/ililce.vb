@@ -2,7 +2,7 @@ Imports System.Windows.Forms
 Imports System.Data
 Imports System.Management
 Public Class ililce
-    Private Sub stokgurup_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub ililce_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim msg As New Language
         Dim yer As New bsn
         yer.doldur_text(Me)

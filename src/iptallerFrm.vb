@@ -49,7 +49,7 @@ Public Class iptallerFrm
         End If
         Err.Clear()
     End Sub
-    Private Sub karraporu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub iptallerFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         On Error Resume Next
         Dim veriErisim As New DAL
         Dim dil As New Language

@@ -15,7 +15,7 @@ Public Class iptalsebebiFRM
         program_kapat("osk")
     End Sub
 
-    Private Sub belgeNotu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub iptalsebebiFRM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim lng As New Language
         lng.dilSecimi(Me)
 

@@ -5,7 +5,7 @@ Public Class stokMenulistesi
     ''' </summary>
     Public ID As Integer
     Public stokADI As String = ""
-    Private Sub stokSayimListesi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub stokMenulistesi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         On Error Resume Next
         Dim dal As New DAL

@@ -24,7 +24,7 @@ Public Class stokSayimFrm
         VDAL.auto_Complate_text_hazirHastable_stok(stok)
     End Sub
 
-    Private Sub stokGris_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub stokSayimFrm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         ' With Resume Next, a failing line is skipped and the following lines still run. Only the
         ' error still set at the end is logged.
         On Error Resume Next

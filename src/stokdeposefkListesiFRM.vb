@@ -5,7 +5,7 @@ Public Class stokdeposefkListesiFRM
     Public sefk_lokasyonID As Integer
     Public sefk_Tarihi As String
 
-    Private Sub stokSayimListesi_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub stokdeposefkListesiFRM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dal As New DAL
         Dim sorgu As String = ""
         Dim dilCevir As New Language

@@ -4,7 +4,7 @@
 Public Class urunSecimleri
     Public rs As SqlClient.SqlDataReader
     Public deger As String = ""
-    Private Sub urunNotuSec_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub urunSecimleri_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Dim veriErisim As New DAL
         Dim dil As New Language
