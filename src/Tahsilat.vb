@@ -634,7 +634,7 @@ Public Class Tahsilat
                 End If
                 ToplamKasaTtr = ToplamKasaTtr - cıkarılacakTutar
                 If ToplamKasaTtr > 0 Then
-                    tutar = ToplamKasaTtr.ToString(System.Globalization.CultureInfo.InvariantCulture).Replace(",", "") & "."
+                    tutar = ToplamKasaTtr.ToString(System.Globalization.CultureInfo.InvariantCulture) & "."
                     Dim bakiye As String() = Split(tutar, ".")
                     ' The amount field is two integer digits and three decimal digits; after the
                     ' 99 packets the remainder is always below 99, so it fits.
