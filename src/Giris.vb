@@ -353,7 +353,7 @@ Public Class giris
       Using encoksatilanlarvb : encoksatilanlarvb.ShowDialog() : End Using
    End Sub
 
-   Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles grubagoresatis.MouseClick
+   Private Sub grubagoresatis_Click(sender As System.Object, e As System.EventArgs) Handles grubagoresatis.MouseClick
       Using grubagoresatislar : grubagoresatislar.ShowDialog() : End Using
    End Sub
    Private Sub sabitleriOku_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles sabitleriOku.DoWork

@@ -373,7 +373,7 @@ Public Class kartListe
         End If
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles extre.Click
+    Private Sub extre_Click(sender As Object, e As EventArgs) Handles extre.Click
         On Error Resume Next
         If secili_cari < 0 Then Return
         Dim rapor As New fastreportCLS

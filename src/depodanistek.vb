@@ -289,7 +289,7 @@ Public Class depodanistek
     ''' The rows are cleared and _ID is reset. The locations and the date are kept, so the next
     ''' save creates a new slip.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles yeni.Click
+    Private Sub yeni_Click(ByVal sender As Object, ByVal e As EventArgs) Handles yeni.Click
         grd.Rows.Clear()
         _ID = 0
     End Sub

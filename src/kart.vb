@@ -310,7 +310,7 @@ Errorhandler:
 Errorhandler:
         Err.Clear()
     End Sub
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles webcambtn.Click
+    Private Sub webcambtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles webcambtn.Click
         On Error Resume Next
         If idisi.Text = "" Then Exit Sub
         Using kam1 As New webcam

@@ -68,7 +68,7 @@ Partial Public Class satisEkrani
     ''' These handlers use MouseDown, so each action runs when the button is pressed, not when it is
     ''' released.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles temizle.MouseDown
+    Private Sub temizle_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles temizle.MouseDown
         adetbtn.Text = ""
         adet.Text = ""
         adet.Focus()

@@ -99,7 +99,7 @@ Public Class satiselemanidagilimi
         rapor("DATEPART(YEAR, BASLIK.TARIH)  =" & Date.Now.Year)
     End Sub
 
-    Private Sub Label1_Click(sender As System.Object, e As System.EventArgs) Handles kapat.Click
+    Private Sub kapat_Click(sender As System.Object, e As System.EventArgs) Handles kapat.Click
         Me.Close()
     End Sub
 

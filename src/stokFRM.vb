@@ -560,7 +560,7 @@ Public Class stokFRM
         End Try
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eklebtn.Click
+    Private Sub eklebtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eklebtn.Click
         On Error Resume Next
         If idisi.Text.Trim <> "" Then
             Dim vt As New DAL
@@ -572,7 +572,7 @@ Public Class stokFRM
         Err.Clear()
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cikarbtn.Click
+    Private Sub cikarbtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cikarbtn.Click
         On Error Resume Next
         If idisi.Text.Trim <> "" Then
             Dim vt As New DAL

@@ -490,7 +490,7 @@ Public Class stokGrisFrm
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles yeni.Click
+    Private Sub yeni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles yeni.Click
 
         On Error Resume Next
 

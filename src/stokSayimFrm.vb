@@ -370,7 +370,7 @@ Public Class stokSayimFrm
     ''' <summary>
     ''' _ID is reset, so the next save creates a new document; bgrd is left as it is.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles yeni.Click
+    Private Sub yeni_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles yeni.Click
         TOPLAM.Text = "0.00"
         grd.Rows.Clear()
         _ID = 0

@@ -469,7 +469,7 @@ Public Class stokdeposefk
     ''' Clears grd and the total and resets _ID and _ID2, so a later save creates a new transfer.
     ''' bgrd and both locations remain.
     ''' </summary>
-    Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles yeni.Click
+    Private Sub yeni_Click(sender As System.Object, e As System.EventArgs) Handles yeni.Click
         TOPLAM.Text = "0.00"
         grd.Rows.Clear()
         _ID = 0
