@@ -54,10 +54,7 @@ Public Class kartListe
         h = 1
         butontable = veri.data_table(sorgu, "LOKASYON")
         harfler.Visible = False
-        For k As Integer = harfler.Controls.Count - 1 To 0 Step -1
-            harfler.Controls(k).Font.Dispose()
-            harfler.Controls(k).Dispose()
-        Next
+        kontrolleri_birak(harfler)
         harfler.Controls.Clear()
         harfler.ColumnStyles.Clear()
         harfler.RowStyles.Clear()

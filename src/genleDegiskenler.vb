@@ -603,6 +603,23 @@ Module genleDegiskenler
                                           End Sub))
     End Sub
 
+    ''' <summary>
+    ''' Empties a panel of the buttons it was built of, releasing each button with the fonts and the
+    ''' picture it was given (a font it only inherits is left alone).
+    ''' </summary>
+    Public Sub kontrolleri_birak(ByVal kap As Control)
+        Do While kap.Controls.Count > 0
+            Dim eski As Control = kap.Controls(0)
+            For Each alt As Control In eski.Controls
+                If alt.Font IsNot eski.Font Then alt.Font.Dispose()
+            Next
+            If eski.Font IsNot kap.Font Then eski.Font.Dispose()
+            If eski.BackgroundImage IsNot Nothing Then eski.BackgroundImage.Dispose()
+            kap.Controls.RemoveAt(0)
+            eski.Dispose()
+        Loop
+    End Sub
+
     Public Sub program_kapat(ByVal sTitle As String)
         On Error Resume Next
         Dim mycol As Process() = Process.GetProcessesByName(sTitle)

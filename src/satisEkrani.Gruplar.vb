@@ -58,12 +58,8 @@ Partial Public Class satisEkrani
 
         'butonların boyut ayarlamaları
         grp.Visible = False
-        Dim eskiler(grp.Controls.Count - 1) As Control
-        grp.Controls.CopyTo(eskiler, 0)
+        kontrolleri_birak(grp)
         grp.Controls.Clear()
-        For Each eski As Control In eskiler
-            eski.Dispose()
-        Next
         grp.ColumnStyles.Clear()
         grp.RowStyles.Clear()
 

@@ -193,16 +193,7 @@ Partial Public Class satisEkrani
         Dim aktarColon As DataTable = DAL.data_table(STOK_TABLO, "STOK")
         Dim USATIR As Integer = aktarColon.Rows.Count
         ugrp.Visible = False
-        Do While ugrp.Controls.Count > 0
-            Dim eski As Control = ugrp.Controls(0)
-            For Each alt As Control In eski.Controls
-                If alt.Font IsNot eski.Font Then alt.Font.Dispose()
-            Next
-            If eski.Font IsNot ugrp.Font Then eski.Font.Dispose()
-            If eski.BackgroundImage IsNot Nothing Then eski.BackgroundImage.Dispose()
-            ugrp.Controls.RemoveAt(0)
-            eski.Dispose()
-        Loop
+        kontrolleri_birak(ugrp)
         ugrp.Controls.Clear()
         ugrp.ColumnStyles.Clear()
         ugrp.RowStyles.Clear()

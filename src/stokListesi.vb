@@ -297,12 +297,7 @@ Public Class stokListesi
         Dim tbl As DataTable = sdal.data_table(sqls, "LOKASYON")
 
         harfler.Visible = False
-        For eskiSira As Integer = harfler.Controls.Count - 1 To 0 Step -1
-            Dim eskiBtn As Control = harfler.Controls(eskiSira)
-            Dim eskiFont As Font = eskiBtn.Font
-            eskiBtn.Dispose()
-            eskiFont.Dispose()
-        Next
+        kontrolleri_birak(harfler)
         harfler.Controls.Clear()
         harfler.ColumnStyles.Clear()
         harfler.RowStyles.Clear()
