@@ -46,13 +46,13 @@ Public Class arama
 
                 ' Only month and day are compared, so the year is ignored; a 29 February date
                 ' matches only in leap years.
-                If Not IsDBNull(rdr("DOGUMTARIHI")) AndAlso CDate(rdr("DOGUMTARIHI")).Month = DateTime.Now.Date.Month AndAlso CDate(rdr("DOGUMTARIHI")).Day = DateTime.Now.Date.Day Then
+                If bugun_yildonumu(rdr("DOGUMTARIHI")) Then
                     dogumGunuMesaji = genleDegiskenler.dil_Sec.MsgBox_Mesaj(Me, "dogumgunu")
                 Else
                     dogumGunuMesaji = ""
                 End If
 
-                If Not IsDBNull(rdr("EVLILIKTARIHI")) AndAlso CDate(rdr("EVLILIKTARIHI")).Month = DateTime.Now.Date.Month AndAlso CDate(rdr("EVLILIKTARIHI")).Day = DateTime.Now.Date.Day Then
+                If bugun_yildonumu(rdr("EVLILIKTARIHI")) Then
                     evlilikGunuMesaji = genleDegiskenler.dil_Sec.MsgBox_Mesaj(Me, "evlilikgunu")
                 Else
                     evlilikGunuMesaji = ""

@@ -371,12 +371,12 @@ Public Class cariBilgileri
                 cari_INDIRIM = dw("INDIRIM")
                 ' Only month and day are compared, so a date of birth of 1990-03-05 matches every
                 ' 5 March.
-                If Not IsDBNull(dw("DOGUMTARIHI")) AndAlso (CDate(dw("DOGUMTARIHI")).Month = Date.Now.Date.Month And CDate(dw("DOGUMTARIHI")).Day = Date.Now.Date.Day) Then
+                If bugun_yildonumu(dw("DOGUMTARIHI")) Then
                     DOGUMTARIHI = dil_Sec.MsgBox_Mesaj(cariSec, "dogumgunu")
                 Else
                     DOGUMTARIHI = ""
                 End If
-                If Not IsDBNull(dw("EVLILIKTARIHI")) AndAlso (CDate(dw("EVLILIKTARIHI")).Month = Date.Now.Date.Month And CDate(dw("EVLILIKTARIHI")).Day = Date.Now.Date.Day) Then
+                If bugun_yildonumu(dw("EVLILIKTARIHI")) Then
                     EVLILIKTARIHI = dil_Sec.MsgBox_Mesaj(cariSec, "evlilikgunu")
                 Else
                     EVLILIKTARIHI = ""
@@ -428,12 +428,12 @@ Public Class cariBilgileri
             If dw.HasRows Then
                 While dw.Read
                     cari_INDIRIM = dw("INDIRIM")
-                    If Not IsDBNull(dw("DOGUMTARIHI")) AndAlso (CDate(dw("DOGUMTARIHI")).Month = Date.Now.Date.Month And CDate(dw("DOGUMTARIHI")).Day = Date.Now.Date.Day) Then
+                    If bugun_yildonumu(dw("DOGUMTARIHI")) Then
                         DOGUMTARIHI = dil_Sec.MsgBox_Mesaj(cariSec, "dogumgunu")
                     Else
                         DOGUMTARIHI = ""
                     End If
-                    If Not IsDBNull(dw("EVLILIKTARIHI")) AndAlso (CDate(dw("EVLILIKTARIHI")).Month = Date.Now.Date.Month And CDate(dw("EVLILIKTARIHI")).Day = Date.Now.Date.Day) Then
+                    If bugun_yildonumu(dw("EVLILIKTARIHI")) Then
                         EVLILIKTARIHI = dil_Sec.MsgBox_Mesaj(cariSec, "evlilikgunu")
                     Else
                         EVLILIKTARIHI = ""

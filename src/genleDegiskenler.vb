@@ -604,6 +604,13 @@ Module genleDegiskenler
     End Sub
 
     ''' <summary>
+    ''' True when a birth or marriage date falls on today's month and day; an empty date never does.
+    ''' </summary>
+    Public Function bugun_yildonumu(ByVal tarih As Object) As Boolean
+        Return Not IsDBNull(tarih) AndAlso CDate(tarih).Month = Date.Now.Date.Month AndAlso CDate(tarih).Day = Date.Now.Date.Day
+    End Function
+
+    ''' <summary>
     ''' Empties a panel of the buttons it was built of, releasing each button with the fonts and the
     ''' picture it was given (a font it only inherits is left alone).
     ''' </summary>
