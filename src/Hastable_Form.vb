@@ -60,12 +60,8 @@ Public Class Hastable_Form
     Private Sub doldur_N_textbox(ByRef gelen As NumericUpDown)
         On Error Resume Next
         If gelen.Tag <> "" Then
-            Dim deger As Object = hstbl(gelen.Tag)
-            If IsNumeric(deger) Then
-                gelen.Value = Math.Min(Math.Max(CDec(deger), gelen.Minimum), gelen.Maximum)
-            Else
-                gelen.Value = Math.Min(Math.Max(0D, gelen.Minimum), gelen.Maximum)
-            End If
+            Dim deger As Decimal = If(IsNumeric(hstbl(gelen.Tag)), CDec(hstbl(gelen.Tag)), 0D)
+            gelen.Value = Math.Min(Math.Max(deger, gelen.Minimum), gelen.Maximum)
         End If
         Err.Clear()
     End Sub
