@@ -128,10 +128,12 @@ LOOPBACK:
             arrayList_2.Add(ht)
         Next
         dal.row_Save_TRANS(arrayList_2)
-        If dal.E <> "E" And arrayList_2.Count > 0 And eskiNo <> 0 Then
-            replace = "DELETE FROM REZERVASYON WHERE REZERVASYONNO=" & eskiNo
-            dal.kaydet_Satir(replace)
-        ElseIf dal.E = "E" Or arrayList_2.Count = 0 Then
+        If dal.E <> "E" And arrayList_2.Count > 0 Then
+            If eskiNo <> 0 Then
+                replace = "DELETE FROM REZERVASYON WHERE REZERVASYONNO=" & eskiNo
+                dal.kaydet_Satir(replace)
+            End If
+        Else
             rezervasy_NO = eskiNo
         End If
         If dal.E <> "E" Then
