@@ -84,12 +84,12 @@ Public Class dovizkurlari
         NodeList = root.SelectNodes("Kurlar/Kur[Kod='" & DVZ.ToString & "']")
         For Each XMLNODE As Xml.XmlNode In NodeList
             RetVal = XMLNODE("Alis").InnerText.Trim
-            WebServis.Close()
-            Return RetVal
+            Exit For
         Next
 
         Err.Clear()
         WebServis.Close()
+        Return RetVal
 
     End Function
 
