@@ -396,7 +396,8 @@ Public Class DAL
 
     ''' <summary>
     ''' Saves a list of Hashtables in order in one transaction. TABLO names the table, IS = "SIL"
-    ''' deletes, the value "FOREGEN_KEY" becomes the id of the first entry. E = that id or "E".
+    ''' deletes (every row of TABLO when it has neither an ID key nor any other), the value
+    ''' "FOREGEN_KEY" becomes the id of the first entry. E = that id or "E".
     ''' </summary>
     Public Sub row_Save_TRANS(ByVal rows As ArrayList)
         E = "E"
@@ -458,8 +459,8 @@ Public Class DAL
                     kosul.Add("[" & kolonlar(i) & "] = @p" & i)
                 Next
             End If
-            If kosul.Count = 0 Then Throw New ArgumentException("DELETE without a key: " & tablo)
-            cmd.CommandText = "DELETE FROM [" & tablo & "] WHERE " & String.Join(" AND ", kosul)
+            If kosul.Count = 0 AndAlso ht.ContainsKey("ID") Then Throw New ArgumentException("DELETE without a key: " & tablo)
+            cmd.CommandText = "DELETE FROM [" & tablo & "]" & If(kosul.Count = 0, "", " WHERE " & String.Join(" AND ", kosul))
             cmd.ExecuteNonQuery()
             Return If(yeni, "0", id.ToString.Trim)
         ElseIf yeni Then

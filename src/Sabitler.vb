@@ -159,9 +159,10 @@ Public Class sabitler
         Next
 
         ' SABITLER keeps a single row: all rows are removed and the form's values are inserted as
-        ' a new one.
-        dal.kaydet_Satir("DELETE FROM SABITLER")
-        dal.row_Save("SABITLER", hcont.doldur(Me), DAL.Tur.Kaydet)
+        ' a new one, in one transaction.
+        Dim sabit As Hashtable = hcont.doldur(Me)
+        sabit.Add("TABLO", "SABITLER") : sabit.Add("IS", "KAYIT")
+        dal.row_Save_TRANS(New ArrayList From {New Hashtable From {{"TABLO", "SABITLER"}, {"IS", "SIL"}}, sabit})
         ' A value of "E" marks a failed save.
         If dal.E <> "E" Then
             Using OtomatikMesaj

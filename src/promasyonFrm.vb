@@ -119,8 +119,8 @@ Public Class promasyonFrm
             Exit Sub
         End If
 
-        ' All rows are deleted first, then every grid row is inserted again.
-        baglan.kaydet_Satir("DELETE FROM PROMASYON")
+        ' All rows are deleted first, then every grid row is inserted again, in one transaction.
+        arrldizi.Add(New Hashtable From {{"TABLO", "PROMASYON"}, {"IS", "SIL"}})
         ' Count - 2 skips the empty row kept at the bottom for a new promotion. With 3 rows, Count
         ' is 4 and the loop runs 0 to 2. An empty grid inserts nothing.
         For i = 0 To grd.Rows.Count - 2

@@ -21,11 +21,11 @@ Public Class stokMenuFRM
         If grd.Rows.Count = 1 Then Exit Sub
         arrList.Clear()
         hst.Clear()
-        ' All stored rows for this main item are removed in a separate call before the batch is
-        ' written. A save therefore replaces the whole menu instead of adding to it.
+        ' All stored rows for this main item are removed first in the same batch. A save therefore
+        ' replaces the whole menu instead of adding to it.
         If _ID <> 0 Then
             hst.Add("USTSTOKID", _ID)
-            dal.row_Save("MENU", hst, DAL.Tur.Sil)
+            hst.Add("TABLO", "MENU") : hst.Add("IS", "SIL") : arrList.Add(hst)
         End If
         For i = 0 To grd.Rows.Count - 2
             ht = New Hashtable

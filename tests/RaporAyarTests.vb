@@ -242,6 +242,12 @@ Public Class RaporAyarTests
                     Assert.Equal({dil_Sec.MsgBox_Mesaj(frm, "kayityapildi")}, mesajlar)
                     Assert.Equal(dogru, dal.Degerver("SELECT VERGINO FROM SABITLER"))
                 Next
+                ' a rounding digit that is not a number: the save fails and the stored row stays
+                mesajlar.Clear()
+                tum_kontroller(frm).First(Function(c) "YUVARLAMASAYISI".Equals(c.Tag)).Text = "x"
+                kayit.PerformClick()
+                Assert.Equal({dil_Sec.MsgBox_Mesaj(frm, "kayityapilamadi")}, mesajlar)
+                Assert.Equal("10000000146", dal.Degerver("SELECT VERGINO FROM SABITLER"))
                 frm.Close()
             End Using
         Finally
@@ -390,6 +396,12 @@ Public Class RaporAyarTests
                 Next
                 Assert.Equal(bos, dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE TIP IS NULL"))
                 Assert.Equal({"kayityapilamadi", "kayityapildi"}.Select(Function(m) dil_Sec.MsgBox_Mesaj(frm, m)), mesajlar)
+                ' a barcode longer than its column: the save fails and the promotions stay as they were
+                mesajlar.Clear()
+                hucreye_gir(frm.grd, 4, satir - 1, isaret & New String("9"c, 50), Keys.Enter)
+                frm.kayit.PerformClick()
+                Assert.Equal({dil_Sec.MsgBox_Mesaj(frm, "kayityapilamadi")}, mesajlar)
+                Assert.Equal("1", dal.Degerver("SELECT COUNT(*) FROM PROMASYON WHERE BARKOD = '" & isaret & "promasyon_0'"))
                 frm.Close()
             End Using
         Finally
