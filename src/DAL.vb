@@ -189,11 +189,13 @@ Public Class DAL
         Return String.Join(",", liste)
     End Function
 
-    ''' <summary>sayi_kontrol: COUNT(...) > 0. deger_kontrol: a row with a non-null first value.</summary>
-    Public Function varmi(ByVal sql As String, ByVal tip As varmi_tip) As Boolean
+    ''' <summary>sayi_kontrol: COUNT(...) > 0. deger_kontrol: a row with a non-null first value.
+    ''' parametreler: the statement's parameters as name, value, name, value ...</summary>
+    Public Function varmi(ByVal sql As String, ByVal tip As varmi_tip, ParamArray ByVal parametreler() As Object) As Boolean
         Try
             Using b As SqlConnection = yeni_baglanti()
                 Using cmd As New SqlCommand(sql, b)
+                    parametre_ekle(cmd, parametreler)
                     Using dr As SqlDataReader = cmd.ExecuteReader()
                         If Not dr.Read Then Return False
                         If dr.IsDBNull(0) Then Return False

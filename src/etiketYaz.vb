@@ -64,20 +64,16 @@ Public Class etiketYaz
         etiket_bas(fastreportCLS.islem.yaz)
     End Sub
 
-    ''' <summary>
-    ''' etiket splices its argument into "BARKOD IN(…)", so each barcode goes as a quoted SQL
-    ''' literal with its quotes doubled, e.g. '8690001','12''3'.
-    ''' </summary>
     Private Sub etiket_bas(ByVal islemi As fastreportCLS.islem)
         If liste.Items.Count = 0 Then Exit Sub
         Dim barkodlar As New List(Of String)
         For Each b As Object In liste.Items
-            barkodlar.Add("'" & b.ToString.Replace("'", "''") & "'")
+            barkodlar.Add(b.ToString)
         Next
         Dim tur As Integer = d_etiketturu.SelectedIndex
         If tur < 0 Then tur = 0
         Dim fr As New fastreportCLS
-        fr.etiket(String.Join(",", barkodlar), islemi, tur)
+        fr.etiket(barkodlar.ToArray, islemi, tur)
     End Sub
 
     Private Sub kapat_Click(sender As Object, e As EventArgs) Handles kapat.Click

@@ -52,13 +52,18 @@ Public Class fastreportCLS
             If Rapor_1 IsNot Nothing Then Rapor_1.Dispose()
         End Try
     End Sub
-    Sub etiket(ByVal barkod As String, ByVal islemi As islem, ByVal tur As Integer)
+    Sub etiket(ByVal barkod() As String, ByVal islemi As islem, ByVal tur As Integer)
         Dim DA As New DAL
         Dim Rapor_1 As Report = Nothing
 
         Try
-            Dim sql As String = "SELECT * FROM ETIKET WHERE (BARKOD IN(" & barkod & "))"
-            If DA.varmi(sql, DAL.varmi_tip.deger_kontrol) = True Then
+            ' Each barcode is a parameter of the IN list: @B0, @B1 ...
+            Dim adlar As New List(Of String), parametreler As New List(Of Object)
+            For i As Integer = 0 To barkod.Length - 1
+                adlar.Add("@B" & i) : parametreler.Add("@B" & i) : parametreler.Add(barkod(i))
+            Next
+            Dim sql As String = "SELECT * FROM ETIKET WHERE (BARKOD IN(" & String.Join(",", adlar) & "))"
+            If DA.varmi(sql, DAL.varmi_tip.deger_kontrol, parametreler.ToArray) = True Then
                 Dim connectionString As String = ConfigurationManager.ConnectionStrings("SQL").ConnectionString
 
 
@@ -80,7 +85,7 @@ Public Class fastreportCLS
                 End Select
 
                 Rapor_1.Dictionary.Connections(0).ConnectionString = connectionString
-                Rapor_1.RegisterData(DA.data_table(sql, "ETIKET"), "ETIKET")
+                Rapor_1.RegisterData(DA.data_table(sql, "ETIKET", parametreler.ToArray), "ETIKET")
                 Select Case islemi
                     Case islem.yaz
                         Rapor_1.PrintSettings.ShowDialog = True

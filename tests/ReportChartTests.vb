@@ -97,7 +97,7 @@ Public Class ReportChartTests
             Next
 
             ' Labels for the first two products only, as etiketYaz passes them.
-            Call New fastreportCLS().etiket("'" & barkodlar(0) & "','" & barkodlar(1) & "'", fastreportCLS.islem.onizle, 0)
+            Call New fastreportCLS().etiket({barkodlar(0), barkodlar(1)}, fastreportCLS.islem.onizle, 0)
 
             Dim satirlar As List(Of String) = onizleme_satirlari("raf")
             Assert.Contains(satirlar, Function(r) r.Contains("Çay " & ek) AndAlso r.Contains(barkodlar(0)) AndAlso r.Contains("12.5"))
