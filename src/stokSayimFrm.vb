@@ -469,10 +469,11 @@ Public Class stokSayimFrm
         Dim deger As Object
         While myenumerator.MoveNext()
             deger = myenumerator.Current
-            ' This is reset for every barcode. A barcode with no stock row at the chosen location
-            ' is treated as having 0 on hand, so its whole counted quantity becomes the
-            ' difference.
+            ' These are reset for every barcode. A barcode with no stock row at the chosen location
+            ' is treated as having 0 on hand and a multiplier of 1, so its whole counted quantity
+            ' becomes the difference.
             Bulunan_Miktar = 0
+            CARPAN = 1
             sqlstr = "SELECT ISNULL(BIRIM.CARPAN,1) AS CARPAN ," & _
                      "ISNULL(STOKMIKTAR.MIKTAR,0) AS MIKTAR FROM STOKBARKOD " & _
                      "LEFT OUTER JOIN BIRIM ON STOKBARKOD.BIRIMID = BIRIM.ID LEFT OUTER JOIN STOKMIKTAR " & _
@@ -534,6 +535,7 @@ Public Class stokSayimFrm
                 bgrd.Rows(satir).Cells(9).Value = _SDR.Item("KDV").ToString
             End While
         End If
+        If _SDR IsNot Nothing Then _SDR.Close()
         If Err.Number <> 0 Then
             Dim Vserror As New Errorr
             Vserror.WriteLog(Me.Name & "_b_stok_getir_barkod" & Err.Description, "")

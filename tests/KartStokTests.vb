@@ -412,7 +412,7 @@ Public Class KartStokTests
 
     <Fact>
     Public Sub stokSayim_farki_isler_ikinci_sayim_eksigi_duser_listeden_acilir()
-        Dim dal As New DAL, adi As String = isaret()
+        Dim dal As New DAL, adi As String = isaret(), koli As Integer
         Dim barkod As String = "27" & DateTime.Now.Ticks.ToString.Substring(7)
         Dim stok As Integer = stok_ac(dal, adi, barkod)
         Try
@@ -436,8 +436,28 @@ Public Class KartStokTests
                 Assert.Equal(barkod, frm.grd.Rows(0).Cells(1).Value.ToString)
                 Assert.Equal(3D, CDec(frm.grd.Rows(0).Cells(3).Value))
             End Using
+            ' a box of 12 with stock here, counted with barcodes that have none here: those keep
+            ' the multiplier 1
+            koli = dal.kaydet_Satir_ver("INSERT INTO BIRIM (ADI, CARPAN) VALUES ('" & adi & "', 12); SELECT ID FROM BIRIM WHERE ID = SCOPE_IDENTITY()")
+            Dim barkodlar As String() = {barkod & "K", barkod & "A", barkod & "B", barkod & "C"}
+            For Each b As String In barkodlar
+                dal.kaydet_Satir("INSERT INTO STOKBARKOD (STOKID, BARKOD, BIRIMID) VALUES (" & stok & ", '" & b & "', " & If(b.EndsWith("K"), koli, 1) & ")")
+            Next
+            dal.kaydet_Satir("INSERT INTO FISDETAY (FISID, STOKID, BARKOD, YON, MIKTAR, CARPAN) VALUES (" & sayim & ", " & stok & ", '" & barkodlar(0) & "', 1, 1, 12)")
+            Using frm As New stokSayimFrm
+                frm.Show()
+                frm.lokasyonlar.SelectedValue = 1
+                For i As Integer = 0 To barkodlar.Length - 1
+                    frm.grd.Rows.Add()
+                    frm.stok_getir_barkod(barkodlar(i), i, 2)
+                Next
+                frm.kayit.PerformClick()
+                Assert.Equal("12,1,1,1", String.Join(",", barkodlar.Select(Function(b) CDec(dal.Degerver("SELECT CARPAN FROM FISDETAY WHERE FISID = " & frm._ID & " AND BARKOD = '" & b & "'")).ToString("0"))))
+            End Using
         Finally
             hareketleri_sil(dal, stok)
+            dal.kaydet_Satir("DELETE FROM STOKBARKOD WHERE STOKID = " & stok)
+            dal.kaydet_Satir("DELETE FROM BIRIM WHERE ID = " & koli)
         End Try
     End Sub
 
