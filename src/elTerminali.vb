@@ -32,7 +32,7 @@ Public Class elTerminali
                 Dim hash As New Hashtable
                 MASAID = DR("MASAID")
                 If MASAID = 0 Then
-                    Exit Sub
+                    Exit Do
                 End If
                 GECICIID = DR("GECICIID")
 
@@ -42,11 +42,11 @@ Public Class elTerminali
 
                 LOKASYONID = DR("LOKASYONID")
                 If LOKASYONID = 0 Then
-                    Exit Sub
+                    Exit Do
                 End If
                 MASALOKASYONID = DR("MASALOKASYONID")
                 If MASALOKASYONID = 0 Then
-                    Exit Sub
+                    Exit Do
                 End If
                 PERSONELID = DR("PERSONELID")
                 CARIID = DR("CARIID")
@@ -58,8 +58,9 @@ Public Class elTerminali
                     PERSONELID = personel_ID
                 End If
                 SQL1 = "SELECT COUNT(MASAID) AS ADET FROM KAPALI WHERE MASAID = " & MASAID
+                ' A table open at a till keeps its orders for a later run; the other tables go on.
                 If DA.varmi(SQL1, DAL.varmi_tip.sayi_kontrol) = True Then
-                    Exit Do
+                    Continue Do
                 End If
 
                 If GECICIID = 0 Then
@@ -101,6 +102,7 @@ Public Class elTerminali
                         urunler.Add(URUN)
                     Loop
                 End If
+                DR1.Close()
 
 
                 Dim MUTFAK_DOSYA = New dosya
@@ -206,6 +208,7 @@ Public Class elTerminali
             Loop
 
         End If
+        DR.Close()
     End Sub
 
 End Class

@@ -205,14 +205,22 @@ Public Class CihazTests
     <Fact>
     Public Sub kilitli_masanin_terminal_siparisi_bekler()
         Dim o As New TerminalOrtami
+        Dim eskiYol As String = genleDegiskenler.yizici_Yolu
         Try
-            ' A table open on a sales screen is locked in KAPALI: its order stays in TERMINAL.
+            genleDegiskenler.yizici_Yolu = Path.Combine(Environment.CurrentDirectory, o.ad)
+            Directory.CreateDirectory(genleDegiskenler.yizici_Yolu)
+            ' A table open on a sales screen is locked in KAPALI: its order stays in TERMINAL, and
+            ' the orders of the other tables are taken onto their tickets.
+            Dim digerleri As Integer() = {o.siparisli_masa(3), o.siparisli_masa(4)}
             kaydet(o.dal, "KAPALI", New Hashtable From {{"MASAID", o.masa}, {"KASANO", 0}})
             Call New elTerminali().Gecici_Kaydet()
             Assert.Equal("", o.dal.Degerver("SELECT ID FROM GECICIBASLIK WHERE MASAID = " & o.masa))
             Assert.Equal("1", o.dal.Degerver("SELECT COUNT(*) FROM TERMINAL WHERE MASAID = " & o.masa))
+            Assert.All(digerleri, Sub(m) Assert.Equal("1", o.dal.Degerver("SELECT COUNT(ID) FROM GECICIBASLIK WHERE MASAID = " & m)))
         Finally
             o.Temizle()
+            Directory.Delete(genleDegiskenler.yizici_Yolu, True)
+            genleDegiskenler.yizici_Yolu = eskiYol
         End Try
     End Sub
 
