@@ -560,8 +560,16 @@ Public Class Tahsilat
             s.Add("IS", "KAYIT")
             sepet.Add(s)
             d.row_Save_TRANS(sepet)
-
-            satisEkrani.yeni_ekran()
+            ' A failed save keeps the paid receipt on the sales screen, so closing payment again
+            ' saves it once more.
+            If d.E = "E" Then
+                Using mesajform As OtomatikMesaj = OtomatikMesaj
+                    OtomatikMesaj.ekran_mesaji = "hatakayityapilamadi"
+                    OtomatikMesaj.ShowDialog()
+                End Using
+            Else
+                satisEkrani.yeni_ekran()
+            End If
         Else
             satisEkrani.secimiKaldir_odeme(odemeTamamlandi)
         End If

@@ -192,7 +192,7 @@ Partial Public Class satisEkrani
 
                         stmps = Split(adetbtn.Text, "*")
                         urunAdet = stmps(0)
-                        If urunAdet.ToString = "" Then
+                        If stmps(0).Trim = "" Then
                             urunAdet = 1
                         End If
 

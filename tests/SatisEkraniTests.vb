@@ -121,6 +121,7 @@ Public Class SatisEkraniTests
     <InlineData(New String() {"3", "*"}, "3", "30.00")>
     <InlineData(New String() {"0.5"}, "1", "5.00")>
     <InlineData(New String() {"2", "*", "D"}, "2", "40.00")>
+    <InlineData(New String() {"*", "D"}, "1", "20.00")>
     Public Sub Tus_takimiyla_adet_ve_carpan_girilir(ByVal tuslar() As String, ByVal miktar As String, ByVal toplam As String)
         ' The D (double) key is on the restaurant keypad.
         RESTORANTMI = True
@@ -246,9 +247,7 @@ Public Class SatisEkraniTests
     Public Sub Musteri_limitini_asmiyorsa_secilir_ve_indirimi_uygulanir()
         Dim dar As Integer = d.kaydet_Satir_ver("INSERT INTO CARI (TURU, ADI, LIMIT, INDIRIM) VALUES (1, 'Test Dar " & on_ek & "', 5, 0); SELECT ID FROM CARI WHERE ID = SCOPE_IDENTITY()")
         Dim genis As Integer = d.kaydet_Satir_ver("INSERT INTO CARI (TURU, ADI, LIMIT, INDIRIM) VALUES (1, 'Test Geniş " & on_ek & "', 100, 10); SELECT ID FROM CARI WHERE ID = SCOPE_IDENTITY()")
-        ' Limit and discount are read from the account's movements, so each has one.
-        d.kaydet_Satir("INSERT INTO CARIHESAP (CARIID, ODEMETIPI, ALACAK, BORC) VALUES (" & dar & ", 1, 0, 0)")
-        d.kaydet_Satir("INSERT INTO CARIHESAP (CARIID, ODEMETIPI, ALACAK, BORC) VALUES (" & genis & ", 1, 0, 0)")
+        ' New accounts without movements: their limit and discount hold all the same.
         Try
             Ac()
             Okut(Barkod("A"))
