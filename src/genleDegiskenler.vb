@@ -611,17 +611,16 @@ Module genleDegiskenler
     End Function
 
     ''' <summary>
-    ''' Empties a panel of the buttons it was built of, releasing each button with the fonts and the
-    ''' picture it was given (a font it only inherits is left alone).
+    ''' Empties a panel of the controls it was built of, releasing each control, and the controls
+    ''' inside it, with the fonts and the pictures it was given (a font it only inherits is left alone).
     ''' </summary>
     Public Sub kontrolleri_birak(ByVal kap As Control)
         Do While kap.Controls.Count > 0
             Dim eski As Control = kap.Controls(0)
-            For Each alt As Control In eski.Controls
-                If alt.Font IsNot eski.Font Then alt.Font.Dispose()
-            Next
+            kontrolleri_birak(eski)
             If eski.Font IsNot kap.Font Then eski.Font.Dispose()
             If eski.BackgroundImage IsNot Nothing Then eski.BackgroundImage.Dispose()
+            If TypeOf eski Is Label AndAlso DirectCast(eski, Label).Image IsNot Nothing Then DirectCast(eski, Label).Image.Dispose()
             kap.Controls.RemoveAt(0)
             eski.Dispose()
         Loop

@@ -31,10 +31,10 @@ Public Class masalarFrm
         Dim bosmasa As Integer
         Dim DAL As New DAL
         Dim siparisHash As New Hashtable
-        ' Everything is rebuilt from the database on each call. Unsaved drag or resize changes are
-        ' lost on the next call.
-        dolubosPanel.Controls.Clear()
-        dizilim.Controls.Clear()
+        ' Everything is rebuilt from the database on each call, and the old controls with their
+        ' fonts and pictures are released. Unsaved drag or resize changes are lost on the next call.
+        kontrolleri_birak(dolubosPanel)
+        kontrolleri_birak(dizilim)
         toplammasa.Text = 0
         BOSKISI.Text = 0
         dolumasa.Text = 0
