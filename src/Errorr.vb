@@ -73,7 +73,7 @@ Public Class Errorr
 
                 Dim smtpClient As New SmtpClient
 
-                smtpClient.Credentials = New System.Net.NetworkCredential("errorlog@sender.example", "YOUR_SMTP_PASSWORD")
+                smtpClient.Credentials = New System.Net.NetworkCredential("errorlog@sender.example", Configuration.ConfigurationManager.AppSettings("SmtpSifre"))
                 smtpClient.EnableSsl = True
                 smtpClient.Port = Configuration.ConfigurationManager.AppSettings("SmtpPort")
                 smtpClient.Host = Configuration.ConfigurationManager.AppSettings("SmtpSunucusu")
