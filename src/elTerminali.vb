@@ -99,7 +99,8 @@ Public Class elTerminali
                     Do While DR1.Read
                         URUN = New satir
                         Barkoddan_ara(URUN, DR1("BARKOD"), PERSONELID, DR1("MIKTAR"), DR1("ADI"), DR1("FIYAT"), DR1("SANDALYE"), DR1("YEMEKNOTU"))
-                        urunler.Add(URUN)
+                        ' A barcode no longer in the stock leaves the line empty; it is not added.
+                        If URUN.STOKID <> 0 Then urunler.Add(URUN)
                     Loop
                 End If
                 DR1.Close()

@@ -6,8 +6,8 @@ Partial Public Class satisEkrani
     Private Sub Barkoddan_ara(ByVal gelen_barkod As String, Optional ByVal yeni_fiyat As Double = 0, Optional ByVal adinin_basina_ek As String = "", Optional ByVal prm_durum As Boolean = True)
         Dim urunAdet As Double
 
-        ' Any failing statement is skipped and the next one runs. Only the error still held in Err
-        ' at the end gets logged, and the nested promasyon_bak call clears Err before it returns.
+        ' Any failing statement is skipped and the next one runs. A failure while the line is built
+        ' is logged and adds no line, as the nested calls below clear Err before they return.
         On Error Resume Next
         Dim dal As New DAL
         ' An "F" in the quantity button means price check. It shows the price of the scanned
@@ -132,6 +132,7 @@ Partial Public Class satisEkrani
                             End If
 
                         Else
+                            reader.Close()
                             Exit Sub
 
                         End If
@@ -144,6 +145,7 @@ Partial Public Class satisEkrani
                             OtomatikMesaj.ekran_mesaji = "fiyatyok"
                             OtomatikMesaj.ShowDialog()
                         End Using
+                        reader.Close()
                         Exit Sub
 
                     End If
@@ -163,6 +165,7 @@ Partial Public Class satisEkrani
                         Using OtomatikMesaj
                             OtomatikMesaj.ekran_mesaji = "risklimitiasildi"
                             OtomatikMesaj.ShowDialog()
+                            reader.Close()
                             Exit Sub
                         End Using
                     End If
@@ -194,6 +197,7 @@ Partial Public Class satisEkrani
                         urunAdet = stmps(0)
                         If stmps(0).Trim = "" Then
                             urunAdet = 1
+                            Err.Clear()
                         End If
 
 
@@ -226,6 +230,12 @@ Partial Public Class satisEkrani
 
                 ' The entered count is multiplied by the scale quantity, so 2 at 1.25 gives 2.5.
                 urunAdet = urunAdet * miktar_
+                If Err.Number <> 0 Then
+                    Dim wrtesw As New Errorr
+                    wrtesw.WriteLog(Me.Name & "_barkoddan_ara" & Err.Description, "")
+                    reader.Close()
+                    Exit Sub
+                End If
 
                 urun.ADI = adinin_basina_ek & ilk & reader("ADI").ToString
                 urun.CARPAN = reader("CARPAN").ToString
@@ -316,6 +326,7 @@ Partial Public Class satisEkrani
                         End If
 
                     End If
+                    reader2.Close()
 
                     Dim Sqlstrs As String = "SELECT STOK.ADI,MENU.BARKOD,MENU.FIYAT  FROM MENU LEFT OUTER JOIN STOK ON MENU.STOKID = STOK.ID WHERE   MENU.USTSTOKID = " & urun.STOKID.ToString & " AND MENU.SECILIR = 1"
                     reader2 = dal.data_redaer(Sqlstrs)
@@ -346,6 +357,7 @@ Partial Public Class satisEkrani
 
 
                     End If
+                    reader2.Close()
 
                 End If
 
@@ -402,6 +414,7 @@ Partial Public Class satisEkrani
             End If
 
         End If
+        reader.Close()
 
         ' The quantity entry is cleared after every scan, so the next scan counts as 1.
         adetbtn.Text = ""
@@ -508,6 +521,7 @@ Partial Public Class satisEkrani
 
         ' TIPDEGER holds a total threshold, stored as text and converted to float.
         sqlstr = "SELECT TIPDEGER, KACADETE, BARKOD, FIYAT FROM PROMASYON WHERE CONVERT(float, TIPDEGER)<=" & D_urunler_toplam & " AND TIP = '" & promo & "'"
+        reader.Close()
         reader = dal.data_redaer(sqlstr)
 
         If reader.HasRows Then
@@ -533,6 +547,7 @@ Partial Public Class satisEkrani
                 End If
             End While
         End If
+        reader.Close()
 
         If Err.Number <> 0 Then
             Dim wrtesw As New Errorr

@@ -176,6 +176,10 @@ Public Class CihazTests
             Directory.CreateDirectory(genleDegiskenler.yizici_Yolu)
             ' A second table's order in the same pass gets its own ticket.
             Dim ikinci As Integer = o.siparisli_masa(3)
+            ' An ordered barcode no longer in the stock adds no empty line.
+            kaydet(o.dal, "TERMINAL", New Hashtable From {{"MASAID", o.masa}, {"GECICIID", 0}, {"ANAFISID", 0}, {"LOKASYONID", 1}, {"MASALOKASYONID", o.salon},
+                                                            {"PERSONELID", 0}, {"CARIID", 0}, {"KISI", 2}, {"BARKOD", o.barkod & "9"}, {"MIKTAR", 1}, {"ADI", "Silinmis"},
+                                                            {"FIYAT", 1}, {"SANDALYE", 1}, {"YEMEKNOTU", ""}})
             Call New elTerminali().Gecici_Kaydet()
 
             Assert.Equal("3", CInt(o.dal.Degerver("SELECT SUM(GECICIFISDETAY.MIKTAR) FROM GECICIFISDETAY INNER JOIN GECICIBASLIK ON GECICIBASLIK.ID = GECICIFISDETAY.FISID WHERE GECICIBASLIK.MASAID = " & ikinci)).ToString)

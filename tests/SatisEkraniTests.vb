@@ -137,6 +137,19 @@ Public Class SatisEkraniTests
     End Sub
 
     <Fact>
+    Public Sub Okunamayan_adetle_satir_eklenmez()
+        ' "1..5" is no count: no line of quantity 0 is added.
+        RESTORANTMI = True
+        Ac()
+        For Each t As String In {"1", ".", ".", "5", "*", "D"}
+            Bas("tuslar_Click", f.tuslar.Controls.OfType(Of Button)().Single(Function(b) b.Text = t))
+        Next
+        Okut(Barkod("A"))
+
+        Assert.Empty(Satirlar())
+    End Sub
+
+    <Fact>
     Public Sub Terazi_etiketinin_agirligi_miktar_tutari_fiyat_olur()
         Dim kod As String = _TERAZITARTIM1_ & New Random().Next(10000, 99999).ToString()
         Dim tutarli As String = _TERAZITUTAR_ & kod.Substring(2)
